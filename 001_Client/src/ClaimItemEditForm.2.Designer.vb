@@ -1,0 +1,4 @@
+Partial Public Class ClaimItemEditForm
+    Inherits FormDataEdit
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FormGYLDataCope
+    Inherits Quanevo.SmartClient.BaseModule.FormDataEdit
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class FormSysMange
+    Inherits FormDataEdit
+End Class

@@ -1,0 +1,113 @@
+Public Class FormXBIMG
+
+    Private Sub FormXBIMG_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+
+            Dim CurrentPath As String = System.IO.Directory.GetCurrentDirectory
+            Dim filePath As String
+            ' Keeps everything up to and including the last backslash, the parent of the current
+            ' folder: "C:\App\bin" gives "C:\App\".
+            filePath = CurrentPath.Substring(0, InStrRev(CurrentPath, "\"))
+
+            Dim FileName As String
+
+            ' Me.Tag must hold the plot's image file name, extension included.
+            FileName = filePath & "\data\image\" & GetConfigYear() & "\" & Me.Tag
+
+            ' The Bitmap keeps its file open until disposed. Close and picking a replacement
+            ' dispose it so the stored file can be overwritten.
+            PictureBoxXBIMG.Image = New Bitmap(FileName)
+            System.IO.Directory.SetCurrentDirectory(CurrentPath)
+
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
+
+        End Try
+    End Sub
+
+    Private Sub SimpleButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonClose.Click
+        If Not PictureBoxXBIMG.Image Is Nothing Then
+            PictureBoxXBIMG.Image.Dispose()
+        End If
+        Me.Close()
+    End Sub
+
+    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
+        Try
+
+            ' Captured before the dialog, which can move the current directory, and restored
+            ' below.
+            Dim CurrentPath As String = System.IO.Directory.GetCurrentDirectory
+
+
+            OpenFileDialog1.ShowDialog()
+            With OpenFileDialog1
+                If .FileName = "" Then
+                    Exit Sub
+
+                End If
+                If Not PictureBoxXBIMG.Image Is Nothing Then
+                    PictureBoxXBIMG.Image.Dispose()
+                End If
+                PictureBoxXBIMG.Image = Nothing
+
+                ' The save button reads both tags and refuses to save until a file has been picked
+                ' here.
+                PictureBoxXBIMG.Tag = "changed"
+                SimpleButton1.Tag = OpenFileDialog1.FileName
+                System.IO.Directory.SetCurrentDirectory(CurrentPath)
+                PictureBoxXBIMG.Image = New Bitmap(OpenFileDialog1.FileName)
+
+
+            End With
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+
+    End Sub
+
+    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
+        Try
+            If PictureBoxXBIMG.Tag <> "changed" Then
+                MsgBox("请选择要替换的小班图！", MsgBoxStyle.Information, "提示")
+                Exit Sub
+            End If
+            Dim FileName As String
+
+            Dim CurrentPath As String = System.IO.Directory.GetCurrentDirectory
+            Dim filePath As String
+            filePath = CurrentPath.Substring(0, InStrRev(CurrentPath, "\"))
+
+            Dim NewFileName As String = SimpleButton1.Tag
+
+            System.IO.Directory.CreateDirectory(filePath & "\data\image\" & GetConfigYear())
+
+
+            Dim i As Integer
+            For i = 1 To Len(Me.Tag)
+                FileName = Mid(Me.Tag, i, 1)
+                If FileName = "." Then Exit For
+            Next
+
+            ' Base name before the first dot of Me.Tag: "A01.jpg" gives "A01". With no dot, i ends
+            ' at Len + 1 and the whole tag is kept.
+            FileName = Mid(Me.Tag, 1, i - 1)
+
+            ' The extension, dot included, comes from the picked file: "new.JPG" gives ".JPG".
+            Dim DestFileName As String = filePath & "\data\image\" & GetConfigYear() & "\" & FileName & NewFileName.Substring(InStrRev(NewFileName, ".") - 1)
+            System.IO.File.Copy(NewFileName, DestFileName, True)
+
+            System.IO.Directory.SetCurrentDirectory(CurrentPath)
+
+
+            MsgBox("小班图保存成功！", MsgBoxStyle.Information, "提示")
+
+            PictureBoxXBIMG.Tag = ""
+
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
+
+        End Try
+
+    End Sub
+End Class

@@ -1,0 +1,59 @@
+Partial Public Class UCInputXiaoBanDaiMa
+    Inherits UCInputBase
+
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents PdEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents XdmEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents LqzhEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents LbEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PjxjEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents YbdEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents ZbgdEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents JdshEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents MmxjEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents XbmjEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents XbEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents PjsgEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents LlEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BhdjEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents DwxzEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TdqsEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LmqsEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents DlEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LzEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents QyEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents LzuEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SljkdjEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents FirstCodeEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents StqwEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SecondCodeEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents HmhcdEdit As DevExpress.XtraEditors.TextEdit
+
+End Class

@@ -1,0 +1,14 @@
+Imports Quanevo.SmartClient.BaseModule
+Imports System.Windows.Forms
+Imports Quanevo.GIS.Utilities
+
+Module modMain
+    Sub Main()
+        gConnString = DBAccessBase.ReadNodeValue("CONSTRING_OLEDB_GYL")
+
+        Dim f As New frmLogin
+        f.Show()
+
+
+    End Sub
+End Module
