@@ -1,8 +1,3 @@
-Public Enum enumQueryRange
-    enumNone
-    enumThisLevelOnly
-    enumThisAndNext
-End Enum
 Public Class StringOperator
     ' 目的：根据行政区代码的级别,返回查询字符串.
     ' 日期：2003-1-16
