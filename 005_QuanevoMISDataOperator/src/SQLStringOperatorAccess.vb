@@ -81,7 +81,7 @@ Public Class SQLStringOperatorAccess
                                 Return enumQueryRange.enumThisAndNext
                             End If
                         Next
-                    Case enumDistLevel.LevelVillege
+                    Case enumDistLevel.LevelTownship
                         For i = 1 To i_n
                             If distHigh.Item(i).Substring(0, 9) = distLow.Substring(0, 9) Then
                                 Return enumQueryRange.enumThisAndNext

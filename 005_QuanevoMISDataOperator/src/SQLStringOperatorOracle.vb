@@ -91,7 +91,7 @@ Public Class SQLStringOperatorOracle
                                 Return enumQueryRange.enumThisAndNext
                             End If
                         Next
-                    Case enumDistLevel.LevelVillege
+                    Case enumDistLevel.LevelTownship
                         For i = 1 To count
                             If distHigh.Item(i).Substring(0, 9) = distLow.Substring(0, 9) Then
                                 Return enumQueryRange.enumThisAndNext

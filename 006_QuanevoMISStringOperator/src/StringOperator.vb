@@ -83,7 +83,7 @@ Public Class StringOperator
                                 Return enumQueryRange.enumThisAndNext
                             End If
                         Next
-                    Case enumDistLevel.LevelVillege
+                    Case enumDistLevel.LevelTownship
                         For iNum = 1 To iCount
                             If distHigh(iNum).Substring(0, 9) = distLow.Substring(0, 9) Then
                                 Return enumQueryRange.enumThisAndNext
