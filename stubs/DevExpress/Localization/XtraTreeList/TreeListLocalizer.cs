@@ -1,0 +1,7 @@
+// Stand-in for the tree list's localizer base (DevExpress.XtraTreeList.Localization.TreeListLocalizer), compiled into 004's assembly beside TreeListStringId.
+using DevExpress.Utils.Localization;
+
+namespace DevExpress.XtraTreeList.Localization {
+	// Its ids' default text is the id's name.
+	public abstract class TreeListLocalizer : XtraLocalizer<TreeListStringId> { }
+}
