@@ -186,7 +186,7 @@ Public Class UserInfo
         oConn.Open()
         ds = oAccess.GetDataSet(sSql)
         oConn.Close()
-        ReDim mDistCode(ds.Tables(0).Rows.Count)
+        ReDim mDistCode(ds.Tables(0).Rows.Count - 1)
         Dim i As Int32
         Dim rows As DataRowCollection = ds.Tables(0).Rows
         For i = 0 To rows.Count - 1

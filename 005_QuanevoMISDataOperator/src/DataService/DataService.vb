@@ -10,16 +10,16 @@ Namespace DataService
 
     <System.Diagnostics.DebuggerStepThroughAttribute(), _
      System.ComponentModel.DesignerCategoryAttribute("code"), _
-     System.Web.Services.WebServiceBindingAttribute(Name:="LoginServiceSoap", [Namespace]:="http://quanevo.mis/Service/LoginService")> _
+     System.Web.Services.WebServiceBindingAttribute(Name:="LoginServiceSoap", [Namespace]:="http://erp.example/Service/LoginService")> _
     Public Class LoginService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
 
         Public Sub New()
             MyBase.New()
-            Me.Url = "http://192.168.1.100/LoginService/LoginService.asmx"
+            Me.Url = Quanevo.GIS.Utilities.DBAccessBase.ReadNodeValue("URL_LOGINSERVICE")
         End Sub
 
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://quanevo.mis/Service/LoginService/GetOrgan", RequestNamespace:="http://quanevo.mis/Service/LoginService", ResponseNamespace:="http://quanevo.mis/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://erp.example/Service/LoginService/GetOrgan", RequestNamespace:="http://erp.example/Service/LoginService", ResponseNamespace:="http://erp.example/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetOrgan() As System.Data.DataSet
             Dim results() As Object = Me.Invoke("GetOrgan", New Object(-1) {})
             Return CType(results(0), System.Data.DataSet)
@@ -34,7 +34,7 @@ Namespace DataService
             Return CType(results(0), System.Data.DataSet)
         End Function
 
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://quanevo.mis/Service/LoginService/GetDept", RequestNamespace:="http://quanevo.mis/Service/LoginService", ResponseNamespace:="http://quanevo.mis/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://erp.example/Service/LoginService/GetDept", RequestNamespace:="http://erp.example/Service/LoginService", ResponseNamespace:="http://erp.example/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetDept(ByVal OrgCode As String) As System.Data.DataSet
             Dim results() As Object = Me.Invoke("GetDept", New Object() {OrgCode})
             Return CType(results(0), System.Data.DataSet)
@@ -49,7 +49,7 @@ Namespace DataService
             Return CType(results(0), System.Data.DataSet)
         End Function
 
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://quanevo.mis/Service/LoginService/Login", RequestNamespace:="http://quanevo.mis/Service/LoginService", ResponseNamespace:="http://quanevo.mis/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://erp.example/Service/LoginService/Login", RequestNamespace:="http://erp.example/Service/LoginService", ResponseNamespace:="http://erp.example/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function Login(ByVal UserAccount As String, ByVal PassWord As String, ByVal DeptCode As String) As UserInfo
             Dim results() As Object = Me.Invoke("Login", New Object() {UserAccount, PassWord, DeptCode})
             Return CType(results(0), UserInfo)
@@ -64,7 +64,7 @@ Namespace DataService
             Return CType(results(0), UserInfo)
         End Function
 
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://quanevo.mis/Service/LoginService/GetCodeDict", RequestNamespace:="http://quanevo.mis/Service/LoginService", ResponseNamespace:="http://quanevo.mis/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://erp.example/Service/LoginService/GetCodeDict", RequestNamespace:="http://erp.example/Service/LoginService", ResponseNamespace:="http://erp.example/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetCodeDict(ByVal TableCode() As String) As System.Data.DataSet
             Dim results() As Object = Me.Invoke("GetCodeDict", New Object() {TableCode})
             Return CType(results(0), System.Data.DataSet)
@@ -79,7 +79,7 @@ Namespace DataService
             Return CType(results(0), System.Data.DataSet)
         End Function
 
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://quanevo.mis/Service/LoginService/GetDS", RequestNamespace:="http://quanevo.mis/Service/LoginService", ResponseNamespace:="http://quanevo.mis/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://erp.example/Service/LoginService/GetDS", RequestNamespace:="http://erp.example/Service/LoginService", ResponseNamespace:="http://erp.example/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetDS(ByVal SQLClause As String) As System.Data.DataSet
             Dim results() As Object = Me.Invoke("GetDS", New Object() {SQLClause})
             Return CType(results(0), System.Data.DataSet)
@@ -94,7 +94,7 @@ Namespace DataService
             Return CType(results(0), System.Data.DataSet)
         End Function
 
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://quanevo.mis/Service/LoginService/ExecuteSQL", RequestNamespace:="http://quanevo.mis/Service/LoginService", ResponseNamespace:="http://quanevo.mis/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://erp.example/Service/LoginService/ExecuteSQL", RequestNamespace:="http://erp.example/Service/LoginService", ResponseNamespace:="http://erp.example/Service/LoginService", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function ExecuteSQL(ByVal SQLClause As String) As Boolean
             Dim results() As Object = Me.Invoke("ExecuteSQL", New Object() {SQLClause})
             Return CType(results(0), Boolean)
@@ -110,7 +110,7 @@ Namespace DataService
         End Function
     End Class
 
-    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://quanevo.mis/Service/LoginService")> _
+    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://erp.example/Service/LoginService")> _
     Public Class UserInfo
 
         Public UserID As String
@@ -128,7 +128,7 @@ Namespace DataService
         Public RoleInfos() As RoleInfo
     End Class
 
-    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://quanevo.mis/Service/LoginService")> _
+    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://erp.example/Service/LoginService")> _
     Public Class RoleInfo
 
         Public RoleID As String

@@ -1,0 +1,1 @@
+<%@ WebService Language="vb" Codebehind="LoginService.asmx.vb" Class="LoginService.LoginService" %>
