@@ -121,6 +121,34 @@ Public Class FormDataEdit
         Next
     End Function
 
+    ''' <summary>
+    ''' The value of the named control on this form for SQL: an editor's EditValue ("" for none, a
+    ''' date as yyyy-MM-dd), another control's Text; "" when no control has that name.
+    ''' </summary>
+    Public Function getControlValue(ByVal sControlName As String) As String
+        Dim oCtrl As Control = FindControl(sControlName, Me.Controls)
+        If oCtrl Is Nothing Then Return ""
+        If Not TypeOf oCtrl Is DevExpress.XtraEditors.BaseEdit Then Return oCtrl.Text
+        Dim oValue As Object = CType(oCtrl, DevExpress.XtraEditors.BaseEdit).EditValue
+        If oValue Is Nothing OrElse IsDBNull(oValue) Then Return ""
+        If TypeOf oValue Is Date Then Return Format(oValue, "yyyy-MM-dd")
+        Return CStr(oValue)
+    End Function
+
+    ''' <summary>
+    ''' Shows a value read from the database in the named control: an editor's EditValue (so
+    ''' lookups fire EditValueChanged), another control's Text. Unknown names are skipped.
+    ''' </summary>
+    Public Sub setControlValue(ByVal sControlName As String, ByVal oValue As Object, ByVal tTableInfoColl() As tTableInfo, ByVal iTable As Integer)
+        Dim oCtrl As Control = FindControl(sControlName, Me.Controls)
+        If oCtrl Is Nothing Then Exit Sub
+        If TypeOf oCtrl Is DevExpress.XtraEditors.BaseEdit Then
+            CType(oCtrl, DevExpress.XtraEditors.BaseEdit).EditValue = oValue
+        Else
+            oCtrl.Text = oValue & ""
+        End If
+    End Sub
+
     Public Function JudgeDBNull(ByVal obj As Object) As Object
         ' Only DBNull becomes "". Any other value, including Nothing, is returned unchanged.
         If IsDBNull(obj) Then

@@ -1,4 +1,4 @@
 Partial Class FormGYLDataCope
-    Inherits Quanevo.SmartClient.BaseModule.FormDataEdit
+    Inherits FormDataEdit
 
 End Class

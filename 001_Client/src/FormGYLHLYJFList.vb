@@ -58,7 +58,7 @@ Public Class FormGYLHLYJFList
     End Sub
 
     Private Sub SButton_Updata_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SButton_Updata.Click
-        Dim frm As New FormGYLHLY_JFLR()
+        Dim frm As New ProtectedForestEntryForm()
         frm.Tag = "Updata"
         frm.Text = "护林员经费修改"
         ' ShowDialog blocks this list until the entry form closes.

@@ -12,7 +12,7 @@ Public Class FormProvinceAdd
             Exit Sub
         End If
         '代码只能由六位数字组成，的后四位是零
-        If IsNumeric(Me.TextEditCode.Text) = False Or Len(Me.TextEditCode.Text) <> 6 Or Right(Me.TextEditCode.Text, 4) <> "0000" Then
+        If IsNumeric(Me.TextEditCode.Text) = False Or Len(Me.TextEditCode.Text) <> 6 Or Strings.Right(Me.TextEditCode.Text, 4) <> "0000" Then
             MsgBox("代码输入不正确！省级单位代码后四位必须是0000。", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Me.TextEditCode.Focus()
             Exit Sub

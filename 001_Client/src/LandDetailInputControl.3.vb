@@ -7,12 +7,6 @@ Imports System.Windows.Forms
 Partial Public Class LandDetailInputControl
     Inherits UCInputBase
 
-    Private Function SqlText(ByVal value As Object) As String
-        ' Appending "" turns Nothing or DBNull into an empty string. Doubling single quotes keeps
-        ' the value inside the SQL literal, so a'b becomes a''b.
-        Return CStr(value & "").Replace("'", "''")
-    End Function
-
     Private Sub UCInputxiaobanmx_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim sTables(0) As String

@@ -226,7 +226,7 @@ Partial Public Class LandDetailInputControl
     ''' Adds a village group to zdwh under dlb '村民组'. Empty or blank input is refused, and the
     ''' trimmed text is checked for a duplicate before the insert.
     ''' </summary>
-    Private Sub BtnCmzAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCmzAdd.Click
+    Private Sub BtnCmzAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmzAddButton.Click
 
         Try
             If Trim(ZuComboBox.EditValue) = "" Then

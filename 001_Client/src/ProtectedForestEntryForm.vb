@@ -76,7 +76,7 @@ Public Class ProtectedForestEntryForm
 
     Private Sub btnList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnList.Click
         ' Shown modally, so this form waits until the list form closes.
-        Dim frm As New FormGYLHLY_JFLR
+        Dim frm As New FormGYLHLYJFList
         frm.ShowDialog()
     End Sub
 End Class

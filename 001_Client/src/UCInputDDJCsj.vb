@@ -155,7 +155,7 @@ Public Class UCInputDDJCsj
         ' Both key controls must hold their values before the builder runs, because it reads the
         ' keys from these controls.
         Me.DDJCSJ_BIANHAO.Text = sID
-        Me.ControlNameNf.EditValue = GetConfigYear()
+        ControlNameNf.EditValue = GetConfigYear()
 
         CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(strFiledsXml, rst, enumBuildType.enumSelect)
 

@@ -1,4 +1,4 @@
-Imports Client.Service
+Imports Quanevo.MIS.DataOperator.DataService
 Imports System.Data.OleDb
 Imports Quanevo.MIS.DataOperator
 
@@ -121,8 +121,8 @@ Public Class frmLogin
 
             Case 1
                 '服务器登录
-                Dim mls As New Client.Service.LoginService
-                Dim xOperator As New Client.Service.UserInfo
+                Dim mls As New LoginService
+                Dim xOperator As New UserInfo
 
                 xOperator = mls.Login(txtUserAccount.Text, txtPassWord.Text, ddlDept.EditValue)
                 If xOperator Is Nothing Then

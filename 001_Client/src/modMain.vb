@@ -7,7 +7,7 @@ Module modMain
         gConnString = DBAccessBase.ReadNodeValue("CONSTRING_OLEDB_GYL")
 
         Dim f As New frmLogin
-        f.Show()
+        Application.Run(f)
 
 
     End Sub

@@ -1,0 +1,83 @@
+Imports System.Linq
+Imports System.Threading
+
+''' <summary>
+''' Drives the client's own windows as a user would, on a UI thread of its own, from the client's
+''' app folder (its ..\config and ..\data).
+''' </summary>
+Friend Module UI
+    Friend ReadOnly AppBin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "001_Client", "app", "bin"))
+
+    ' Runs the steps on a new STA thread and rethrows what they throw.
+    Sub Run(ByVal steps As Action)
+        Environment.CurrentDirectory = AppBin
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    steps()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Assert.True(t.Join(120000), "the UI thread did not finish")
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    Function Find(ByVal root As Control, ByVal name As String) As Control
+        For Each c As Control In root.Controls
+            If c.Name = name Then Return c
+            Dim found As Control = Find(c, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Function Shown(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    ' Shows the login window, types the account and password and presses 登录.
+    Function LogIn(ByVal account As String, ByVal password As String) As frmLogin
+        Dim f As New frmLogin
+        f.Show()
+        Application.DoEvents()
+        Find(f, "txtUserAccount").Text = account
+        Find(f, "txtPassWord").Text = password
+        CType(Find(f, "btnLogin"), Button).PerformClick()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ' Presses the button and waits (30 s at most) for a window of the named class, closing it when
+    ' it shows (modal ones too). A message box on the way fails with its text.
+    Function Opens(ByVal button As Button, ByVal windowClass As String) As Boolean
+        Dim seen As Boolean
+        Dim message As String = Nothing
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not f.Visible Then Continue For
+                                       If f.GetType().Name = windowClass Then
+                                           seen = True
+                                           f.Close()
+                                       ElseIf f.GetType().Name = "MessageBoxForm" Then
+                                           Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                           message = f.Text & ": " & If(field Is Nothing, "", CStr(field.GetValue(f)))
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        button.PerformClick()
+        Dim deadline As Date = Now.AddSeconds(30)
+        Do Until seen OrElse message IsNot Nothing OrElse Now > deadline
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        timer.Stop()
+        Assert.True(message Is Nothing, "message box: " & message)
+        Return seen
+    End Function
+End Module
