@@ -1,0 +1,88 @@
+// Stand-in for DevExpress.XtraEditors.BaseEdit: a plain control holding one inner WinForms control, with EditValue/EditValueChanged.
+using System;
+using System.ComponentModel;
+using System.Windows.Forms;
+using DevExpress.Utils;
+using DevExpress.XtraEditors.Repository;
+
+namespace DevExpress.XtraEditors
+{
+    public abstract class BaseEdit : Control
+    {
+        object editValue;
+        readonly Control inner;
+        readonly RepositoryItem properties;
+
+        protected BaseEdit(Control inner, RepositoryItem properties)
+        {
+            this.inner = inner;
+            this.properties = properties;
+            properties.PropertiesChanged += (s, e) => ApplyProperties();
+            if (inner == null) return;
+            inner.Dock = DockStyle.Fill;
+            Controls.Add(inner);
+            inner.KeyPress += (s, e) => OnKeyPress(e);
+            inner.KeyDown += (s, e) => { OnKeyDown(e); if (!e.Handled && e.KeyCode == Keys.Enter && EnterMoveNextControl) MoveNext(); };
+            inner.KeyUp += (s, e) => OnKeyUp(e);
+            inner.GotFocus += (s, e) => base.OnGotFocus(e);
+            inner.LostFocus += (s, e) => base.OnLostFocus(e);
+            inner.Click += (s, e) => OnClick(e);
+            inner.DoubleClick += (s, e) => OnDoubleClick(e);
+            inner.TextChanged += (s, e) => OnTextChanged(e);
+        }
+
+        protected Control Inner => inner;
+        protected bool Updating { get; private set; }
+        public RepositoryItem Properties => properties;
+        public event EventHandler EditValueChanged;
+        public bool EnterMoveNextControl { get; set; }
+        public string ToolTip { get; set; }
+        public ToolTipIconType ToolTipIconType { get; set; }
+
+        [Bindable(true)]
+        public virtual object EditValue
+        {
+            get => editValue;
+            set
+            {
+                if (Equals(editValue, value)) return;
+                editValue = value;
+                Updating = true;
+                try { ShowEditValue(); } finally { Updating = false; }
+                OnEditValueChanged();
+            }
+        }
+
+        /// <summary>Called when the user changes the inner control: stores the new value and raises EditValueChanged.</summary>
+        protected void SetValueFromUser(object value)
+        {
+            if (Updating || Equals(editValue, value)) return;
+            editValue = value;
+            OnEditValueChanged();
+        }
+
+        protected virtual void OnEditValueChanged() => EditValueChanged?.Invoke(this, EventArgs.Empty);
+        protected abstract void ShowEditValue();
+
+        protected virtual void ApplyProperties()
+        {
+            if (inner == null) return;
+            var a = properties.Appearance;
+            if (a.Options.UseForeColor) inner.ForeColor = a.ForeColor;
+            if (a.Options.UseBackColor) inner.BackColor = a.BackColor;
+            if (a.Options.UseFont && a.Font != null) inner.Font = a.Font;
+            inner.Enabled = properties.Enabled;
+        }
+
+        public override string Text { get => inner != null ? inner.Text : base.Text; set { if (inner != null) inner.Text = value; else base.Text = value; } }
+
+        protected override void OnGotFocus(EventArgs e)
+        {
+            if (inner != null && inner.CanFocus) inner.Focus(); else base.OnGotFocus(e);
+        }
+
+        void MoveNext() => Parent?.SelectNextControl(this, true, true, true, true);
+
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); ApplyProperties(); }
+    }
+}

@@ -1,0 +1,75 @@
+// Stand-in for DevExpress.XtraEditors.ComboBoxEdit: a ComboBox inside an editor; EditValue is the chosen item or the typed text.
+using System;
+using System.Windows.Forms;
+using DevExpress.XtraEditors.Controls;
+using DevExpress.XtraEditors.Repository;
+
+namespace DevExpress.XtraEditors
+{
+    public class ComboBoxEdit : TextEdit
+    {
+        public ComboBoxEdit() : base(new ComboBox(), new RepositoryItemComboBox())
+        {
+            Box.SelectedIndexChanged += (s, e) =>
+            {
+                if (Box.SelectedIndex >= 0) SetValueFromUser(Box.SelectedItem);
+                OnSelectedIndexChanged(e);
+            };
+            Box.TextChanged += (s, e) => { if (Box.SelectedIndex < 0 && Box.DropDownStyle == ComboBoxStyle.DropDown) SetValueFromUser(Box.Text); };
+        }
+
+        ComboBox Box => (ComboBox)Inner;
+        public new RepositoryItemComboBox Properties => (RepositoryItemComboBox)base.Properties;
+        public event EventHandler SelectedIndexChanged;
+        public event EventHandler SelectedValueChanged;
+
+        protected virtual void OnSelectedIndexChanged(EventArgs e)
+        {
+            SelectedIndexChanged?.Invoke(this, e);
+            SelectedValueChanged?.Invoke(this, e);
+        }
+
+        public int SelectedIndex { get => Box.SelectedIndex; set => Box.SelectedIndex = value; }
+        public object SelectedItem { get => Box.SelectedItem; set => Box.SelectedItem = value; }
+
+        protected override void ShowEditValue()
+        {
+            int i = IndexOfValue(EditValue);
+            if (i >= 0) { Box.SelectedIndex = i; return; }
+            Box.SelectedIndex = -1;
+            Box.Text = EditValue == null || EditValue is DBNull ? "" : Convert.ToString(EditValue);
+        }
+
+        int IndexOfValue(object value)
+        {
+            if (value == null || value is DBNull) return -1;
+            string s = Convert.ToString(value);
+            for (int i = 0; i < Box.Items.Count; i++)
+                if (Equals(Box.Items[i], value) || Convert.ToString(Box.Items[i]) == s) return i;
+            return -1;
+        }
+
+        protected override void ApplyProperties()
+        {
+            base.ApplyProperties();
+            Box.DropDownStyle = Properties.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList;
+            Box.MaxLength = Properties.MaxLength;
+            Box.Enabled = Properties.Enabled && !Properties.ReadOnly;
+            if (!ItemsMatch())
+            {
+                object value = EditValue;
+                Box.Items.Clear();
+                foreach (var item in Properties.Items) Box.Items.Add(item ?? "");
+                int i = IndexOfValue(value);
+                if (i >= 0) Box.SelectedIndex = i;
+            }
+        }
+
+        bool ItemsMatch()
+        {
+            if (Box.Items.Count != Properties.Items.Count) return false;
+            for (int i = 0; i < Box.Items.Count; i++) if (!Equals(Box.Items[i], Properties.Items[i] ?? "")) return false;
+            return true;
+        }
+    }
+}
