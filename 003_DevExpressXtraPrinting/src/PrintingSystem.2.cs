@@ -48,6 +48,8 @@ namespace DevExpress.XtraPrinting {
                 this.doc = ps.Document;
                 this.backColor = backColor;
                 this.DocumentName = ps.Document.Name;
+                this.margins = ps.PageSettings.Margins;
+                this.pageRect = new RectangleF(PointF.Empty, ps.PageSettings.PageSize);
                 // Only when explicit page settings are given are the printer range limits reset to
                 // the whole document (1 to PageCount); otherwise the PrintDocument defaults stay.
                 if(sets != null) {
@@ -64,12 +66,13 @@ namespace DevExpress.XtraPrinting {
                     this.PrintController = printController;
             }
             /// <summary>
-            /// Prints one page per call, advancing index only when a page is actually drawn;
-            /// HasMorePages is recomputed from the advanced index so printing stops after ToPage.
+            /// Prints one page per call, starting at FromPage and advancing index when a page is
+            /// drawn; HasMorePages is recomputed from the advanced index so printing stops after ToPage.
             /// </summary>
             protected override void OnPrintPage(PrintPageEventArgs e) {
                 base.OnPrintPage(e);
                 Graphics gr = e.Graphics;
+                index = Math.Max(index, PrinterSettings.FromPage - 1);
                 if(gr != null && CanPrint(index)) {
 					// Minimum margins are read from the device only on the first printed page, so
 					// the margins warning is shown at most once per print job.
@@ -216,7 +219,7 @@ namespace DevExpress.XtraPrinting {
 		private ArrayList commandHandlers;
 		private CommandSet commandSet;
 
-		internal static bool IsVisible(Control control) {
+		internal static bool IsVisible(System.Windows.Forms.Control control) {
 			return control != null && control.Visible;
 		}
 

@@ -592,7 +592,7 @@ namespace DevExpress.XtraPrinting.Control {
 		/// The printing system handles the command first. The local handler runs only if it left
 		/// handled false.
 		/// </summary>
-		public void ExecCommand(PrintingSystemCommand command, object[] args) {
+		public void ExecCommand(PrintingSystemCommand command, params object[] args) {
 			bool handled = false;
 			if(ps != null)
 				ps.ExecCommand(command, args, this, ref handled);
@@ -1418,7 +1418,7 @@ namespace DevExpress.XtraPrinting.Control {
 			static string filterMht = PreviewLocalizer.GetString(PreviewStringId.SaveDlg_FilterMht) + " (*.mht)|*.mht";
 			static string filterXls = PreviewLocalizer.GetString(PreviewStringId.SaveDlg_FilterXls) + " (*.xls)|*.xls";
 			static string filterRtf = PreviewLocalizer.GetString(PreviewStringId.SaveDlg_FilterRtf) + " (*.rtf)|*.rtf";
-			static string filterHtm = PreviewLocalizer.GetString(PreviewStringId.SaveDlg_FilterHtm) + " (*.htm, *.html)|*.htm,*.html";
+			static string filterHtm = PreviewLocalizer.GetString(PreviewStringId.SaveDlg_FilterHtm) + " (*.htm, *.html)|*.htm;*.html";
 
 			#endregion
 

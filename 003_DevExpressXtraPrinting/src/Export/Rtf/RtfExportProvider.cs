@@ -166,7 +166,7 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			int i = 0;
 			while(i < stringData.Length) {
 				if(Convert.ToUInt16(stringData[i]) > SByte.MaxValue) {
-					string replacement = string.Format(@"\u{0}  ", Convert.ToUInt16(stringData[i]));
+					string replacement = string.Format(@"\u{0}  ", (short)stringData[i]);
 					stringData = stringData.Insert(i + 1, replacement);
 					stringData = stringData.Remove(i, 1);
 					// This skips past the inserted escape so its digits are never scanned again.
@@ -434,6 +434,7 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			// data
 			string val = data[BrickViewDataKind.Text] as string;
 			if(val != null) {
+				val = val.Replace("\\", "\\\\").Replace("{", "\\{").Replace("}", "\\}");
 				if(data[BrickViewDataKind.Hyperlink] != null && (string)data[BrickViewDataKind.Hyperlink] != string.Empty) {
 					val = MakeHyperlink(val, (string)data[BrickViewDataKind.Hyperlink]);
 				}

@@ -8,7 +8,7 @@ using DevExpress.XtraPrinting.Control;
 using System.Collections;
 namespace DevExpress.XtraPrinting.Native.WinControls {
 	[ToolboxItem(false)]
-	public partial class DocumentViewer : Control {
+	public partial class DocumentViewer : System.Windows.Forms.Control {
 		/// <summary>
 		/// Document-unit gap kept around each page cell. It is also the smallest outer margin
 		/// ValidateOuterMargin allows.
