@@ -20,7 +20,7 @@ Namespace Global.System.Data.OleDb
             If iFirst < t.Count AndAlso Eq(t(iFirst), "delete") Then
                 Dim k As Integer = Skip(t, iFirst, 1)
                 If k < t.Count AndAlso t(k) = "*" Then t(k) = ""
-            ElseIf iFirst < t.Count AndAlso Eq(t(iFirst), "update") Then
+            ElseIf iFirst < t.Count AndAlso Eq(t(iFirst), "update") AndAlso Skip(t, iFirst, 1) < t.Count Then
                 Dim sTable As String = t(Skip(t, iFirst, 1))
                 For i As Integer = 0 To t.Count - 2
                     If Eq(t(i), sTable) AndAlso t(i + 1) = "." Then
