@@ -813,6 +813,9 @@ namespace DevExpress.XtraPrinting {
                         new PSMessageBox().Show(errormsg, "XtraPrinting", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                 } else
                     throw e;
+            } catch(InvalidPrinterException) {
+                // Mono reports a missing or wrong printer this way instead of Win32 error 1801.
+                new PSMessageBox().Show(PreviewLocalizer.GetString(PreviewStringId.Msg_WrongPrinter), "XtraPrinting", MessageBoxButtons.OK, MessageBoxIcon.Warning);
             }
 		}
 		private PrintDocument CreatePrintDocument() {

@@ -1,4 +1,4 @@
-// TEMPORARY stand-in for suite types outside the printing namespaces (owned by the control stand-in), until DevExpress.Stub has them.
+// Stand-in for suite types outside the printing namespaces that 003 names (About box, layout serializer, scroll bars); internal where 003 alone uses them.
 using System;
 using System.ComponentModel;
 using System.Reflection;
@@ -13,8 +13,8 @@ namespace DevExpress.Data.Filtering { }
 namespace DevExpress.Data.Utils { }
 namespace DevExpress.LookAndFeel { }
 namespace DevExpress.Utils.About {
-	public enum ProductKind { XtraPrinting, DXperienceWin }
-	public static class AboutForm {
+	internal enum ProductKind { XtraPrinting, DXperienceWin }
+	internal static class AboutForm {
 		public static void Show(Type type, ProductKind kind, int[] ids) {
 			MessageBox.Show(type.FullName + " (" + kind + ")", "About");
 		}
@@ -25,21 +25,21 @@ namespace DevExpress.XtraEditors {
 	public class VScrollBar : System.Windows.Forms.VScrollBar { }
 }
 namespace DevExpress.Utils.Serializing {
-	public class LayoutAllowEventArgs : EventArgs { }
-	public interface IXtraSerializable {
+	internal class LayoutAllowEventArgs : EventArgs { }
+	internal interface IXtraSerializable {
 		void OnStartDeserializing(LayoutAllowEventArgs e);
 		void OnEndDeserializing(string restoredVersion);
 		void OnStartSerializing();
 		void OnEndSerializing();
 	}
 	[AttributeUsage(AttributeTargets.Property)]
-	public class XtraSerializablePropertyAttribute : Attribute { }
-	public abstract class XtraSerializer {
+	internal class XtraSerializablePropertyAttribute : Attribute { }
+	internal abstract class XtraSerializer {
 		public virtual void SerializeObject(object obj, string path, string name) { }
 		public virtual void DeserializeObject(object obj, string path, string name) { }
 	}
 	// Properties marked XtraSerializableProperty, as strings under HKEY_CURRENT_USER\path\name.
-	public class RegistryXtraSerializer : XtraSerializer {
+	internal class RegistryXtraSerializer : XtraSerializer {
 		public override void SerializeObject(object obj, string path, string name) {
 			using(RegistryKey key = Registry.CurrentUser.CreateSubKey(path.Trim('\\') + "\\" + name))
 				foreach(PropertyInfo p in Marked(obj))
