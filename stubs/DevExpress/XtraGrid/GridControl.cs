@@ -13,7 +13,7 @@ using DevExpress.XtraGrid.Views.Grid;
 
 namespace DevExpress.XtraGrid
 {
-    public class GridControl : Control, ISupportInitialize, INavigatableControl
+    public partial class GridControl : Control, ISupportInitialize, INavigatableControl
     {
         public const int InvalidRowHandle = int.MinValue;
         readonly DataGridView grid = new DataGridView
