@@ -50,6 +50,17 @@ namespace PrintingTests {
 		}
 
 		[Fact]
+		public void ChangedMarginsLayThePagesOutAgain() {
+			PrintingSystem ps = CreateDocument();
+			int changes = 0;
+			ps.PageSettingsChanged += (s, e) => changes++;
+			// A 5" bottom margin leaves 5.69" (546 px): the caption and 26 rows, then 27 rows, then 7.
+			ps.PageSettings.BottomMargin = 500;
+			Assert.Equal(3, ps.Document.PageCount);
+			Assert.Equal(1, changes);
+		}
+
+		[Fact]
 		public void PreviewShowsThePagesAndMovesBetweenThem() {
 			PrintingSystem ps = CreateDocument();
 			PrintPreviewForm form = ps.PreviewForm;
