@@ -28,7 +28,6 @@ Public Class ClientJobsTests
                    Assert.NotNull(menu)
                    Assert.Equal("公益林管理", menu.Text)
                    Assert.False(login.Visible)
-                   menu.Close()
                End Sub)
     End Sub
 
@@ -41,7 +40,6 @@ Public Class ClientJobsTests
                    Dim login As frmLogin = UI.LogIn(account, password)
                    Assert.Equal("用户名或密码不正确！", UI.Find(login, "lblMsg").Text)
                    Assert.Null(UI.Shown(Of FormSampleInterface)())
-                   login.Close()
                End Sub)
     End Sub
 
@@ -55,14 +53,13 @@ Public Class ClientJobsTests
                    UI.LogIn("admin", "admin")
                    Dim menu As FormSampleInterface = UI.Shown(Of FormSampleInterface)()
                    Assert.True(UI.Opens(CType(UI.Find(menu, button), Button), window))
-                   menu.Close()
                End Sub)
     End Sub
 
     <Fact>
     Public Sub MainMenuExit_EndsTheProgram()
         ' ExitProbe starts Client.exe's Sub Main in a process of its own, logs in and presses 退出.
-        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & GetType(ExitProbe).Assembly.Location & """") With {
+        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClientTests.exe") & """") With {
             .WorkingDirectory = UI.AppBin, .UseShellExecute = False})
         Try
             Assert.True(p.WaitForExit(90000), "the program kept running")

@@ -1,27 +1,51 @@
 Imports System.Linq
 Imports System.Threading
 
+' The tests share one UI thread and the process's current directory.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
-''' Drives the client's own windows as a user would, on a UI thread of its own, from the client's
+''' Drives the client's own windows as a user would, on one UI thread shared by the tests, from the client's
 ''' app folder (its ..\config and ..\data).
 ''' </summary>
 Friend Module UI
     Friend ReadOnly AppBin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "001_Client", "app", "bin"))
 
-    ' Runs the steps on a new STA thread and rethrows what they throw.
-    Sub Run(ByVal steps As Action)
-        Environment.CurrentDirectory = AppBin
-        Dim failure As Exception = Nothing
+    ' One UI thread for all tests: Mono's WinForms keeps per-thread state that a second UI thread trips over.
+    Private ReadOnly Work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly Worker As Thread = StartWorker()
+
+    Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
-                                Try
-                                    steps()
-                                Catch ex As Exception
-                                    failure = ex
-                                End Try
+                                For Each a As Action In Work.GetConsumingEnumerable()
+                                    a()
+                                Next
                             End Sub)
+        t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        Assert.True(t.Join(120000), "the UI thread did not finish")
+        Return t
+    End Function
+
+    ' Runs the steps on the UI thread and rethrows what they throw. The windows they leave open are
+    ' disposed, not closed: closing the main menu would end the program.
+    Sub Run(ByVal steps As Action)
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim
+        Work.Add(Sub()
+                     Try
+                         Environment.CurrentDirectory = AppBin
+                         steps()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                             f.Dispose()
+                         Next
+                         done.Set()
+                     End Try
+                 End Sub)
+        Assert.True(done.Wait(120000), "the UI thread did not finish")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
