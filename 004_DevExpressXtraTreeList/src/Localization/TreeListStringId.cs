@@ -29,5 +29,11 @@ namespace DevExpress.XtraTreeList.Localization {
 		PrintDesignerDescription,
 		InvalidNodeExceptionText,
 		MultiSelectMethodNotSupported,
+		CustomizationFormText,
+		CustomizationFormColumnsPageText,
+		CriteriaInvalidValue_Message,
+		MenuColumnCustomSort,
+		InvalidMultiSelectItemValue,
+		PrintDesignerTitle,
 	}
 }
