@@ -1,6 +1,7 @@
 // Stand-in for DevExpress.XtraEditors.ControlNavigator: a row of buttons moving the focused record of its NavigatableControl.
 using System;
 using System.Windows.Forms;
+using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors
 {
@@ -16,29 +17,33 @@ namespace DevExpress.XtraEditors
     public class NavigatorButton
     {
         internal readonly Button Button;
-        internal NavigatorButton(string text) { Button = new Button { Text = text, Width = 28 }; }
-        public string Hint { get; set; }
+        readonly StringId hintId;
+        string hint;
+        internal NavigatorButton(string text, StringId hintId) { Button = new Button { Text = text, Width = 28 }; this.hintId = hintId; }
+        // Unset, the hint is the active localizer's text for the button.
+        public string Hint { get => hint ?? Localizer.GetString(hintId); set => hint = value; }
         public bool Visible { get => Button.Visible; set => Button.Visible = value; }
     }
 
     public class NavigatorButtons
     {
-        public NavigatorButton First { get; } = new NavigatorButton("|<");
-        public NavigatorButton PrevPage { get; } = new NavigatorButton("<<");
-        public NavigatorButton Prev { get; } = new NavigatorButton("<");
-        public NavigatorButton Next { get; } = new NavigatorButton(">");
-        public NavigatorButton NextPage { get; } = new NavigatorButton(">>");
-        public NavigatorButton Last { get; } = new NavigatorButton(">|");
-        public NavigatorButton Append { get; } = new NavigatorButton("+");
-        public NavigatorButton Remove { get; } = new NavigatorButton("-");
-        public NavigatorButton Edit { get; } = new NavigatorButton("e");
-        public NavigatorButton EndEdit { get; } = new NavigatorButton("v");
-        public NavigatorButton CancelEdit { get; } = new NavigatorButton("x");
+        public NavigatorButton First { get; } = new NavigatorButton("|<", StringId.Button_First);
+        public NavigatorButton PrevPage { get; } = new NavigatorButton("<<", StringId.Button_PrevPage);
+        public NavigatorButton Prev { get; } = new NavigatorButton("<", StringId.Button_Prev);
+        public NavigatorButton Next { get; } = new NavigatorButton(">", StringId.Button_Next);
+        public NavigatorButton NextPage { get; } = new NavigatorButton(">>", StringId.Button_NextPage);
+        public NavigatorButton Last { get; } = new NavigatorButton(">|", StringId.Button_Last);
+        public NavigatorButton Append { get; } = new NavigatorButton("+", StringId.Button_Add);
+        public NavigatorButton Remove { get; } = new NavigatorButton("-", StringId.Button_Remove);
+        public NavigatorButton Edit { get; } = new NavigatorButton("e", StringId.Button_Edit);
+        public NavigatorButton EndEdit { get; } = new NavigatorButton("v", StringId.Button_EndEdit);
+        public NavigatorButton CancelEdit { get; } = new NavigatorButton("x", StringId.Button_CancelEdit);
     }
 
     public class ControlNavigator : FlowLayoutPanel
     {
         const int Page = 10;
+        readonly ToolTip toolTip = new ToolTip();
 
         public ControlNavigator()
         {
@@ -50,6 +55,7 @@ namespace DevExpress.XtraEditors
 
         void Add(NavigatorButton button, Func<INavigatableControl, int> target)
         {
+            button.Button.MouseEnter += (s, e) => toolTip.SetToolTip(button.Button, ShowToolTips ? button.Hint : null);
             button.Button.Click += (s, e) =>
             {
                 var n = NavigatableControl;

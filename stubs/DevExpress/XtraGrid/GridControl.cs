@@ -67,7 +67,8 @@ namespace DevExpress.XtraGrid
             {
                 var view = mainView as ColumnView;
                 var gridView = view as GridView;
-                groupPanel.Text = gridView?.GroupPanelText ?? "";
+                groupPanel.Text = gridView == null ? "" : gridView.GroupPanelText.Length > 0 ? gridView.GroupPanelText
+                    : Localization.GridLocalizer.GetString(Localization.GridStringId.GridGroupPanelText);
                 groupPanel.Visible = gridView != null && gridView.OptionsView.ShowGroupPanel && groupPanel.Text.Length > 0;
                 grid.DataSource = null;
                 grid.Columns.Clear();
