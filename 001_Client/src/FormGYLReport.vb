@@ -150,9 +150,8 @@ Public Class FormGYLReport
         Dim ArrHLCodeName(0) As String
         ArrHLCodeName(0) = "HLYJF"
         ds = gDataOperator.GetCodeDict(ArrHLCodeName)
-        ' This form must be hosted in a FormDataEdit. Otherwise ParentForm is Nothing or of
-        ' another type, and this line throws.
-        CType(Me.ParentForm, FormDataEdit).InitPageDropdownList(ds)
+        ' The form is itself a FormDataEdit (a top-level form has no ParentForm).
+        Me.InitPageDropdownList(ds)
 
         Me.Cursor = Cursors.Default
     End Sub
@@ -266,7 +265,7 @@ Public Class FormGYLReport
         ' example, working directory C:\App\bin gives strNewDir "C:\App\" and a file such as
         ' C:\App\temp\537.xls. InStrRev is 1-based, so the Substring keeps the trailing backslash.
         strCurrentDir = System.IO.Directory.GetCurrentDirectory
-        strNewDir = strCurrentDir.Substring(0, InStrRev(strCurrentDir, "\"))
+        strNewDir = strCurrentDir.Substring(0, InStrRev(strCurrentDir, IO.Path.DirectorySeparatorChar))
         If Not System.IO.Directory.Exists(strNewDir & "temp") Then
             System.IO.Directory.CreateDirectory(strNewDir & "temp")
         End If

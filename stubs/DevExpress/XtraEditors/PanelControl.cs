@@ -5,9 +5,11 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors
 {
-    public class PanelControl : Panel
+    public class PanelControl : Panel, System.ComponentModel.ISupportInitialize
     {
         BorderStyles borderStyle;
+        public void BeginInit() { }
+        public void EndInit() { }
 
         public PanelControl()
         {

@@ -25,9 +25,11 @@ namespace DevExpress.XtraNavBar
         public void AddRange(NavBarGroup[] groups) { foreach (var g in groups) List.Add(g); }
     }
 
-    public class NavBarControl : Panel
+    public class NavBarControl : Panel, ISupportInitialize
     {
         NavBarGroup activeGroup;
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly Label caption = new Label { Dock = DockStyle.Top, Height = 22, TextAlign = System.Drawing.ContentAlignment.MiddleLeft };
 
         public NavBarControl() { Controls.Add(caption); }
