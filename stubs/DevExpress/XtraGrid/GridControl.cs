@@ -84,6 +84,9 @@ namespace DevExpress.XtraGrid
                     });
                 grid.ReadOnly = !view.OptionsBehavior.Editable;
                 grid.DataSource = dataSource;
+                // Mono's AutoSize mode sizes the headers for one line: room for the band captions above and one wrapped line.
+                int lines = 1; foreach (DataGridViewColumn c in grid.Columns) lines = Math.Max(lines, c.HeaderText.Split('\n').Length);
+                if (lines > 1) grid.ColumnHeadersHeight = (lines + 1) * grid.Font.Height + 6;
             }
             finally { refreshing = false; }
         }
