@@ -3,11 +3,12 @@
 repository): every key the designer reads, pictures as blank placeholders. Run from this folder."""
 import base64, glob, re, struct, zlib
 
-def png(w, h, rgb=(0xF0, 0xF0, 0xF0)):
-    row = b'\x00' + bytes(rgb) * w
+def png(w, h):  # white, with a grey frame so the empty picture can be seen
+    grey, white = b'\xA0\xA0\xA0\xFF', b'\xFF\xFF\xFF\xFF'  # RGBA: Mono draws no 24-bit PNG here
+    edge, inner = b'\x00' + grey * w, b'\x00' + grey + white * (w - 2) + grey
     chunk = lambda t, d: struct.pack('>I', len(d)) + t + d + struct.pack('>I', zlib.crc32(t + d))
-    return (b'\x89PNG\r\n\x1a\n' + chunk(b'IHDR', struct.pack('>IIBBBBB', w, h, 8, 2, 0, 0, 0))
-            + chunk(b'IDAT', zlib.compress(row * h, 9)) + chunk(b'IEND', b''))
+    return (b'\x89PNG\r\n\x1a\n' + chunk(b'IHDR', struct.pack('>IIBBBBB', w, h, 8, 6, 0, 0, 0))
+            + chunk(b'IDAT', zlib.compress(edge + inner * (h - 2) + edge, 9)) + chunk(b'IEND', b''))
 
 def ico():  # 16x16, 32 bpp, one light pixel colour, opaque
     bmp = struct.pack('<IiiHHIIiiII', 40, 16, 32, 1, 32, 0, 0, 0, 0, 0, 0) + b'\xF0\xF0\xF0\xFF' * 256 + b'\0' * 64
@@ -43,11 +44,11 @@ CLAIM = {
     '$this': (0, 0, 520, 320, '农户补偿资金修改'),
 }
 
-def value(form, key, cast):
+def value(form, key, cast, client=(16, 16)):
     """(type, text or None for a null resource, mimetype) for one key."""
     ctl, prop = key.split('.', 1)
     if cast in ('System.Drawing.Image', 'Object', None) and (prop.endswith('Image') or prop.endswith('EditValue')) and form != 'ClaimEntryForm':
-        size = (64, 56) if prop == 'EditValue' else (16, 16)
+        size = {'EditValue': (64, 56), 'BackgroundImage': client}.get(prop, (16, 16))
         return 'System.Drawing.Bitmap, System.Drawing', base64.b64encode(png(*size)).decode(), 'bytearray'
     if cast == 'System.Drawing.Icon':
         return 'System.Drawing.Icon, System.Drawing', base64.b64encode(ico()).decode(), 'bytearray'
@@ -99,11 +100,13 @@ for designer in glob.glob('*.[Dd]esigner.vb'):
     if not m or m.group(1) == 'FormMainGYL':  # FormMainGYL is left out of the build
         continue
     form, keys = m.group(1), {}
+    c = re.search(r'Me\.ClientSize = New System\.Drawing\.Size\((\d+), (\d+)\)', src)
+    client = (int(c.group(1)), int(c.group(2))) if c else (16, 16)
     for how, key, cast in CALL.findall(src):
         keys.setdefault(key, cast or None)
     out = [HEAD]
     for key, cast in keys.items():
-        t, v, mime = value(form, key, cast)
+        t, v, mime = value(form, key, cast, client)
         name = key.replace('&', '&amp;')
         if v is None:
             out.append(f'  <data name="{name}" type="System.Resources.ResXNullRef, System.Windows.Forms"><value /></data>\n')
