@@ -248,10 +248,10 @@ Public Class FormGYLReport
     Private Sub FormGYLReport_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim iIndex As Integer
         ' On close the selection moves to a neighbouring report. This raises SelectedIndexChanged,
-        ' which rebuilds the panel. Index 8 is the last case, so from there it steps back instead.
+        ' which rebuilds the panel. From the list's last item it steps back instead.
         iIndex = GYLReportType.SelectedIndex
         If GYLReportType.Text <> "" Then
-            If iIndex < 8 Then
+            If iIndex < GYLReportType.Properties.Items.Count - 1 Then
                 GYLReportType.SelectedIndex = iIndex + 1
             Else
                 GYLReportType.SelectedIndex = iIndex - 1

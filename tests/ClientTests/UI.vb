@@ -94,7 +94,12 @@ Friend Module UI
                                    Next
                                End Sub
         timer.Start()
-        button.PerformClick()
+        Try
+            button.PerformClick()
+        Catch
+            timer.Stop() ' a timer left running would close the next tests' message boxes
+            Throw
+        End Try
         Dim deadline As Date = Now.AddSeconds(30)
         Do Until seen OrElse message IsNot Nothing OrElse Now > deadline
             Application.DoEvents()
