@@ -61,7 +61,7 @@ namespace DevExpress.XtraEditors
             OnEditValueChanged();
         }
 
-        protected virtual void OnEditValueChanged() => EditValueChanged?.Invoke(this, EventArgs.Empty);
+        protected virtual void OnEditValueChanged() { if (!properties.IsLoading) EditValueChanged?.Invoke(this, EventArgs.Empty); }
         protected abstract void ShowEditValue();
 
         protected virtual void ApplyProperties()

@@ -8,14 +8,17 @@ namespace DevExpress.XtraEditors
 {
     public class ComboBoxEdit : TextEdit
     {
+        bool rebuilding;
+
         public ComboBoxEdit() : base(new ComboBox(), new RepositoryItemComboBox())
         {
             Box.SelectedIndexChanged += (s, e) =>
             {
+                if (rebuilding || Properties.IsLoading) return;
                 if (Box.SelectedIndex >= 0) SetValueFromUser(Box.SelectedItem);
                 OnSelectedIndexChanged(e);
             };
-            Box.TextChanged += (s, e) => { if (Box.SelectedIndex < 0 && Box.DropDownStyle == ComboBoxStyle.DropDown) SetValueFromUser(Box.Text); };
+            Box.TextChanged += (s, e) => { if (!rebuilding && Box.SelectedIndex < 0 && Box.DropDownStyle == ComboBoxStyle.DropDown) SetValueFromUser(Box.Text); };
         }
 
         ComboBox Box => (ComboBox)Inner;
@@ -55,14 +58,15 @@ namespace DevExpress.XtraEditors
             Box.DropDownStyle = Properties.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList;
             Box.MaxLength = Properties.MaxLength;
             Box.Enabled = Properties.Enabled && !Properties.ReadOnly;
-            if (!ItemsMatch())
+            if (ItemsMatch()) return;
+            rebuilding = true;
+            try
             {
-                object value = EditValue;
                 Box.Items.Clear();
                 foreach (var item in Properties.Items) Box.Items.Add(item ?? "");
-                int i = IndexOfValue(value);
-                if (i >= 0) Box.SelectedIndex = i;
+                ShowEditValue();
             }
+            finally { rebuilding = false; }
         }
 
         bool ItemsMatch()

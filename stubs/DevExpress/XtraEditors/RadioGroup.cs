@@ -32,7 +32,7 @@ namespace DevExpress.XtraEditors
             for (int k = 0; k < Controls.Count; k++) ((RadioButton)Controls[k]).Checked = k == i;
             if (selectedIndex == i) return;
             selectedIndex = i;
-            SelectedIndexChanged?.Invoke(this, EventArgs.Empty);
+            if (!Properties.IsLoading) SelectedIndexChanged?.Invoke(this, EventArgs.Empty);
         }
 
         protected override void ApplyProperties()

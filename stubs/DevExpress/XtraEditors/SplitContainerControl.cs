@@ -5,8 +5,10 @@ namespace DevExpress.XtraEditors
 {
     public enum SplitFixedPanel { None, Panel1, Panel2 }
 
-    public class SplitContainerControl : SplitContainer
+    public class SplitContainerControl : SplitContainer, System.ComponentModel.ISupportInitialize
     {
+        void System.ComponentModel.ISupportInitialize.BeginInit() { }
+        void System.ComponentModel.ISupportInitialize.EndInit() { }
         SplitFixedPanel fixedPanel = SplitFixedPanel.Panel1;
 
         public new SplitFixedPanel FixedPanel

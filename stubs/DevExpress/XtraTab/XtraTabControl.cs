@@ -46,8 +46,10 @@ namespace DevExpress.XtraTab
         public IEnumerator GetEnumerator() => owner.Controls.GetEnumerator();
     }
 
-    public class XtraTabControl : TabControl
+    public class XtraTabControl : TabControl, System.ComponentModel.ISupportInitialize
     {
+        void System.ComponentModel.ISupportInitialize.BeginInit() { }
+        void System.ComponentModel.ISupportInitialize.EndInit() { }
         XtraTabPage shown;
         public XtraTabControl() { TabPages = new XtraTabPageCollection(this); }
 

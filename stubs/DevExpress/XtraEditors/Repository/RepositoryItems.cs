@@ -10,6 +10,7 @@ namespace DevExpress.XtraEditors.Repository
     public class RepositoryItem : Component, ISupportInitialize
     {
         bool readOnly, enabled = true;
+        int initCount;
         internal event EventHandler PropertiesChanged;
         public RepositoryItem() { Appearance.Changed += (s, e) => OnChanged(); }
         public string Name { get; set; }
@@ -18,9 +19,11 @@ namespace DevExpress.XtraEditors.Repository
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public bool ReadOnly { get => readOnly; set { readOnly = value; OnChanged(); } }
         public bool Enabled { get => enabled; set { enabled = value; OnChanged(); } }
-        protected void OnChanged() => PropertiesChanged?.Invoke(this, EventArgs.Empty);
-        public void BeginInit() { }
-        public void EndInit() { }
+        /// <summary>True between the designer's BeginInit and EndInit: the editor neither applies settings nor raises events.</summary>
+        public bool IsLoading => initCount > 0;
+        protected void OnChanged() { if (!IsLoading) PropertiesChanged?.Invoke(this, EventArgs.Empty); }
+        public void BeginInit() => initCount++;
+        public void EndInit() { if (initCount > 0 && --initCount == 0) OnChanged(); }
     }
 
     public class RepositoryItemTextEdit : RepositoryItem
