@@ -177,7 +177,7 @@ Public Class FormDataEdit
     Public Sub WriteLogFile(ByVal User As String, ByVal XBBM As String, ByVal Operate As String, ByVal sDate As String)
         ' This relative path is resolved against the process's current directory, not the
         ' program's folder.
-        Const cstFileName As String = "..\Data\Log.txt"
+        Const cstFileName As String = "..\data\Log.txt"
         Dim wLog As StreamWriter
         ' The file is opened in append mode with the system ANSI code page. It is opened and
         ' closed on each call. The fields are separated by spaces without escaping.

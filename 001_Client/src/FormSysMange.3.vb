@@ -209,11 +209,10 @@ Partial Public Class FormSysMange
         files = System.IO.Directory.GetFiles("..\data\image\" & strFromCatalog, "*.jpg")
         For Each str As String In files ''遍历
             Try
-                ' InStrRev is 1-based and Substring is 0-based, so this keeps just the file name.
-                ' For example, "..\data\image\2015\a.jpg" gives 19, and Substring(19) is "a.jpg".
+                ' GetFileName keeps just the file name, whichever separator the listing used.
                 ' With overwrite False, a file already at the target stays as it is, and its
                 ' exception is swallowed.
-                System.IO.File.Copy(str, "..\data\image\" & strToCatalog & "\" & str.Substring(InStrRev(str, "\")), False)
+                System.IO.File.Copy(str, "..\data\image\" & strToCatalog & "\" & System.IO.Path.GetFileName(str), False)
             Catch ex As Exception
 
             End Try

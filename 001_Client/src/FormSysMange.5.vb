@@ -116,11 +116,14 @@ Partial Public Class FormSysMange
             End If
 
             Dim sr As StreamWriter
+            ' Line 2 (the compression level) is read first and written back after the year.
+            Dim sLevel As String = GetCompressLevel()
             Try
                 ' The new year is written to the config file before any database is copied. A copy
                 ' failure later still leaves the config pointing at the new year.
                 sr = New StreamWriter("..\config\SYS.config")
                 sr.WriteLine(.TextEditYear.Text)
+                sr.WriteLine(sLevel)
                 sr.Close()
             Catch ee As Exception
                 MsgBox("写入配置数据失败！", 64, "提示")

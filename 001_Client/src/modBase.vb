@@ -30,6 +30,7 @@ Module modBase
             aFile = New StreamReader(strNewPathFile)
             strReadString = aFile.ReadLine()
             strReadString2 = aFile.ReadLine()
+            aFile.Close()
             If strReadString2 = "" Then
                 Return 6
             Else
@@ -47,6 +48,7 @@ Module modBase
             Dim aFile As StreamReader
             aFile = New StreamReader(strNewPathFile)
             strReadString = aFile.ReadLine()
+            aFile.Close()
             Return strReadString
         Catch ex As Exception
             MsgBox("读取配置数据失败！", , )
