@@ -19,10 +19,11 @@ namespace DevExpress.XtraEditors
             this.properties = properties;
             properties.PropertiesChanged += (s, e) => ApplyProperties();
             if (inner == null) return;
+            SetStyle(ControlStyles.Selectable, false); // Tab and Shift+Tab go to the inner control, not to this one.
             inner.Dock = DockStyle.Fill;
             Controls.Add(inner);
             inner.KeyPress += (s, e) => OnKeyPress(e);
-            inner.KeyDown += (s, e) => { OnKeyDown(e); if (!e.Handled && e.KeyCode == Keys.Enter && EnterMoveNextControl) MoveNext(); };
+            inner.KeyDown += (s, e) => { OnKeyDown(e); if (!e.Handled && e.KeyCode == Keys.Enter && EnterMoveNextControl) { e.SuppressKeyPress = true; MoveNext(); } };
             inner.KeyUp += (s, e) => OnKeyUp(e);
             inner.GotFocus += (s, e) => base.OnGotFocus(e);
             inner.LostFocus += (s, e) => base.OnLostFocus(e);
@@ -80,6 +81,9 @@ namespace DevExpress.XtraEditors
         {
             if (inner != null && inner.CanFocus) inner.Focus(); else base.OnGotFocus(e);
         }
+
+        // Focus held by this control itself only passes on to the inner one: LostFocus is the inner control's.
+        protected override void OnLostFocus(EventArgs e) { if (inner == null) base.OnLostFocus(e); }
 
         void MoveNext() => Parent?.SelectNextControl(this, true, true, true, true);
 
