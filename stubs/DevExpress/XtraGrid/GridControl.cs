@@ -51,8 +51,6 @@ namespace DevExpress.XtraGrid
             set { mainView = value; if (value != null) value.GridControl = this; RefreshView(); }
         }
 
-        public BaseView FocusedView => mainView;
-
         public void BeginInit() => initCount++;
         public void EndInit() { if (--initCount <= 0) { initCount = 0; RefreshView(); } }
 

@@ -53,13 +53,6 @@ namespace DevExpress.XtraGrid.Views.Base
             set => GridControl?.FocusRow(this, value);
         }
 
-        /// <summary>The DataRow behind a row handle (the grid's sort order), or Nothing.</summary>
-        public DataRow GetDataRow(int rowHandle)
-        {
-            object item = GridControl?.RowItem(this, rowHandle);
-            return item is DataRowView drv ? drv.Row : item as DataRow;
-        }
-
         public object GetRowCellValue(int rowHandle, GridColumn column) => GetRowCellValue(rowHandle, column?.FieldName);
 
         public object GetRowCellValue(int rowHandle, string fieldName)
