@@ -73,9 +73,7 @@ Partial Public Class FormGYLDataQuery
                     ' returns True.
                     If dbOP.exeole(sql) = True Then
                         ST = iCUN & iLB & "-" & iXB
-                        ' If ParentForm is not a FormDataEdit, this throws after the rows are
-                        ' already gone, and the Catch only shows the message.
-                        CType(Me.ParentForm, FormDataEdit).WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
+                        Me.WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
                         BTNQUERY_Click(Nothing, Nothing)
                         MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
                         IFQueryUpdata = True
@@ -89,7 +87,7 @@ Partial Public Class FormGYLDataQuery
                     sql = "delete * from GYLXBMX where cun='" & Replace(iCUN, "'", "''") & "' and lb='" & Replace(iLB, "'", "''") & "' and xb='" & Replace(iXB, "'", "''") & "' and nf=" & iNF & ""
                     If dbOP.exeole(sql) = True Then
                         ST = iCUN & iLB & "-" & iXB
-                        CType(Me.ParentForm, FormDataEdit).WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
+                        Me.WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
                         BTNQUERY_Click(Nothing, Nothing)
                         MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
                         IFQueryUpdata = True
@@ -109,7 +107,7 @@ Partial Public Class FormGYLDataQuery
                     sql = "delete * from GYLXBMX where cun='" & Replace(iCUN, "'", "''") & "' and lb='" & Replace(iLB, "'", "''") & "' and xb='" & Replace(iXB, "'", "''") & "' and nf=" & iNF & ""
                     If dbOP.exeole(sql) = True Then
                         ST = iCUN & iLB & "-" & iXB
-                        CType(Me.ParentForm, FormDataEdit).WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
+                        Me.WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
                         BTNQUERY_Click(Nothing, Nothing)
                         MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
                         IFQueryUpdata = True
@@ -123,7 +121,7 @@ Partial Public Class FormGYLDataQuery
                     sql = "delete * from GYLXBMX where CUN='" & Replace(iCUN, "'", "''") & "' and NF=" & iNF & " and LB='" & Replace(iLB, "'", "''") & "' and XB='" & Replace(iXB, "'", "''") & "'"
                     dbOP.exeole(sql)
                     ST = iCUN & iLB & "-" & iXB
-                    CType(Me.ParentForm, FormDataEdit).WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
+                    Me.WriteLogFile(UserName, ST, "删除", Microsoft.VisualBasic.Now)
                     BTNQUERY_Click(Nothing, Nothing)
                     MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
                     IFQueryUpdata = True
@@ -220,6 +218,61 @@ Partial Public Class FormGYLDataQuery
             MsgBox(ex.Message.ToString)
         End Try
 
+    End Sub
+    ''' <summary>
+    ''' 详情: sets the same globals as the delete above for the focused row and opens that
+    ''' category's entry module with Tag "update" in FormGYLChangeMain; its Closing sets
+    ''' IfGetFouce, so the query runs again. Category 7 never gets here: its query is switched off.
+    ''' </summary>
+    Private Sub BTNUPDATA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTNUPDATA.Click
+        Dim NRow As Integer = GridView1.FocusedRowHandle
+        Select Case ComboBoxEdit1.SelectedIndex
+            Case 1
+                iLB = GridView1.GetRowCellValue(NRow, "林班号")
+                iXB = GridView1.GetRowCellValue(NRow, "小班号")
+                iNF = GridView1.GetRowCellValue(NRow, "年份")
+                iCUN = GridView1.GetRowCellValue(NRow, "村代码")
+                iQSZ = GridView1.GetRowCellValue(NRow, "权属者名称")
+                oUCModule = New LandDetailInputControl
+            Case 2
+                iNF = GridView1.GetRowCellValue(NRow, "年份")
+                iID = GridView1.GetRowCellValue(NRow, "农户ID")
+                oUCModule = New CompensationEntryControl
+            Case 3
+                iNF = GridView1.GetRowCellValue(NRow, "年份")
+                iID = GridView1.GetRowCellValue(NRow, "护林员ID")
+                oUCModule = New UCInputHLYjf
+            Case 4
+                iNF = GridView1.GetRowCellValue(NRow, "年份")
+                iID = GridView1.GetRowCellValue(NRow, "ID")
+                oUCModule = New UCInputJGRJF
+            Case 5
+                iNF = GridView1.GetRowCellValue(NRow, "年份")
+                iLX = GridView1.GetRowCellValue(NRow, "类型代码")
+                iCUN = GridView1.GetRowCellValue(NRow, "乡代码")
+                iQSZ = GridView1.GetRowCellValue(NRow, "管理级别代码")
+                oUCModule = New UCInoputFYBZjf
+            Case 6
+                iNF = GridView1.GetRowCellValue(NRow, "年份")
+                iLX = GridView1.GetRowCellValue(NRow, "项目类别代码")
+                iCUN = GridView1.GetRowCellValue(NRow, "县代码")
+                iLB = GridView1.GetRowCellValue(NRow, "工程名称代码")
+                iXB = GridView1.GetRowCellValue(NRow, "项目状态")
+                iQSZ = GridView1.GetRowCellValue(NRow, "管理级别代码")
+                oUCModule = New UCInputGGGLzcxm
+            Case 8
+                iCUN = GridView1.GetRowCellValue(NRow, "县代码")
+                iNF = GridView1.GetRowCellValue(NRow, "年份")
+                iID = GridView1.GetRowCellValue(NRow, "ID")
+                oUCModule = New UCInputBHGL
+            Case Else
+                Exit Sub
+        End Select
+        Dim frmChange As New FormGYLChangeMain
+        oUCModule.Tag = "update"
+        oUCModule.Dock = DockStyle.Fill
+        frmChange.PanelList.Controls.Add(oUCModule)
+        frmChange.ShowDialog()
     End Sub
     Private Sub BTNCOLSE_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTNCOLSE.Click
         Me.Close()
