@@ -52,7 +52,7 @@ Public Class PublicForestModule
     '公益林系统维护
     Private Sub Btn_GYlxtwh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaintenanceButton.Click, MaintenancePicture.Click
         Dim aform As New FormSysMange
-        aform.ShowDialog()
+        aform.Show()
     End Sub
     '公益林数据合并 
     Private Sub Btn_GYlsjhb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MergeButton.Click, MergePicture.Click

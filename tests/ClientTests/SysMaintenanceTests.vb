@@ -320,6 +320,12 @@ Public Class SysMaintenanceTests
         timer.Start()
         Try
             clickIt()
+            ' A window shown without waiting (Show) is handled after the click returns.
+            Dim deadline As Date = Now.AddSeconds(60)
+            Do While used < handlers.Length AndAlso failure Is Nothing AndAlso Now < deadline
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
         Finally
             timer.Dispose()
         End Try
