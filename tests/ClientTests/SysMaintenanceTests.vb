@@ -249,7 +249,7 @@ Public Class SysMaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub Options_FieldDictionaryAddToBothFields_DuplicateRefused()
+    Public Sub Options_FieldDictionaryAddRenameDelete_DuplicateRefused()
         Maintain(Sub(sys)
                      Tab(sys, "选项")
                      Dim list As ListBox = CType(UI.Find(sys, "ListBoxYY"), ListBox)
@@ -259,13 +259,23 @@ Public Class SysMaintenanceTests
                          UI.Find(sys, "TxtTJ").Text = item
                          Modal(Sub() Click(sys, "BtnADD"), If(item = "一组", {Answer(DialogResult.OK)}, {}))
                      Next
+                     ' rename 三组 to 四组, then delete 二组
+                     list.SelectedItem = "三组"
+                     UI.Find(sys, "TxtTJ").Text = "四组"
+                     Modal(Sub() Click(sys, "BtnUpdate"), Answer(DialogResult.OK))
+                     list.SelectedItem = "二组"
+                     Modal(Sub() Click(sys, "BtnDel"), Answer(DialogResult.Yes), Answer(DialogResult.OK))
+                     Assert.Equal({"一组", "四组"}, list.Items.Cast(Of Object).Select(Function(i) CStr(i)))
                      Pick(sys, "CobWH", "树种组成")
+                     ' after picking an item the button reads 新增 and first returns to add mode
+                     Assert.Equal("新增", UI.Find(sys, "BtnADD").Text)
+                     Click(sys, "BtnADD")
                      UI.Find(sys, "TxtTJ").Text = "马尾松"
                      Click(sys, "BtnADD")
                      Assert.Equal({"示例树种组成", "马尾松"}, list.Items.Cast(Of Object).Select(Function(i) CStr(i)))
                  End Sub)
-        Assert.Equal("提示: 字段村民组中，已存在‘一组’项！", Messages.Single())
-        Assert.Equal({"村民组|一组", "村民组|三组", "村民组|二组", "树种组成|示例树种组成", "树种组成|马尾松"}, Rows("SELECT dlb, jtlx FROM zdwh ORDER BY dlb, jtlx"))
+        Assert.Equal({"提示: 字段村民组中，已存在‘一组’项！", "提示: 修改成功！", "提示: 是否确定删除此信息？", "提示: 删除成功！"}, Messages)
+        Assert.Equal({"村民组|一组", "村民组|四组", "树种组成|示例树种组成", "树种组成|马尾松"}, Rows("SELECT dlb, jtlx FROM zdwh ORDER BY dlb, jtlx"))
     End Sub
 
     ' Runs the steps on FormSysMange opened from the main menu in the copy; the first-run handlers
