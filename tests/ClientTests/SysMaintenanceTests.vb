@@ -79,7 +79,7 @@ Public Class SysMaintenanceTests
                  Sub(county)
                      Modal(Sub() Click(county, "SimpleButtonZDMC"),
                            Sub(custom)
-                               custom.Controls.Find("TextEditName", True)(0).Text = "自定县"
+                               UI.Find(custom, "TextEditName").Text = "自定县"
                                UI.Find(custom, "TextEditCode").Text = "990101"
                                Modal(Sub() Click(custom, "SimpleButtonOK"), Answer(DialogResult.OK))
                                UI.Find(custom, "TextEditCode").Text = "990102"
