@@ -41,7 +41,8 @@ namespace DevExpress.XtraTab
         public XtraTabPage this[int index] => (XtraTabPage)owner.Controls[index];
         public void Add(XtraTabPage page) { if (page.Parent != owner) owner.Controls.Add(page); }
         public void AddRange(XtraTabPage[] pages) { foreach (var p in pages) Add(p); }
-        public void Remove(XtraTabPage page) => owner.Controls.Remove(page);
+        // Mono leaves the page that becomes selected by a removal hidden.
+        public void Remove(XtraTabPage page) { owner.Controls.Remove(page); owner.SelectedTab?.Show(); }
         public int IndexOf(XtraTabPage page) => owner.Controls.IndexOf(page);
         public IEnumerator GetEnumerator() => owner.Controls.GetEnumerator();
     }
