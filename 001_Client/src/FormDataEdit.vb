@@ -136,14 +136,15 @@ Public Class FormDataEdit
     End Function
 
     ''' <summary>
-    ''' Shows a value read from the database in the named control: an editor's EditValue (so
-    ''' lookups fire EditValueChanged), another control's Text. Unknown names are skipped.
+    ''' Shows a value read from the database in the named control: an editor's EditValue as text (so
+    ''' lookups fire EditValueChanged and the modules' checks such as EditValue = "" hold for numbers
+    ''' too), another control's Text. Unknown names are skipped.
     ''' </summary>
     Public Sub setControlValue(ByVal sControlName As String, ByVal oValue As Object, ByVal tTableInfoColl() As tTableInfo, ByVal iTable As Integer)
         Dim oCtrl As Control = FindControl(sControlName, Me.Controls)
         If oCtrl Is Nothing Then Exit Sub
         If TypeOf oCtrl Is DevExpress.XtraEditors.BaseEdit Then
-            CType(oCtrl, DevExpress.XtraEditors.BaseEdit).EditValue = oValue
+            CType(oCtrl, DevExpress.XtraEditors.BaseEdit).EditValue = oValue & ""
         Else
             oCtrl.Text = oValue & ""
         End If

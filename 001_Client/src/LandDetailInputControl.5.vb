@@ -213,19 +213,19 @@ Partial Public Class LandDetailInputControl
             End If
         End If
         '灌丛地不能填报群落结构为完整结构
-        If RoadLookup.EditValue = 180 AndAlso QljgLookUp.EditValue = 1 Then
+        If RoadLookup.EditValue = 180 AndAlso QljgLookUp.EditValue = "1" Then
             MsgBox("地类为灌丛地,则群落结构不能为完整结构！", 64, "提示")
             QljgLookUp.Focus()
             Return False
         End If
         '灌木林地不能填报群落结构为完整结构
-        If RoadLookup.EditValue = 132 AndAlso QljgLookUp.EditValue = 1 Then
+        If RoadLookup.EditValue = 132 AndAlso QljgLookUp.EditValue = "1" Then
             MsgBox("地类为灌木林地,则群落结构不能为完整结构！", 64, "提示")
             QljgLookUp.Focus()
             Return False
         End If
         '国家灌木林地不能填报群落结构为完整结构
-        If RoadLookup.EditValue = 131 AndAlso QljgLookUp.EditValue = 1 Then
+        If RoadLookup.EditValue = 131 AndAlso QljgLookUp.EditValue = "1" Then
             MsgBox("地类为国家特别规定灌木林地,则群落结构不能为完整结构！", 64, "提示")
             QljgLookUp.Focus()
             Return False

@@ -32,6 +32,9 @@ namespace DevExpress.XtraEditors
             SelectedValueChanged?.Invoke(this, e);
         }
 
+        /// <summary>The text is the value: setting it sets EditValue, also when the list lacks it or is a drop-down list.</summary>
+        public override string Text { get => EditValue == null || EditValue is DBNull ? "" : Convert.ToString(EditValue); set => EditValue = value; }
+
         public int SelectedIndex { get => Box.SelectedIndex; set => Box.SelectedIndex = value; }
         public object SelectedItem { get => Box.SelectedItem; set => Box.SelectedItem = value; }
 
