@@ -12,19 +12,19 @@ Friend Module UI
     Friend ReadOnly AppBin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "001_Client", "app", "bin"))
 
     ' One UI thread for all tests: Mono's WinForms keeps per-thread state that a second UI thread trips over.
-    Private ReadOnly Work As New System.Collections.Concurrent.BlockingCollection(Of Action)
-    Private ReadOnly Worker As Thread = StartWorker()
+    Private Work As System.Collections.Concurrent.BlockingCollection(Of Action) = StartWorker()
 
-    Private Function StartWorker() As Thread
+    Private Function StartWorker() As System.Collections.Concurrent.BlockingCollection(Of Action)
+        Dim queue As New System.Collections.Concurrent.BlockingCollection(Of Action)
         Dim t As New Thread(Sub()
-                                For Each a As Action In Work.GetConsumingEnumerable()
+                                For Each a As Action In queue.GetConsumingEnumerable()
                                     a()
                                 Next
                             End Sub)
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        Return t
+        Return queue
     End Function
 
     ' Runs the steps on the UI thread and rethrows what they throw. The windows they leave open are
@@ -45,7 +45,18 @@ Friend Module UI
                          done.Set()
                      End Try
                  End Sub)
-        Assert.True(done.Wait(120000), "the UI thread did not finish")
+        If Not done.Wait(120000) Then
+            ' Stuck in a dialog: closing the dialogs frees the UI thread for the next test; if
+            ' that fails, the next tests get a new UI thread.
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Modal).ToList()
+                f.BeginInvoke(New Action(AddressOf f.Close))
+            Next
+            If Not done.Wait(10000) Then
+                Work.CompleteAdding()
+                Work = StartWorker()
+            End If
+            Assert.True(False, "the UI thread did not finish")
+        End If
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
