@@ -7,7 +7,7 @@ Public Class FormXBIMG
             Dim filePath As String
             ' Keeps everything up to and including the last backslash, the parent of the current
             ' folder: "C:\App\bin" gives "C:\App\".
-            filePath = CurrentPath.Substring(0, InStrRev(CurrentPath, "\"))
+            filePath = CurrentPath.Substring(0, InStrRev(CurrentPath, IO.Path.DirectorySeparatorChar))
 
             Dim FileName As String
 
@@ -16,7 +16,7 @@ Public Class FormXBIMG
 
             ' The Bitmap keeps its file open until disposed. Close and picking a replacement
             ' dispose it so the stored file can be overwritten.
-            PictureBoxXBIMG.Image = New Bitmap(FileName)
+            PictureBoxXBIMG.Image = New Bitmap(FileName.Replace("\"c, IO.Path.DirectorySeparatorChar))
             System.IO.Directory.SetCurrentDirectory(CurrentPath)
 
         Catch ex As Exception
@@ -76,7 +76,7 @@ Public Class FormXBIMG
 
             Dim CurrentPath As String = System.IO.Directory.GetCurrentDirectory
             Dim filePath As String
-            filePath = CurrentPath.Substring(0, InStrRev(CurrentPath, "\"))
+            filePath = CurrentPath.Substring(0, InStrRev(CurrentPath, IO.Path.DirectorySeparatorChar))
 
             Dim NewFileName As String = SimpleButton1.Tag
 

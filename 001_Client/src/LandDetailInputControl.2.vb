@@ -16,7 +16,7 @@ Partial Public Class LandDetailInputControl
         Dim CurrentPath As String = System.IO.Directory.GetCurrentDirectory ' 获取当前路径
         ' InStrRev is 1-based, so the parent keeps its trailing backslash. "C:\app\bin" gives
         ' "C:\app\".
-        path = CurrentPath.Substring(0, InStrRev(CurrentPath, "\")) ' 获取上级目录
+        path = CurrentPath.Substring(0, InStrRev(CurrentPath, IO.Path.DirectorySeparatorChar)) ' 获取上级目录
         Dim imgFilePath As String
         ' The file is <parent>\data\image\<config year>\<village><LB><XB>.jpg, one folder per
         ' configured year.
@@ -48,7 +48,7 @@ Partial Public Class LandDetailInputControl
         strXBImg = CType(CType(Me.ParentForm, FormGYLInputMain).VillageLookUp.EditValue & GYLXBMX_LB.EditValue & GYLXBMX_XB.EditValue & ".jpg", String)
         Dim path As String
         Dim CurrentPath As String = System.IO.Directory.GetCurrentDirectory ' 获取当前路径
-        path = CurrentPath.Substring(0, InStrRev(CurrentPath, "\")) ' 获取上级目录
+        path = CurrentPath.Substring(0, InStrRev(CurrentPath, IO.Path.DirectorySeparatorChar)) ' 获取上级目录
         Dim imgFilePath As String
 
         imgFilePath = path + "\data\image\" & modBase.GetConfigYear() & "\" + strXBImg
@@ -104,7 +104,7 @@ Partial Public Class LandDetailInputControl
                 Dim srcFilePath, currentpath, path, strXBImg, dstFilePath As String
 
                 currentpath = System.IO.Directory.GetCurrentDirectory ' 获取当前路径
-                path = currentpath.Substring(0, InStrRev(currentpath, "\")) ' 获取上级目录
+                path = currentpath.Substring(0, InStrRev(currentpath, IO.Path.DirectorySeparatorChar)) ' 获取上级目录
                 srcFilePath = XBimg.Text ' 将照片框中的赋给字符串变量
                 ' CreateDirectory does nothing if the year folder already exists, so it is safe on
                 ' every upload.

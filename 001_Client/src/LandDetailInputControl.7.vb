@@ -111,11 +111,11 @@ Partial Public Class LandDetailInputControl
         Me.GYLXBMX_XB.Properties.Appearance.ForeColor = Color.Black
     End Sub
 
-    Private Sub GYLXBMX_ZU_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles XdmEdit.GotFocus
+    Private Sub GYLXBMX_ZU_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.ZuComboBox.Properties.Appearance.ForeColor = Color.Black
     End Sub
 
-    Private Sub GYLXBMX_XDM_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GYLXBMX_XDM_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles XdmEdit.GotFocus
         Me.XdmEdit.Properties.Appearance.ForeColor = Color.Black
     End Sub
 

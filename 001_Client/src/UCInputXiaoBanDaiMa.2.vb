@@ -21,7 +21,7 @@ Partial Public Class UCInputXiaoBanDaiMa
         ' Keeps everything up to and including the last backslash, which is the parent of the
         ' working directory. For example, "C:\App\bin" gives "C:\App\". At a drive root such as
         ' "C:\", the result is the root itself.
-        currentDirectory = dirPath.Substring(0, InStrRev(dirPath, "\"))
+        currentDirectory = dirPath.Substring(0, InStrRev(dirPath, IO.Path.DirectorySeparatorChar))
 
         Dim copyTo = currentDirectory & "\data\image\" & GetConfigYear() & "\" & DXBImgText
         ' A missing image shows the upload controls and hides the view button. A present image
@@ -53,7 +53,7 @@ Partial Public Class UCInputXiaoBanDaiMa
 
         Dim currentDirectory As String
         Dim dirPath As String = System.IO.Directory.GetCurrentDirectory
-        currentDirectory = dirPath.Substring(0, InStrRev(dirPath, "\"))
+        currentDirectory = dirPath.Substring(0, InStrRev(dirPath, IO.Path.DirectorySeparatorChar))
 
         Dim copyTo = currentDirectory & "\data\image\" & GetConfigYear() & "\" & DXBImgText
         If System.IO.File.Exists(copyTo) = False Then
@@ -77,7 +77,7 @@ Partial Public Class UCInputXiaoBanDaiMa
 
             Dim currentDirectory As String
             Dim dirPath As String = System.IO.Directory.GetCurrentDirectory
-            currentDirectory = dirPath.Substring(0, InStrRev(dirPath, "\"))
+            currentDirectory = dirPath.Substring(0, InStrRev(dirPath, IO.Path.DirectorySeparatorChar))
             Dim copyFrom As String '源路径
             Dim copyTo As String '目的路径
             Dim DXBImgText As String

@@ -75,20 +75,34 @@ Public Class DataEntryTests
     End Sub
 
     ' Presses the button, answering each message box it raises (Yes/OK, or the given answer), and
-    ' returns the boxes' texts. A window of the class named by dialog is handed to onDialog.
+    ' returns the boxes' texts. A window of the class named by dialog is handed to onDialog (after the
+    ' tick, so boxes it raises are answered too).
+    Private Shared Depth As Integer ' only the innermost Boxes answers
+
     Private Shared Function Boxes(ByVal root As Control, ByVal button As String, Optional ByVal answer As DialogResult = DialogResult.Yes,
                                   Optional ByVal dialog As String = Nothing, Optional ByVal onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim seen As New HashSet(Of Form)
+        Dim failure As Exception = Nothing
+        Depth += 1
+        Dim mine As Integer = Depth
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
+                                   If Depth <> mine Then Return
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If Not f.Visible OrElse Not seen.Add(f) Then Continue For
                                        If f.GetType().Name = "MessageBoxForm" Then
                                            texts.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                                            f.DialogResult = answer
                                        ElseIf f.GetType().Name = dialog Then
-                                           onDialog(f)
+                                           f.BeginInvoke(New Action(Sub()
+                                                                        Try
+                                                                            onDialog(f)
+                                                                        Catch ex As Exception
+                                                                            failure = ex
+                                                                            f.Close()
+                                                                        End Try
+                                                                    End Sub))
                                        Else
                                            seen.Remove(f)
                                        End If
@@ -99,7 +113,9 @@ Public Class DataEntryTests
             Press(root, button)
         Finally
             timer.Stop()
+            Depth -= 1
         End Try
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return texts
     End Function
 
@@ -163,6 +179,263 @@ Public Class DataEntryTests
                       Assert.Equal(0, Count("select * from GYLXBMX where cun='" & Village & "' and xb='DE2'"))
                       Assert.Equal({"0901DE1"}, Listed(f))
                       Assert.Contains(Village & "0901-DE2            删除", File.ReadAllText(Path.Combine(UI.AppBin, "..", "data", "Log.txt"), Text.Encoding.Default))
+                  End Sub)
+    End Sub
+
+    ' 护林员经费 for a ranger: level 国家级重点(纳入补偿), the parcel ticked in 浏览小班 (township and
+    ' village opened in the tree), rate 2 per mu.
+    Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal xb As String) As List(Of String)
+        Press(f, "btnhlyjf")
+        Fill(f, "HLYJF_gljb", "11", "HLYJF_hlyxm", name)
+        Boxes(f, "choose_xiaoban", dialog:="xiaoban_ChooseWin",
+              onDialog:=Sub(w)
+                            Dim tree As TreeView = CType(UI.Find(w, "xiaoban_treeview"), TreeView)
+                            Dim town As TreeNode = tree.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Township)
+                            town.Expand()
+                            Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
+                            vill.Expand()
+                            For Each n As TreeNode In vill.Nodes
+                                n.Checked = (CStr(n.Tag) = Village & "0901-" & xb)
+                            Next
+                            UI.Find(w, "SaveBtn").Select()
+                            Press(w, "SaveBtn")
+                        End Sub)
+        Pick(f, "TextEditBiaoZhun", "2")
+        Return Boxes(f, "btnSave")
+    End Function
+
+    <Fact>
+    Public Sub Ranger_ChooseParcelsSaveTwoReadBackUpdateAndDelete()
+        WithEntry(Sub(f)
+                      AddParcel(f, "DE1", "录入户甲", "12.5")
+                      AddParcel(f, "DE2", "录入户乙", "3")
+                      Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员甲", "DE1"))
+                      Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员乙", "DE2"))
+                      Dim ids As DataTable = Rows("select hlyid, hlgz from HLYJF where cun='" & Village & "' order by hlyid")
+                      Assert.Equal({25.0, 6.0}, ids.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(1))))
+                      Dim first As String = "录入员甲(" & CStr(ids.Rows(0)(0)) & ")", second As String = "录入员乙(" & CStr(ids.Rows(1)(0)) & ")"
+                      Assert.Equal({first, second}, Listed(f))
+
+                      Choose(f, first)
+                      Assert.Equal({Village & "0901-DE1", "12.5", "25"}, {"HLYJFghxbh", "HLYJF_hlmj", "HLYJF_hlgz"}.Select(Function(n) Value(f, n)))
+                      Pick(f, "HLYJF_zrqh", "一组")
+                      Assert.Equal({"数据修改成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal("一组", CStr(Rows("select zrqh from HLYJF where hlyid=" & CStr(ids.Rows(0)(0))).Rows(0)(0)))
+
+                      Choose(f, second)
+                      Assert.Equal({"是否删除此信息？", "删除成功！"}, Boxes(f, "btnDelete"))
+                      Assert.Equal({first}, Listed(f))
+                      Assert.Equal(0, Count("select * from HLYghXBH where hlyid=" & CStr(ids.Rows(1)(0))))
+
+                      Press(f, "btnAdd")
+                      Fill(f, "HLYJF_gljb", "11", "HLYJF_hlyxm", "录入员丙", "TextEditBiaoZhun", "2")
+                      Assert.Equal({"(管护小班号)为必填字段，不能为空！"}, Boxes(f, "btnSave"))
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ParcelDelete_AlsoDeletesItsCompensationAndRanger()
+        WithEntry(Sub(f)
+                      AddParcel(f, "DE1", "录入户甲", "12.5")
+                      Press(f, "btnnhbc")
+                      FillCompensation(f, "录入户甲")
+                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员甲", "DE1"))
+
+                      Press(f, "btnXiaoban")
+                      Choose(f, "0901DE1")
+                      Assert.Equal({"此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, Boxes(f, "btnDelete"))
+                      For Each t As String In {"GYLXBMX", "NHBCZJ", "HLYJF"}
+                          Assert.Equal(0, Count("select * from " & t & " where cun='" & Village & "'"))
+                      Next
+                      Assert.Equal(0, Count("select * from HLYghXBH where ghxbh like '" & Village & "%'"))
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Supervisor_SaveTwoReadBackUpdateDeleteAndEmptyName()
+        WithEntry(Sub(f)
+                      For Each name As String In {"录入监管甲", "录入监管乙"}
+                          Press(f, "btnjgrjf")
+                          Fill(f, "JGRJF_gljb", "11", "JGRJF_jgrxm", name, "JGRJF_ysgz", "100", "JGRJF_bfje", "100", "JGRJF_sfgz", "90")
+                          Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Next
+                      Dim ids As DataTable = Rows("select id from JGRJF where jgrxm like '录入%' order by id")
+                      Dim first As String = "录入监管甲(" & CStr(ids.Rows(0)(0)) & ")", second As String = "录入监管乙(" & CStr(ids.Rows(1)(0)) & ")"
+                      Assert.Equal({first, second}, Listed(f).Where(Function(s) s.StartsWith("录入")))
+
+                      Choose(f, first)
+                      Assert.Equal({"11", "100", "90"}, {"JGRJF_gljb", "JGRJF_ysgz", "JGRJF_sfgz"}.Select(Function(n) Value(f, n)))
+                      Pick(f, "JGRJF_sfgz", "95")
+                      Assert.Equal({"数据修改成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal(95.0, CDbl(Rows("select sfgz from JGRJF where id=" & CStr(ids.Rows(0)(0))).Rows(0)(0)))
+
+                      Choose(f, second)
+                      Assert.Equal({"是否删除此信息？", "删除成功！"}, Boxes(f, "btnDelete"))
+                      Assert.Equal({first}, Listed(f).Where(Function(s) s.StartsWith("录入")))
+
+                      Fill(f, "JGRJF_gljb", "11", "JGRJF_ysgz", "100", "JGRJF_bfje", "100", "JGRJF_sfgz", "90")
+                      Assert.Equal({"(监管单位或监管人名称)为必填字段，不能为空！"}, Boxes(f, "btnSave"))
+                  End Sub)
+    End Sub
+
+    ' 抚育补植经费 has no list and no delete: a second save of the same township, level and type
+    ' offers to overwrite it.
+    <Fact>
+    Public Sub TendingFund_SaveOverwriteAndEmptyType()
+        WithEntry(Sub(f)
+                      Press(f, "btnfybz")
+                      Pick(f, "FYBZJF_xiang", "990101002")
+                      For Each area As String In {"20", "25"}
+                          Fill(f, "FYBZJF_gljb", "11", "FYBZJF_lx", "1", "FYBZJF_mj", area, "FYBZJF_ysje", "200", "FYBZJF_bfje", "200", "FYBZJF_sfje", "180")
+                          Boxes(f, "btnSave")
+                      Next
+                      Dim saved As DataTable = Rows("select mj, sfje from FYBZJF where xiang='990101002'")
+                      Assert.Equal(1, saved.Rows.Count)
+                      Assert.Equal({25.0, 180.0}, {CDbl(saved.Rows(0)(0)), CDbl(saved.Rows(0)(1))})
+                      Fill(f, "FYBZJF_gljb", "11", "FYBZJF_lx", "1", "FYBZJF_mj", "25", "FYBZJF_ysje", "200", "FYBZJF_bfje", "200", "FYBZJF_sfje", "180")
+                      Assert.Equal({"示例二乡中，年份为2026管理级别为国家级重点(纳入补偿)，类型为抚育的数据已存在，是否覆盖？", "数据覆盖成功！"}, Boxes(f, "btnSave"))
+                      Fill(f, "FYBZJF_gljb", "11", "FYBZJF_mj", "25", "FYBZJF_ysje", "200", "FYBZJF_bfje", "200", "FYBZJF_sfje", "180")
+                      Assert.Equal({"(类型)为必选字段，不能为空！"}, Boxes(f, "btnSave"))
+                  End Sub)
+    End Sub
+
+    ' 公共管理支出项目 has no list and no delete: the same project saved again is overwritten.
+    <Fact>
+    Public Sub PublicExpenditure_SaveOverwriteAndEmptyProject()
+        WithEntry(Sub(f)
+                      For Each budget As String In {"1000", "1200"}
+                          Press(f, "Btnggglzc")
+                          Fill(f, "GGGLZCXM_xmlb", "3", "GGGLZCXM_gcdm", "04", "GGGLZCXM_ggzb", "录入指标", "GGGLZCXM_sl", "2", "GGGLZCXM_dw", "个",
+                               "GGGLZCXM_zjys", budget, "GGGLZCXM_sjtz", "800", "GGGLZCXM_sjzc", "700", "GGGLZCXM_gljb", "40")
+                          Assert.Equal(If(budget = "1000", {"数据保存成功！"}, {"示例县中，管理级别为县级，项目类别为森林资源监测，工程名称为其他本年完成项目的数据已存在，是否覆盖？", "数据覆盖成功！"}), Boxes(f, "btnSave"))
+                      Next
+                      Dim saved As DataTable = Rows("select zjys, ywc, dwmc from GGGLZCXM where ggzb like '录入%'")
+                      Assert.Equal(1, saved.Rows.Count)
+                      Assert.Equal({"1200", "wc", "990101"}, {CDbl(saved.Rows(0)(0)).ToString(), CStr(saved.Rows(0)(1)), CStr(saved.Rows(0)(2))})
+                      Fill(f, "GGGLZCXM_xmlb", "3", "GGGLZCXM_zjys", "1000", "GGGLZCXM_gljb", "40")
+                      Assert.Equal({"(工程名称)为必选字段，不能为空！"}, Boxes(f, "btnSave"))
+                  End Sub)
+    End Sub
+
+    ' 保护管理情况 has no list and no delete.
+    <Fact>
+    Public Sub ProtectionManagement_SaveAndNegativeDisasterArea()
+        WithEntry(Sub(f)
+                      Press(f, "BTNBHGLQK")
+                      Fill(f, "BHGLQK_AJCS", "97", "BHGLQK_ZH", "10", "BHGLQK_ZHMJ", "-1")
+                      Assert.Equal({"(灾害面积)不能为负数,且不能为零！"}, Boxes(f, "btnSave"))
+                      Pick(f, "BHGLQK_ZHMJ", "5")
+                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Dim saved As DataTable = Rows("select zh, zhmj, bgyy, dwmc, nf from BHGLQK where ajcs=97")
+                      Assert.Equal({"10", "5", "0", "990101", "2026"}, saved.Rows(0).ItemArray.Select(Function(o) CStr(o)))
+                  End Sub)
+    End Sub
+
+    ' 定点监测数据 opens with its list, 保存 and 增加 switched off by its own code.
+    <Fact>
+    Public Sub FixedPointMonitoring_OpensWithItsDropDownsAndSwitchedOffButtons()
+        WithEntry(Sub(f)
+                      Press(f, "BTNDingDianLR")
+                      Assert.Equal("定点监测数据录入", f.Text)
+                      Assert.False(UI.Find(f, "btnSave").Enabled OrElse UI.Find(f, "btnAdd").Enabled OrElse UI.Find(f, "ListBoxID").Enabled)
+                      Assert.Equal(15, CType(CObj(UI.Find(f, "DDJCSJ_DL")).Properties.DataSource, DataTable).Rows.Count)
+                  End Sub)
+    End Sub
+
+    ' Leaving a code box shows the code's name (生态区位 also fills its 所属区位 list).
+    Private Shared Sub TypeCode(ByVal f As FormGYLInputMain, ByVal name As String, ByVal code As String)
+        UI.Find(f, name).Focus()
+        Pick(f, name, code)
+        UI.Find(f, "GYLXBMX_XB").Focus()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub CodeEntry_FromTheParcelScreenSaveDuplicateAndWrongCode()
+        WithEntry(Sub(f)
+                      Press(f, "btnXiaoban")
+                      Press(f, "SimpleButtonXBDMLR")
+                      Assert.Equal("小班数据代码录入", f.Text)
+                      Fill(f, "GYLXBMX_LB", "0902", "GYLXBMX_XB", "DM1", "GYLXBMX_QSZMC", "录入户丙", "GYLXBMX_XBMJ", "4", "GYLXBMX_ZBGD", "0.6")
+                      For Each c As String() In {New String() {"GYLXBMX_BHDJ", "11"}, New String() {"GYLXBMX_DWXZ", "11"}, New String() {"GYLXBMX_BAOHUDJ", "1"},
+                                                 New String() {"GYLXBMX_TDQS", "2"}, New String() {"GYLXBMX_TDSYQS", "2"}, New String() {"GYLXBMX_LMQS", "2"},
+                                                 New String() {"GYLXBMX_LMSYQS", "2"}, New String() {"GYLXBMX_DL", "180"}, New String() {"GYLXBMX_LZ", "111"},
+                                                 New String() {"GYLXBMX_SSFQ", "01"}, New String() {"GYLXBMX_STQW", "110"}}
+                          TypeCode(f, c(0), c(1))
+                      Next
+                      Assert.Equal({"国家级重点(纳入补偿)", "灌丛地", "江河源头"}, {"GYLXBMX_BHDJ", "GYLXBMX_DL", "GYLXBMX_STQW"}.Select(Function(n) Value(f, n)))
+                      Fill(f, "GYLXBMX_SSQW", "江河源头(示例)", "GYLXBMX_STQWMC", "示例江河源头")
+                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Dim saved As DataRow = Rows("select bhdj, dwxz, dl, stqw, ssqw, qszmc, xbmj from GYLXBMX where cun='" & Village & "' and lb='0902' and xb='DM1'").Rows(0)
+                      Assert.Equal({"11", "11", "180", "110", "江河源头(示例)", "录入户丙", "4"}, saved.ItemArray.Select(Function(o) CStr(o)))
+
+                      Fill(f, "GYLXBMX_XB", "DM1", "GYLXBMX_XBMJ", "4", "GYLXBMX_ZBGD", "0.6")
+                      Assert.Equal({"示例二村已存在年份为2026年，林班为0902，小班为DM1的信息！"}, Boxes(f, "btnSave"))
+                      Fill(f, "GYLXBMX_XB", "DM2", "GYLXBMX_DL", "999")
+                      Assert.Equal({"地类代码输入有误，请核对！"}, Boxes(f, "btnSave"))
+                  End Sub)
+    End Sub
+
+    ' The 保存 buttons beside 村民组 and 树种组成 add the typed text to the field dictionary (ZDWH).
+    <Fact>
+    Public Sub Parcel_AddsVillagerGroupAndSpeciesToTheDictionaryOnce()
+        WithEntry(Sub(f)
+                      Execute("delete from ZDWH where jtlx like '录入%'")
+                      Press(f, "btnXiaoban")
+                      Fill(f, "GYLXBMX_ZU", "录入组", "GYLXBMX_SZJG", "录入树种")
+                      Assert.Equal({"村民组保存成功！"}, Boxes(f, "BtnCmzAdd"))
+                      Assert.Equal({"树种组成保存成功！"}, Boxes(f, "BtnAzzcAdd"))
+                      Assert.Equal({"该村民组已经存在！"}, Boxes(f, "BtnCmzAdd"))
+                      Assert.Equal(2, Count("select * from ZDWH where jtlx like '录入%'"))
+                      Execute("delete from ZDWH where jtlx like '录入%'")
+                  End Sub)
+    End Sub
+
+    ' Mono's file dialog: the path typed into its file name box, then its Open button's handler. (The
+    ' dialog starts in the desktop folder and refuses to open a file while that folder is missing.)
+    Private Shared Sub ChooseFile(ByVal d As Form, ByVal file As String)
+        d.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = file
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(FileDialog).GetMethod("OnClickOpenSaveButton", flags).Invoke(d.GetType().GetField("owner", flags).GetValue(d), {Nothing, EventArgs.Empty})
+    End Sub
+
+    ' A map attached on save lands in data/image/<year>/<village><LB><XB>.jpg; 查看小班图 shows it and
+    ' its 浏览../保存 replace it.
+    <Fact>
+    Public Sub ParcelMap_AttachViewAndReplace()
+        Dim first As String = Path.Combine(Path.GetTempPath(), "de_map1.jpg"), second As String = Path.Combine(Path.GetTempPath(), "de_map2.jpg")
+        For Each p As String() In {New String() {first, "10"}, New String() {second, "20"}}
+            Using b As New Drawing.Bitmap(CInt(p(1)), 10)
+                b.Save(p(0), Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
+        Next
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
+        Dim stored As String = Path.Combine(UI.AppBin, "..", "data", "image", "2026", Village & "0901DE1.jpg")
+        File.Delete(stored)
+        WithEntry(Sub(f)
+                      Press(f, "btnXiaoban")
+                      FillParcel(f, "DE1", "录入户甲", "12.5")
+                      Boxes(f, "BTNimg", dialog:="DialogForm", onDialog:=Sub(d) ChooseFile(d, first))
+                      Assert.Equal(first, UI.Find(f, "XBimg").Text)
+                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Assert.True(File.Exists(stored))
+
+                      Press(f, "btnAdd")
+                      Choose(f, "0901DE1")
+                      Assert.Equal("查看小班图", UI.Find(f, "SimpleButton1").Text)
+                      Dim shownWidth As Integer
+                      Boxes(f, "SimpleButton1", dialog:="FormXBIMG",
+                            onDialog:=Sub(w)
+                                          shownWidth = CType(UI.Find(w, "PictureBoxXBIMG"), PictureBox).Image.Width
+                                          Boxes(w, "SimpleButton1", dialog:="DialogForm", onDialog:=Sub(d) ChooseFile(d, second))
+                                          Assert.Equal({"小班图保存成功！"}, Boxes(w, "SimpleButton2"))
+                                          Press(w, "SimpleButtonClose")
+                                      End Sub)
+                      Assert.Equal(10, shownWidth)
+                      Using b As New Drawing.Bitmap(stored)
+                          Assert.Equal(20, b.Width)
+                      End Using
                   End Sub)
     End Sub
 
