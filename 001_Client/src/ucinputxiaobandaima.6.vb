@@ -11,7 +11,7 @@ Partial Public Class UCInputXiaoBanDaiMa
         ' column is DBNull.
         Me.GYLXBMX_STQWMS.EditValue = ""
         Dim NACMRW As String
-        NACMRW = "select qwms from STQW where lbdm='" & Replace(Me.StqwEdit.Text, "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "' and stqwmc='" & Replace(Me.GYLXBMX_STQWMC.Text, "'", "''") & "'"
+        NACMRW = "select qwms from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "' and stqwmc='" & Replace(Me.GYLXBMX_STQWMC.Text, "'", "''") & "'"
 
         Dim dsNACMRW As New DataSet
 

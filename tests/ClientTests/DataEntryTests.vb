@@ -161,8 +161,9 @@ Public Class DataEntryTests
                       FillParcel(f, "DE2", "录入户乙", "3")
                       Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
                       Assert.Equal({"0901DE1", "0901DE2"}, Listed(f))
-
-                      Press(f, "btnAdd")
+                      Pick(f, "GYLXBMX_CUN", "990101001001")
+                      Assert.DoesNotContain("0901DE1", Listed(f))
+                      Pick(f, "GYLXBMX_CUN", Village)
                       Choose(f, "0901DE1")
                       Assert.Equal({"录入户甲", "12.5", "180", "示例江河源头"}, {"GYLXBMX_QSZMC", "GYLXBMX_XBMJ", "GYLXBMX_DL", "GYLXBMX_STQWMC"}.Select(Function(n) Value(f, n)))
                       Pick(f, "GYLXBMX_XBMJ", "13")
@@ -366,6 +367,7 @@ Public Class DataEntryTests
                       Next
                       Assert.Equal({"国家级重点(纳入补偿)", "灌丛地", "江河源头"}, {"GYLXBMX_BHDJ", "GYLXBMX_DL", "GYLXBMX_STQW"}.Select(Function(n) Value(f, n)))
                       Fill(f, "GYLXBMX_SSQW", "江河源头(示例)", "GYLXBMX_STQWMC", "示例江河源头")
+                      Assert.Equal("0", Value(f, "GYLXBMX_STQWMS"))
                       Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
                       Dim saved As DataRow = Rows("select bhdj, dwxz, dl, stqw, ssqw, qszmc, xbmj from GYLXBMX where cun='" & Village & "' and lb='0902' and xb='DM1'").Rows(0)
                       Assert.Equal({"11", "11", "180", "110", "江河源头(示例)", "录入户丙", "4"}, saved.ItemArray.Select(Function(o) CStr(o)))
