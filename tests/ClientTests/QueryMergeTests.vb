@@ -168,8 +168,8 @@ Public Class QueryMergeTests
     End Sub
 
     ' The two parcels of compartment 0902 queried under 小班数据查询, parcel 2 focused.
-    Private Sub OnParcel2(ByVal steps As Action(Of FormGYLDataQuery))
-        Exec(Root, Seed(1))
+    Private Sub OnParcel2(ByVal steps As Action(Of FormGYLDataQuery), ByVal ParamArray linked() As String)
+        Exec(Root, Seed(1).Concat(linked).ToArray())
         InApp(Sub(menu)
                   Dim q As FormGYLDataQuery = Query(menu, 1, "GYLXBMX_LB", "0902")
                   Dim rows As DataTable = Grid(q)
@@ -188,6 +188,20 @@ Public Class QueryMergeTests
         Assert.Equal(1, Rows(Root, "select * from GYLXBMX where lb='0902'").Count())
         Dim logLine As String = File.ReadAllLines(Path.Combine(Root, "data", "Log.txt")).Last()
         Assert.Matches("admin\s+9901010010010902-2\s+删除", logLine)
+    End Sub
+
+    ' Parcel 2 has its owner's compensation and a ranger who looks after it: the query shows the ranger, the
+    ' delete takes the compensation, the ranger and his parcel list with it.
+    <Fact>
+    Public Sub Delete_ParcelWithCompensationAndRanger_DeletesThemToo()
+        OnParcel2(Sub(q)
+                      Assert.Equal("查询员9901", Grid(q).Select("小班号='2'").Single()("护林员"))
+                      Press(q, "BTNDEL")
+                      Assert.Equal({"此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, Messages)
+                  End Sub,
+                  "insert into NHBCZJ (NHID,NF,NHXM,DWMC,XIANG,CUN,GLJB,FHMJ) values (9901," & Year & ",'查询乙'," & Village & ",'20',1)",
+                  Seed(3)(0), "insert into HLYghXBH (HLYID,GHXBH,NF) values (9901,'9901010010010902-2'," & Year & ")")
+        Assert.Equal("1|0|0|0", Rows(Root, "select (select count(*) from GYLXBMX where lb='0902'), (select count(*) from NHBCZJ where nhid=9901), (select count(*) from HLYJF where hlyid=9901), (select count(*) from HLYghXBH where hlyid=9901)").Select(Function(r) r(0) & "|" & r(1) & "|" & r(2) & "|" & r(3)).Single())
     End Sub
 
     <Fact>
@@ -215,10 +229,12 @@ Public Class QueryMergeTests
 
     ' The file to merge is the year database of a second app folder holding parcel 0902-1 (changed) and the new parcel
     ' 0902-3; the year database has 0902-1 and 0903-3, a parcel of the same number in another compartment.
+    ' 是 overwrites 0902-1, 否 keeps it, 取消导入 writes nothing.
     <Theory>
-    <InlineData("SimpleButtonYes", "合并后")>
-    <InlineData("SimpleButtonNo", "甲地")>
-    Public Sub Merge_FileWithANewAndAnExistingParcel_AddsTheNewOneAndOverwritesOnlyOnYes(ByVal answer As String, ByVal xdmOfParcel1 As String)
+    <InlineData("SimpleButtonYes", "数据导入完毕!", "0902-1|合并后,0902-3|丙地,0903-3|丁地")>
+    <InlineData("SimpleButtonNo", "数据导入完毕!", "0902-1|甲地,0902-3|丙地,0903-3|丁地")>
+    <InlineData("SimpleButtonCancel", "数据导入已被取消", "0902-1|甲地,0903-3|丁地")>
+    Public Sub Merge_FileWithANewAndAnExistingParcel_AsksOnlyForTheExistingOne(ByVal answer As String, ByVal state As String, ByVal parcels As String)
         Dim other As String = Root & "-other"
         For Each f As String In Directory.GetFiles(Root, "*", SearchOption.AllDirectories)
             Directory.CreateDirectory(Path.GetDirectoryName(other & f.Substring(Root.Length)))
@@ -245,12 +261,12 @@ Public Class QueryMergeTests
                                                                                prompts.Add(UI.Find(c, "Label1").Text)
                                                                                Press(c, answer)
                                                                            End Sub}})
-                                                   Assert.Equal("数据导入完毕!", UI.Find(f, "LabelState").Text)
+                                                   Assert.Equal(state, UI.Find(f, "LabelState").Text)
                                                    Press(f, "SimpleButtonClose")
                                                End Sub}})
                       Assert.Equal({"是否覆盖原小班数据中示例县示例乡示例村1号小班" & Year & "年的数据？"}, prompts)
                   End Sub)
-            Assert.Equal({"0902-1|" & xdmOfParcel1, "0902-3|丙地", "0903-3|丁地"}, Rows(Root, "select lb, xb, xdm from GYLXBMX where lb in ('0902','0903') order by lb, xb").Select(Function(r) r(0) & "-" & r(1) & "|" & r(2)))
+            Assert.Equal(parcels.Split(","c), Rows(Root, "select lb, xb, xdm from GYLXBMX where lb in ('0902','0903') order by lb, xb").Select(Function(r) r(0) & "-" & r(1) & "|" & r(2)))
         Finally
             Directory.Delete(other, True)
         End Try
