@@ -450,7 +450,7 @@ Public Class DataEntryTests
     End Sub
 
     <Fact>
-    Public Sub Compensation_SaveTwoReadBackDuplicateAndDelete()
+    Public Sub Compensation_SaveTwoReadBackUpdateDuplicateAndDelete()
         WithEntry(Sub(f)
                       AddParcel(f, "DE1", "录入户甲", "12.5")
                       AddParcel(f, "DE2", "录入户乙", "3")
@@ -467,6 +467,9 @@ Public Class DataEntryTests
                       Press(f, "btnAdd")
                       Choose(f, first)
                       Assert.Equal({"12.5", "10", "125"}, {"NHBCZJ_fhmj", "NHBCZJ_bcbz", "NHBCZJ_ysje"}.Select(Function(n) Value(f, n)))
+                      Pick(f, "NHBCZJ_bcbz", "12")
+                      Assert.Equal({"数据修改成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal(150.0, CDbl(Rows("select ysje from NHBCZJ where nhid=" & CStr(ids.Rows(0)(0))).Rows(0)(0)))
 
                       Press(f, "btnAdd")
                       FillCompensation(f, "录入户甲")
