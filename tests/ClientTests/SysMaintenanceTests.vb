@@ -106,6 +106,8 @@ Public Class SysMaintenanceTests
             book.Write(fs)
         End Using
         Maintain(Sub(sys)
+                     ' the file dialog starts in the copy, not in the folder it was left in last
+                     sys.GetType().GetProperty("OpenFileDialogImp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sys).InitialDirectory = Root
                      Modal(Sub() Click(sys, "SimpleButtonIpt"),
                            Sub(dialog) ChooseFile(dialog, xls),
                            Answer(DialogResult.OK))
@@ -304,13 +306,24 @@ Public Class SysMaintenanceTests
     End Sub
 
     ' Runs the click; each window that shows until it returns (a dialog or a message box, whose
-    ' text is kept in Messages) goes to the next handler, and every handler must be used.
+    ' text is kept in Messages) goes to the next handler, and every handler must be used. When the
+    ' next window has not come in 30 s, the windows shown since the click are closed, the top one
+    ' each second (the click may wait in one of them), and the test fails.
     Private Sub Modal(ByVal clickIt As Action, ByVal ParamArray handlers() As Action(Of Form))
-        Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim known As New HashSet(Of Form)(before)
         Dim used As Integer
         Dim failure As Exception = Nothing
+        Dim deadline As Date = Now.AddSeconds(30)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
+                                   If Now > deadline Then
+                                       Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso Not before.Contains(x))
+                                       If failure Is Nothing Then failure = New Exception("window " & (used + 1) & " of " & handlers.Length & " did not show in 30 s; open: " & If(top Is Nothing, "", top.GetType().Name & " " & top.Text) & " " & String.Join(" / ", Messages))
+                                       If top IsNot Nothing Then top.Close()
+                                       deadline = Now.AddSeconds(1)
+                                       Return
+                                   End If
                                    Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso Not known.Contains(x))
                                    If f Is Nothing Then Return
                                    known.Add(f)
@@ -325,13 +338,13 @@ Public Class SysMaintenanceTests
                                        If failure Is Nothing Then failure = ex
                                        If f.Visible Then f.Close()
                                    End Try
+                                   deadline = Now.AddSeconds(30)
                                    timer.Start()
                                End Sub
         timer.Start()
         Try
             clickIt()
             ' A window shown without waiting (Show) is handled after the click returns.
-            Dim deadline As Date = Now.AddSeconds(60)
             Do While used < handlers.Length AndAlso failure Is Nothing AndAlso Now < deadline
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)

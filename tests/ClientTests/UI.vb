@@ -28,35 +28,60 @@ Friend Module UI
     End Function
 
     ' Runs the steps on the UI thread and rethrows what they throw. The windows they leave open are
-    ' disposed, not closed: closing the main menu would end the program.
+    ' disposed, not closed: closing the main menu would end the program. A dialog left open for 60 s
+    ' (nothing answers it) is closed by the UI thread itself and fails the test, so the steps come back
+    ' and the next test finds the thread free.
     Sub Run(ByVal steps As Action)
         Dim failure As Exception = Nothing
+        Dim stuck As String = Nothing
         Dim done As New ManualResetEventSlim
         Work.Add(Sub()
+                     Dim shownSince As New Dictionary(Of Form, Date)
+                     Dim watchdog As New System.Windows.Forms.Timer With {.Interval = 1000}
+                     AddHandler watchdog.Tick, Sub()
+                                                   Dim dialogs As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Visible AndAlso w.Modal).Reverse().ToList()
+                                                   For Each f As Form In shownSince.Keys.Except(dialogs).ToList()
+                                                       shownSince.Remove(f)
+                                                   Next
+                                                   For Each f As Form In dialogs
+                                                       If Not shownSince.ContainsKey(f) Then shownSince(f) = Now
+                                                   Next
+                                                   ' The top one only: Mono can hang hiding a dialog that has another one open over it.
+                                                   Dim top As Form = dialogs.FirstOrDefault()
+                                                   If top IsNot Nothing AndAlso Now > shownSince(top).AddSeconds(60) Then
+                                                       If stuck Is Nothing Then stuck = top.GetType().Name & " """ & top.Text & """"
+                                                       shownSince(top) = Now
+                                                       top.Close()
+                                                   End If
+                                               End Sub
                      Try
+                         ' Mono's file dialog may start in the desktop folder (its last folder) and opens no file while that folder is missing.
+                         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
                          Environment.CurrentDirectory = AppBin
+                         watchdog.Start()
                          steps()
                      Catch ex As Exception
                          failure = ex
                      Finally
+                         watchdog.Dispose()
                          For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                              f.Dispose()
                          Next
                          done.Set()
                      End Try
                  End Sub)
-        If Not done.Wait(120000) Then
-            ' Stuck in a dialog: closing the dialogs frees the UI thread for the next test; if
+        If Not done.Wait(240000) Then
+            ' Still stuck: closing the top dialog from here may free the UI thread for the next test; if
             ' that fails, the next tests get a new UI thread.
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Modal).ToList()
-                f.BeginInvoke(New Action(AddressOf f.Close))
-            Next
-            If Not done.Wait(10000) Then
+            Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(w) w.Modal)
+            If top IsNot Nothing Then top.BeginInvoke(New Action(AddressOf top.Close))
+            If Not done.Wait(60000) Then
                 Work.CompleteAdding()
                 Work = StartWorker()
             End If
             Assert.True(False, "the UI thread did not finish")
         End If
+        Assert.True(stuck Is Nothing, "a dialog was left open for 60 s and closed: " & stuck & If(failure Is Nothing, "", " (" & failure.Message & ")"))
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
