@@ -29,10 +29,12 @@ namespace DevExpress.XtraNavBar
     {
         NavBarGroup activeGroup;
         public void BeginInit() { }
-        public void EndInit() { }
-        readonly Label caption = new Label { Dock = DockStyle.Top, Height = 22, TextAlign = System.Drawing.ContentAlignment.MiddleLeft };
+        // The designer sets ActiveGroup before the groups, their captions and containers exist: show it again once they do.
+        public void EndInit() { ActiveGroup = ActiveGroup; }
+        readonly Label caption = new Label { Dock = DockStyle.Top, Height = 22, TextAlign = System.Drawing.ContentAlignment.MiddleLeft, Padding = new Padding(4, 0, 0, 0),
+            BackColor = System.Drawing.SystemColors.ActiveCaption, ForeColor = System.Drawing.SystemColors.ActiveCaptionText };
 
-        public NavBarControl() { Controls.Add(caption); }
+        public NavBarControl() { Controls.Add(caption); caption.Font = new System.Drawing.Font(caption.Font, System.Drawing.FontStyle.Bold); }
 
         public NavGroupCollection Groups { get; } = new NavGroupCollection();
 
