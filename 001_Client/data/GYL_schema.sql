@@ -73,7 +73,7 @@ CREATE TABLE STQW (
   -- "select qwmc from STQW where lb='<生态区位 display name>'". Generated columns are skipped by positional INSERT,
   -- so FormQWAdd's 6-value INSERT still works. Keep the CASE in step with TS_CODEDICTIONARY class 生态区位分类, or drop
   -- this column and change the 3 queries to lbdm='<EditValue>'.
-  LB TEXT GENERATED ALWAYS AS (CASE LBDM WHEN '110' THEN '江河源头' WHEN '210' THEN '江河两岸' WHEN '310' THEN '国家级自然保护区' WHEN '320' THEN '自然遗产' WHEN '410' THEN '湿地' WHEN '420' THEN '水库' WHEN '510' THEN '边境地区' WHEN '520' THEN '示例区位520' WHEN '610' THEN '荒漠化和水土流失严重地区' WHEN '710' THEN '沿海防护林' WHEN '720' THEN '红树林' WHEN '730' THEN '海峡西岸' WHEN '810' THEN '原始林' WHEN '820' THEN '自然保护区' WHEN '830' THEN '重点保护树种天然林' WHEN '900' THEN '上述范围外的2001年试点面积' END) VIRTUAL,
+  LB TEXT GENERATED ALWAYS AS (CASE LBDM WHEN '110' THEN '江河源头' WHEN '210' THEN '江河两岸' WHEN '310' THEN '国家级自然保护区' WHEN '320' THEN '自然遗产' WHEN '410' THEN '湿地' WHEN '420' THEN '水库' WHEN '510' THEN '边境地区' WHEN '520' THEN '示例区位520' WHEN '610' THEN '荒漠化和水土流失严重地区' WHEN '710' THEN '沿海防护林' WHEN '720' THEN '红树林' WHEN '730' THEN '海峡西岸' WHEN '800' THEN '东北内蒙古重点国有林区' WHEN '810' THEN '原始林' WHEN '820' THEN '自然保护区' WHEN '830' THEN '重点保护树种天然林' WHEN '900' THEN '上述范围外的2001年试点面积' END) VIRTUAL,
   PRIMARY KEY (STQWMCID)
 );
 CREATE TABLE XMLB (

@@ -362,15 +362,15 @@ Public Class DataEntryTests
                       For Each c As String() In {New String() {"GYLXBMX_BHDJ", "11"}, New String() {"GYLXBMX_DWXZ", "11"}, New String() {"GYLXBMX_BAOHUDJ", "1"},
                                                  New String() {"GYLXBMX_TDQS", "2"}, New String() {"GYLXBMX_TDSYQS", "2"}, New String() {"GYLXBMX_LMQS", "2"},
                                                  New String() {"GYLXBMX_LMSYQS", "2"}, New String() {"GYLXBMX_DL", "180"}, New String() {"GYLXBMX_LZ", "111"},
-                                                 New String() {"GYLXBMX_SSFQ", "01"}, New String() {"GYLXBMX_STQW", "110"}}
+                                                 New String() {"GYLXBMX_SSFQ", "01"}, New String() {"GYLXBMX_STQW", "110"}, New String() {"GYLXBMX_GHXS", "10"}}
                           TypeCode(f, c(0), c(1))
                       Next
-                      Assert.Equal({"国家级重点(纳入补偿)", "灌丛地", "江河源头"}, {"GYLXBMX_BHDJ", "GYLXBMX_DL", "GYLXBMX_STQW"}.Select(Function(n) Value(f, n)))
+                      Assert.Equal({"国家级重点(纳入补偿)", "灌丛地", "江河源头", "示例单位性质11", "统一管护"}, {"GYLXBMX_BHDJ", "GYLXBMX_DL", "GYLXBMX_STQW", "GYLXBMX_DWXZ", "GYLXBMX_GHXS"}.Select(Function(n) Value(f, n)))
                       Fill(f, "GYLXBMX_SSQW", "江河源头(示例)", "GYLXBMX_STQWMC", "示例江河源头")
                       Assert.Equal("0", Value(f, "GYLXBMX_STQWMS"))
                       Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
-                      Dim saved As DataRow = Rows("select bhdj, dwxz, dl, stqw, ssqw, qszmc, xbmj from GYLXBMX where cun='" & Village & "' and lb='0902' and xb='DM1'").Rows(0)
-                      Assert.Equal({"11", "11", "180", "110", "江河源头(示例)", "录入户丙", "4"}, saved.ItemArray.Select(Function(o) CStr(o)))
+                      Dim saved As DataRow = Rows("select bhdj, dwxz, dl, stqw, ssqw, qszmc, xbmj, ghxs from GYLXBMX where cun='" & Village & "' and lb='0902' and xb='DM1'").Rows(0)
+                      Assert.Equal({"11", "11", "180", "110", "江河源头(示例)", "录入户丙", "4", "10"}, saved.ItemArray.Select(Function(o) CStr(o)))
 
                       Fill(f, "GYLXBMX_XB", "DM1", "GYLXBMX_XBMJ", "4", "GYLXBMX_ZBGD", "0.6")
                       Assert.Equal({"示例二村已存在年份为2026年，林班为0902，小班为DM1的信息！"}, Boxes(f, "btnSave"))
