@@ -119,11 +119,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Shadows Function ExecuteReader() As OleDbDataReader
-            Return ExecuteReader(CommandBehavior.Default)
-        End Function
-
-        Public Shadows Function ExecuteReader(ByVal behavior As CommandBehavior) As OleDbDataReader
-            Return DirectCast(ExecuteDbDataReader(behavior), OleDbDataReader)
+            Return DirectCast(ExecuteDbDataReader(CommandBehavior.Default), OleDbDataReader)
         End Function
 
         Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As Common.DbDataReader

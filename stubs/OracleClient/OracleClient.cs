@@ -1,5 +1,4 @@
 // Stand-in for System.Data.OracleClient (Oracle's ADO.NET provider): the data lives in a SQLite file, through Mono.Data.Sqlite.
-using System.Collections;
 using System.Data.Common;
 using System.IO;
 using Mono.Data.Sqlite;
@@ -13,9 +12,6 @@ namespace System.Data.OracleClient
 
         readonly SqliteConnection inner = new SqliteConnection();
         string connectionString = "";
-
-        public OracleConnection() { }
-        public OracleConnection(string connectionString) { ConnectionString = connectionString; }
 
         public override string ConnectionString { get => connectionString; set => connectionString = value ?? ""; }
         public override string Database => "";
@@ -48,7 +44,6 @@ namespace System.Data.OracleClient
         readonly SqliteCommand inner = new SqliteCommand();
         OracleConnection connection;
 
-        public OracleCommand() { }
         public OracleCommand(string commandText, OracleConnection connection) { CommandText = commandText; this.connection = connection; }
 
         public override string CommandText { get => inner.CommandText; set => inner.CommandText = value; }
@@ -71,50 +66,11 @@ namespace System.Data.OracleClient
         protected override DbParameter CreateDbParameter() => inner.CreateParameter();
         public override int ExecuteNonQuery() => Bound().ExecuteNonQuery();
         public override object ExecuteScalar() => Bound().ExecuteScalar();
-        protected override DbDataReader ExecuteDbDataReader(CommandBehavior behavior) => new OracleDataReader(Bound().ExecuteReader(behavior));
-        public new OracleDataReader ExecuteReader() => (OracleDataReader)ExecuteDbDataReader(CommandBehavior.Default);
-        public new OracleDataReader ExecuteReader(CommandBehavior behavior) => (OracleDataReader)ExecuteDbDataReader(behavior);
+        protected override DbDataReader ExecuteDbDataReader(CommandBehavior behavior) => Bound().ExecuteReader(behavior);
     }
 
-    public sealed class OracleDataReader : DbDataReader
-    {
-        readonly SqliteDataReader inner;
-        internal OracleDataReader(SqliteDataReader reader) { inner = reader; }
-
-        public override int Depth => inner.Depth;
-        public override int FieldCount => inner.FieldCount;
-        public override bool HasRows => inner.HasRows;
-        public override bool IsClosed => inner.IsClosed;
-        public override int RecordsAffected => inner.RecordsAffected;
-        public override object this[int ordinal] => inner[ordinal];
-        public override object this[string name] => inner[name];
-        public override bool GetBoolean(int ordinal) => inner.GetBoolean(ordinal);
-        public override byte GetByte(int ordinal) => inner.GetByte(ordinal);
-        public override long GetBytes(int ordinal, long dataOffset, byte[] buffer, int bufferOffset, int length) => inner.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length);
-        public override char GetChar(int ordinal) => inner.GetChar(ordinal);
-        public override long GetChars(int ordinal, long dataOffset, char[] buffer, int bufferOffset, int length) => inner.GetChars(ordinal, dataOffset, buffer, bufferOffset, length);
-        public override string GetDataTypeName(int ordinal) => inner.GetDataTypeName(ordinal);
-        public override DateTime GetDateTime(int ordinal) => inner.GetDateTime(ordinal);
-        public override decimal GetDecimal(int ordinal) => inner.GetDecimal(ordinal);
-        public override double GetDouble(int ordinal) => inner.GetDouble(ordinal);
-        public override IEnumerator GetEnumerator() => inner.GetEnumerator();
-        public override Type GetFieldType(int ordinal) => inner.GetFieldType(ordinal);
-        public override float GetFloat(int ordinal) => inner.GetFloat(ordinal);
-        public override Guid GetGuid(int ordinal) => inner.GetGuid(ordinal);
-        public override short GetInt16(int ordinal) => inner.GetInt16(ordinal);
-        public override int GetInt32(int ordinal) => inner.GetInt32(ordinal);
-        public override long GetInt64(int ordinal) => inner.GetInt64(ordinal);
-        public override string GetName(int ordinal) => inner.GetName(ordinal);
-        public override int GetOrdinal(string name) => inner.GetOrdinal(name);
-        public override DataTable GetSchemaTable() => inner.GetSchemaTable();
-        public override string GetString(int ordinal) => inner.GetString(ordinal);
-        public override object GetValue(int ordinal) => inner.GetValue(ordinal);
-        public override int GetValues(object[] values) => inner.GetValues(values);
-        public override bool IsDBNull(int ordinal) => inner.IsDBNull(ordinal);
-        public override bool NextResult() => inner.NextResult();
-        public override bool Read() => inner.Read();
-        public override void Close() => inner.Close();
-    }
+    // Only named as the return type of UserInfo.GetWidgetPrivilegeReader, which nothing calls.
+    public class OracleDataReader { }
 
     // Oracle's DECODE(expr, search1, result1, ..., [default]): the result of the first search equal to expr (NULL matches NULL).
     [SqliteFunction(Name = "decode", Arguments = -1, FuncType = FunctionType.Scalar)]

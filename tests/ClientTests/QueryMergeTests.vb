@@ -12,18 +12,12 @@ Public Class QueryMergeTests
     Implements IDisposable
 
     Private Const Village As String = "'990101','990101001','990101001001'"
-    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "querymerge-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Root As String = UI.CopyApp("querymerge")
     Private ReadOnly Year As String
     Private ReadOnly Messages As New List(Of String)
     Private ReadOnly Seen As New HashSet(Of Form)
 
     Public Sub New()
-        Dim app As String = Path.GetDirectoryName(UI.AppBin)
-        For Each f As String In Directory.GetFiles(Path.Combine(app, "config")).Concat(Directory.GetFiles(Path.Combine(app, "data"), "GYL2*.mdb"))
-            Directory.CreateDirectory(Path.GetDirectoryName(Root & f.Substring(app.Length)))
-            File.Copy(f, Root & f.Substring(app.Length))
-        Next
-        Directory.CreateDirectory(Path.Combine(Root, "bin"))
         Year = File.ReadAllLines(Path.Combine(Root, "config", "SYS.config"))(0).Trim()
     End Sub
 
@@ -235,12 +229,7 @@ Public Class QueryMergeTests
     <InlineData("SimpleButtonNo", "数据导入完毕!", "0902-1|甲地,0902-3|丙地,0903-3|丁地")>
     <InlineData("SimpleButtonCancel", "数据导入已被取消", "0902-1|甲地,0903-3|丁地")>
     Public Sub Merge_FileWithANewAndAnExistingParcel_AsksOnlyForTheExistingOne(ByVal answer As String, ByVal state As String, ByVal parcels As String)
-        Dim other As String = Root & "-other"
-        For Each f As String In Directory.GetFiles(Root, "*", SearchOption.AllDirectories)
-            Directory.CreateDirectory(Path.GetDirectoryName(other & f.Substring(Root.Length)))
-            File.Copy(f, other & f.Substring(Root.Length))
-        Next
-        Directory.CreateDirectory(Path.Combine(other, "bin"))
+        Dim other As String = UI.CopyApp("querymerge-other")
         Try
             Exec(other, "delete from GYLXBMX", Parcel("1", "查询甲", "合并后"), Parcel("3", "合并丙", "丙地"))
             Exec(Root, Parcel("1", "查询甲", "甲地"), Parcel("3", "查询丁", "丁地", "0903"))

@@ -85,6 +85,18 @@ Friend Module UI
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ' A copy of the app folder in temp for a test to run in (its config, year database and an empty bin); returns its path.
+    Function CopyApp(ByVal name As String) As String
+        Dim app As String = Path.GetDirectoryName(AppBin)
+        Dim root As String = Path.Combine(Path.GetTempPath(), name & "-" & Guid.NewGuid().ToString("N"))
+        For Each f As String In Directory.GetFiles(Path.Combine(app, "config")).Concat(Directory.GetFiles(Path.Combine(app, "data"), "*.mdb"))
+            Directory.CreateDirectory(Path.GetDirectoryName(root & f.Substring(app.Length)))
+            File.Copy(f, root & f.Substring(app.Length))
+        Next
+        Directory.CreateDirectory(Path.Combine(root, "bin"))
+        Return root
+    End Function
+
     Function Find(ByVal root As Control, ByVal name As String) As Control
         For Each c As Control In root.Controls
             If c.Name = name Then Return c

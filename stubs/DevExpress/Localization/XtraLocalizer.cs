@@ -18,7 +18,7 @@ namespace DevExpress.Utils.Localization {
 		}
 
 		// The default text: the id's [Description], or else its name.
-		public static string DefaultString(T id) {
+		static string DefaultString(T id) {
 			FieldInfo f = typeof(T).GetField(id.ToString());
 			DescriptionAttribute d = f != null ? f.GetCustomAttribute<DescriptionAttribute>() : null;
 			return d != null ? d.Description : id.ToString();

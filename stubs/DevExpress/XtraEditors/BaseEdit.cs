@@ -1,5 +1,6 @@
 // Stand-in for DevExpress.XtraEditors.BaseEdit: a plain control holding one inner WinForms control, with EditValue/EditValueChanged.
 using System;
+using System.Collections;
 using System.ComponentModel;
 using System.Windows.Forms;
 using DevExpress.Utils;
@@ -60,6 +61,16 @@ namespace DevExpress.XtraEditors
             if (Updating || Equals(editValue, value)) return;
             editValue = value;
             OnEditValueChanged();
+        }
+
+        /// <summary>The index of the item equal to the value or showing as the same text; -1 for none or a null value.</summary>
+        protected static int IndexOfValue(IList items, object value)
+        {
+            if (value == null || value is DBNull) return -1;
+            string s = Convert.ToString(value);
+            for (int i = 0; i < items.Count; i++)
+                if (Equals(items[i], value) || Convert.ToString(items[i]) == s) return i;
+            return -1;
         }
 
         protected virtual void OnEditValueChanged() { if (!properties.IsLoading) EditValueChanged?.Invoke(this, EventArgs.Empty); }

@@ -40,19 +40,10 @@ namespace DevExpress.XtraEditors
 
         protected override void ShowEditValue()
         {
-            int i = IndexOfValue(EditValue);
+            int i = IndexOfValue(Box.Items, EditValue);
             if (i >= 0) { Box.SelectedIndex = i; return; }
             Box.SelectedIndex = -1;
             Box.Text = EditValue == null || EditValue is DBNull ? "" : Convert.ToString(EditValue);
-        }
-
-        int IndexOfValue(object value)
-        {
-            if (value == null || value is DBNull) return -1;
-            string s = Convert.ToString(value);
-            for (int i = 0; i < Box.Items.Count; i++)
-                if (Equals(Box.Items[i], value) || Convert.ToString(Box.Items[i]) == s) return i;
-            return -1;
         }
 
         protected override void ApplyProperties()

@@ -16,6 +16,6 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
 
         /// <summary>With no data source (items added one by one), the selected item itself.</summary>
-        public new object SelectedValue { get => DataSource == null ? SelectedItem : base.SelectedValue; set => base.SelectedValue = value; }
+        public new object SelectedValue => DataSource == null ? SelectedItem : base.SelectedValue;
     }
 }

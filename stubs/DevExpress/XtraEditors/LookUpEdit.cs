@@ -22,16 +22,7 @@ namespace DevExpress.XtraEditors
         ComboBox Box => (ComboBox)Inner;
         public new RepositoryItemLookUpEdit Properties => (RepositoryItemLookUpEdit)base.Properties;
 
-        protected override void ShowEditValue() => Box.SelectedIndex = IndexOfValue(EditValue);
-
-        int IndexOfValue(object value)
-        {
-            if (value == null || value is DBNull) return -1;
-            string s = Convert.ToString(value);
-            for (int i = 0; i < values.Count; i++)
-                if (Equals(values[i], value) || Convert.ToString(values[i]) == s) return i;
-            return -1;
-        }
+        protected override void ShowEditValue() => Box.SelectedIndex = IndexOfValue(values, EditValue);
 
         protected override void ApplyProperties()
         {
@@ -52,7 +43,7 @@ namespace DevExpress.XtraEditors
                     values.Add(Field(row, Properties.ValueMember));
                     Box.Items.Add(Convert.ToString(Field(row, Properties.DisplayMember)));
                 }
-            Box.SelectedIndex = IndexOfValue(EditValue);
+            Box.SelectedIndex = IndexOfValue(values, EditValue);
         }
 
         static object Field(object row, string member)

@@ -15,7 +15,7 @@ namespace DevExpress.XtraGrid
 {
     public partial class GridControl : Control, ISupportInitialize, INavigatableControl
     {
-        public const int InvalidRowHandle = int.MinValue;
+        internal const int InvalidRowHandle = int.MinValue;
         readonly DataGridView grid = new DataGridView
         {
             Dock = DockStyle.Fill, AutoGenerateColumns = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
@@ -133,7 +133,6 @@ namespace DevExpress.XtraGrid
     {
         readonly GridControl grid;
         internal ViewRepositoryCollection(GridControl grid) { this.grid = grid; }
-        public BaseView this[int index] => (BaseView)List[index];
         public void Add(BaseView view) { if (!List.Contains(view)) { List.Add(view); view.GridControl = grid; } }
         public void AddRange(BaseView[] views) { foreach (var v in views) Add(v); }
     }

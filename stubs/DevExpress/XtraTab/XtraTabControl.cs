@@ -1,6 +1,5 @@
 // Stand-in for DevExpress.XtraTab (XtraTabControl, XtraTabPage, page collection, TabPageChangedEventArgs): a TabControl of TabPages.
 using System;
-using System.Collections;
 using System.Windows.Forms;
 
 namespace DevExpress.XtraTab
@@ -33,18 +32,14 @@ namespace DevExpress.XtraTab
 
     public delegate void TabPageChangedEventHandler(object sender, TabPageChangedEventArgs e);
 
-    public class XtraTabPageCollection : IEnumerable
+    public class XtraTabPageCollection
     {
         readonly XtraTabControl owner;
         internal XtraTabPageCollection(XtraTabControl owner) { this.owner = owner; }
-        public int Count => owner.Controls.Count;
-        public XtraTabPage this[int index] => (XtraTabPage)owner.Controls[index];
         public void Add(XtraTabPage page) { if (page.Parent != owner) owner.Controls.Add(page); }
         public void AddRange(XtraTabPage[] pages) { foreach (var p in pages) Add(p); }
         // Mono leaves the page that becomes selected by a removal hidden.
         public void Remove(XtraTabPage page) { owner.Controls.Remove(page); owner.SelectedTab?.Show(); }
-        public int IndexOf(XtraTabPage page) => owner.Controls.IndexOf(page);
-        public IEnumerator GetEnumerator() => owner.Controls.GetEnumerator();
     }
 
     public class XtraTabControl : TabControl, System.ComponentModel.ISupportInitialize

@@ -11,9 +11,8 @@ namespace DevExpress.XtraEditors.Controls
 
     public class EditorButton
     {
-        public EditorButton() { }
         public EditorButton(ButtonPredefines kind) { Kind = kind; }
-        public ButtonPredefines Kind { get; set; } = ButtonPredefines.Ellipsis;
+        public ButtonPredefines Kind { get; }
     }
 
     public class LookUpColumnInfo
@@ -26,10 +25,9 @@ namespace DevExpress.XtraEditors.Controls
 
     public class RadioGroupItem
     {
-        public RadioGroupItem() { }
         public RadioGroupItem(object value, string description) { Value = value; Description = description; }
-        public object Value { get; set; }
-        public string Description { get; set; }
+        public object Value { get; }
+        public string Description { get; }
     }
 
     /// <summary>A list that tells its owner when it changes.</summary>
@@ -37,10 +35,8 @@ namespace DevExpress.XtraEditors.Controls
     {
         public event EventHandler Changed;
         public T this[int index] => (T)List[index];
-        public virtual int Add(T item) => List.Add(item);
+        public int Add(T item) => List.Add(item);
         public void AddRange(T[] items) { foreach (var i in items) List.Add(i); }
-        public int IndexOf(T item) => List.IndexOf(item);
-        public void Remove(T item) => List.Remove(item);
         protected override void OnInsertComplete(int index, object value) => Changed?.Invoke(this, EventArgs.Empty);
         protected override void OnRemoveComplete(int index, object value) => Changed?.Invoke(this, EventArgs.Empty);
         protected override void OnClearComplete() => Changed?.Invoke(this, EventArgs.Empty);

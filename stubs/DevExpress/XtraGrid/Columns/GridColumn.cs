@@ -68,8 +68,6 @@ namespace DevExpress.XtraGrid.Columns
         readonly ColumnView view;
         internal GridColumnCollection(ColumnView view) { this.view = view; }
 
-        public GridColumn this[int index] => (GridColumn)List[index];
-
         /// <summary>The column bound to this field, or Nothing.</summary>
         public GridColumn this[string fieldName]
         {

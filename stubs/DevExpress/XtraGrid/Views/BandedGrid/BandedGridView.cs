@@ -11,7 +11,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
 {
     public class BandedGridColumn : GridColumn
     {
-        public GridBand OwnerBand { get; internal set; }
+        internal GridBand OwnerBand { get; set; }
     }
 
     public class GridBand : Component
@@ -24,7 +24,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         public int RowCount { get; set; } = 1;
         public StringAlignment ImageAlignment { get; set; }
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
-        public GridBand ParentBand { get; internal set; }
+        internal GridBand ParentBand { get; set; }
         public GridBandCollection Children { get; }
         public GridBandColumnCollection Columns { get; }
     }
@@ -33,7 +33,6 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         readonly GridBand band;
         internal GridBandColumnCollection(GridBand band) { this.band = band; }
-        public BandedGridColumn this[int index] => (BandedGridColumn)List[index];
         public int Add(BandedGridColumn column) => List.Add(column);
         protected override void OnInsertComplete(int index, object value) => ((BandedGridColumn)value).OwnerBand = band;
     }
@@ -42,8 +41,6 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         readonly GridBand parent;
         internal GridBandCollection(GridBand parent) { this.parent = parent; }
-        public GridBand this[int index] => (GridBand)List[index];
-        public int Add(GridBand band) => List.Add(band);
         public void AddRange(GridBand[] bands) { foreach (var b in bands) List.Add(b); }
         protected override void OnInsertComplete(int index, object value) => ((GridBand)value).ParentBand = parent;
     }
