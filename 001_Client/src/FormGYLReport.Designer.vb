@@ -124,11 +124,12 @@ Partial Class FormGYLReport
         'SimpleButtonView
         '
         Me.SimpleButtonView.Enabled = False
-        Me.SimpleButtonView.Location = New System.Drawing.Point(664, 8)
+        Me.SimpleButtonView.Location = New System.Drawing.Point(472, 16)
         Me.SimpleButtonView.Name = "SimpleButtonView"
         Me.SimpleButtonView.Size = New System.Drawing.Size(64, 23)
         Me.SimpleButtonView.TabIndex = 415
         Me.SimpleButtonView.Text = "打印预览"
+        Me.SimpleButtonView.Visible = False
         '
         'SimpleButtonXls
         '

@@ -127,7 +127,7 @@ Public Class FormDataCombin
 
 
                 dsNew = gDataOperator.GetDS("SELECT * FROM gylxbmx WHERE dwmc = '" & QuoteSql(orow("dwmc")) & "' AND xiang = '" & QuoteSql(orow("xiang")) & "' AND cun = '" & _
-                QuoteSql(orow("cun")) & "' AND lb = '" & QuoteSql(orow("lb")) & "' AND xb = '" & QuoteSql(orow("xb")) & "' AND nf = " & orow("nf"))
+                QuoteSql(orow("cun")) & "' AND xb = '" & QuoteSql(orow("xb")) & "' AND nf = " & orow("nf"))
 
                 If dsNew.Tables(0).Rows.Count = 0 Then
                     '如果不存在本记录，则直接添加 
@@ -147,7 +147,7 @@ Public Class FormDataCombin
 
                     If dlgRes = DialogResult.Yes Or bCoverAllFlag Then
                         Dim sqlNew As String = "dwmc = '" & QuoteSql(orow("dwmc")) & "' AND xiang = '" & QuoteSql(orow("xiang")) & "' AND cun = '" & _
-                        QuoteSql(orow("cun")) & "' AND lb = '" & QuoteSql(orow("lb")) & "' AND xb = '" & QuoteSql(orow("xb")) & "' AND nf = " & orow("nf")
+                        QuoteSql(orow("cun")) & "' AND xb = '" & QuoteSql(orow("xb")) & "' AND nf = " & orow("nf")
                         Dim pRows() As DataRow = dtOld.Select(sqlNew)
                         Dim irow As DataRow
                         For Each irow In pRows

@@ -111,7 +111,7 @@ Partial Public Class LandDetailInputControl
         Me.GYLXBMX_XB.Properties.Appearance.ForeColor = Color.Black
     End Sub
 
-    Private Sub GYLXBMX_ZU_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GYLXBMX_ZU_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZuComboBox.GotFocus
         Me.ZuComboBox.Properties.Appearance.ForeColor = Color.Black
     End Sub
 

@@ -79,7 +79,7 @@ Public Class SQLStringOperatorAccess
                                     Return enumQueryRange.enumThisAndNext
                                 End If
                             Next
-                        Case enumDistLevel.LevelVillege
+                        Case enumDistLevel.LevelTownship
                             For i = 1 To nCount
                                 If distHigh(i).Substring(0, 9) = distLow.Substring(0, 9) Then
                                     Return enumQueryRange.enumThisAndNext

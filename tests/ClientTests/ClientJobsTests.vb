@@ -52,7 +52,10 @@ Public Class ClientJobsTests
         UI.Run(Sub()
                    UI.LogIn("admin", "admin")
                    Dim menu As FormSampleInterface = UI.Shown(Of FormSampleInterface)()
-                   Assert.True(UI.Opens(CType(UI.Find(menu, button), Button), window))
+                   UI.Press(menu, button, Sub(f)
+                                              Assert.Equal(window, f.GetType().Name)
+                                              f.Close()
+                                          End Sub)
                End Sub)
     End Sub
 

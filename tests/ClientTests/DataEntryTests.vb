@@ -8,52 +8,41 @@ Public Class DataEntryTests
     Private Const Township As String = "990101001"
     Private Const Village As String = "990101001002" ' 示例二村: the rows these tests make are theirs
 
+    Private Shared ReadOnly App As String = Path.GetDirectoryName(UI.AppBin)
+    Private Shared ReadOnly Yes As Action(Of Form) = UI.Answer(DialogResult.Yes)
+
     ' Opens 数据录入 from the main menu, picks township and village and runs the steps in the modal
     ' entry window, which is closed afterwards. The village's rows are removed before and after.
     Private Shared Sub WithEntry(ByVal steps As Action(Of FormGYLInputMain))
         UI.Run(Sub()
                    Cleanup()
                    UI.LogIn("admin", "admin")
-                   Dim failure As Exception = Nothing
-                   Dim timer As New Timer With {.Interval = 100}
-                   AddHandler timer.Tick, Sub()
-                                              Dim f As FormGYLInputMain = UI.Shown(Of FormGYLInputMain)()
-                                              If f Is Nothing Then Return
-                                              timer.Stop()
-                                              Try
-                                                  Pick(f, "GYLXBMX_XIANG", Township)
-                                                  Pick(f, "GYLXBMX_CUN", Village)
-                                                  steps(f)
-                                              Catch ex As Exception
-                                                  failure = ex
-                                              End Try
-                                              f.Close()
-                                          End Sub
-                   timer.Start()
-                   Press(UI.Shown(Of FormSampleInterface)(), "InputButton")
-                   Cleanup()
-                   If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+                   Try
+                       UI.Press(UI.Shown(Of FormSampleInterface)(), "InputButton",
+                                Sub(f)
+                                    Try
+                                        Pick(f, "GYLXBMX_XIANG", Township)
+                                        Pick(f, "GYLXBMX_CUN", Village)
+                                        steps(CType(f, FormGYLInputMain))
+                                    Finally
+                                        f.Close()
+                                    End Try
+                                End Sub)
+                   Finally
+                       Cleanup()
+                   End Try
                End Sub)
     End Sub
 
     Private Shared Sub Cleanup()
         For Each t As String In {"GYLXBMX", "NHBCZJ", "HLYJF"}
-            Execute("delete from " & t & " where cun='" & Village & "'")
+            Sql(App, "delete from " & t & " where cun=?", Village)
         Next
-        Execute("delete from HLYghXBH where ghxbh like '" & Village & "%'")
-        Execute("delete from JGRJF where jgrxm like '录入%'")
-        Execute("delete from FYBZJF where xiang='990101002'")
-        Execute("delete from GGGLZCXM where ggzb like '录入%'")
-        Execute("delete from BHGLQK where ajcs=97")
-    End Sub
-
-    ' The year database through the program's own local data layer (005), for checks and cleanup.
-    Private Shared Function Rows(ByVal sql As String) As DataTable
-        Return New Quanevo.MIS.DataOperator.DataOperatorLocal().GetDS(sql).Tables(0)
-    End Function
-
-    Private Shared Sub Execute(ByVal sql As String)
-        Assert.True(New Quanevo.MIS.DataOperator.DataOperatorLocal().ExecuteSQL(sql), sql)
+        Sql(App, "delete from HLYghXBH where ghxbh like ?", Village & "%")
+        Sql(App, "delete from JGRJF where jgrxm like ?", "录入%")
+        Sql(App, "delete from FYBZJF where xiang=?", "990101002")
+        Sql(App, "delete from GGGLZCXM where ggzb like ?", "录入%")
+        Sql(App, "delete from BHGLQK where ajcs=?", 97)
     End Sub
 
     ' Sets an editor's value as a pick or an entry by the user would.
@@ -67,56 +56,6 @@ Public Class DataEntryTests
     Private Shared Function Value(ByVal root As Control, ByVal name As String) As String
         Dim c As Object = UI.Find(root, name)
         Return CStr(c.EditValue & "")
-    End Function
-
-    Private Shared Sub Press(ByVal root As Control, ByVal name As String)
-        CType(UI.Find(root, name), Button).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ' Presses the button, answering each message box it raises (Yes/OK, or the given answer), and
-    ' returns the boxes' texts. A window of the class named by dialog is handed to onDialog (after the
-    ' tick, so boxes it raises are answered too).
-    Private Shared Depth As Integer ' only the innermost Boxes answers
-
-    Private Shared Function Boxes(ByVal root As Control, ByVal button As String, Optional ByVal answer As DialogResult = DialogResult.Yes,
-                                  Optional ByVal dialog As String = Nothing, Optional ByVal onDialog As Action(Of Form) = Nothing) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim seen As New HashSet(Of Form)
-        Dim failure As Exception = Nothing
-        Depth += 1
-        Dim mine As Integer = Depth
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   If Depth <> mine Then Return
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not f.Visible OrElse Not seen.Add(f) Then Continue For
-                                       If f.GetType().Name = "MessageBoxForm" Then
-                                           texts.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                                           f.DialogResult = answer
-                                       ElseIf f.GetType().Name = dialog Then
-                                           f.BeginInvoke(New Action(Sub()
-                                                                        Try
-                                                                            onDialog(f)
-                                                                        Catch ex As Exception
-                                                                            failure = ex
-                                                                            f.Close()
-                                                                        End Try
-                                                                    End Sub))
-                                       Else
-                                           seen.Remove(f)
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            Press(root, button)
-        Finally
-            timer.Stop()
-            Depth -= 1
-        End Try
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-        Return texts
     End Function
 
     Private Shared Function Listed(ByVal f As FormGYLInputMain) As List(Of String)
@@ -145,21 +84,17 @@ Public Class DataEntryTests
     End Sub
 
     Private Shared Sub AddParcel(ByVal f As FormGYLInputMain, ByVal xb As String, ByVal owner As String, ByVal area As String)
-        Press(f, "btnXiaoban")
+        UI.Press(f, "btnXiaoban")
         FillParcel(f, xb, owner, area)
-        Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+        Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
     End Sub
-
-    Private Shared Function Count(ByVal sql As String) As Integer
-        Return Rows(sql).Rows.Count
-    End Function
 
     <Fact>
     Public Sub Parcel_SaveTwoReadBackUpdateDuplicateAndDelete()
         WithEntry(Sub(f)
                       AddParcel(f, "DE1", "录入户甲", "12.5")
                       FillParcel(f, "DE2", "录入户乙", "3")
-                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
                       Assert.Equal({"0901DE1", "0901DE2"}, Listed(f))
                       Pick(f, "GYLXBMX_CUN", "990101001001")
                       Assert.DoesNotContain("0901DE1", Listed(f))
@@ -167,17 +102,17 @@ Public Class DataEntryTests
                       Choose(f, "0901DE1")
                       Assert.Equal({"录入户甲", "12.5", "180", "示例江河源头"}, {"GYLXBMX_QSZMC", "GYLXBMX_XBMJ", "GYLXBMX_DL", "GYLXBMX_STQWMC"}.Select(Function(n) Value(f, n)))
                       Pick(f, "GYLXBMX_XBMJ", "13")
-                      Assert.Equal({"数据修改成功！"}, Boxes(f, "btnSave"))
-                      Assert.Equal(13.0, CDbl(Rows("select xbmj from GYLXBMX where cun='" & Village & "' and xb='DE1'").Rows(0)(0)))
+                      Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
+                      Assert.Equal(13.0, CDbl(Sql(App, "select xbmj from GYLXBMX where cun=? and xb=?", Village, "DE1").Rows(0)(0)))
 
-                      Press(f, "btnAdd")
+                      UI.Press(f, "btnAdd")
                       FillParcel(f, "DE1", "录入户甲", "1")
-                      Assert.Equal({"示例二村已存在年份为2026年，林班为0901，小班为DE1的信息！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"示例二村已存在年份为2026年，林班为0901，小班为DE1的信息！"}, UI.Press(f, "btnSave", Yes))
 
-                      Press(f, "btnAdd")
+                      UI.Press(f, "btnAdd")
                       Choose(f, "0901DE2")
-                      Assert.Equal({"是否删除此信息？", "删除成功！"}, Boxes(f, "btnDelete"))
-                      Assert.Equal(0, Count("select * from GYLXBMX where cun='" & Village & "' and xb='DE2'"))
+                      Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
+                      Assert.Equal(0, Sql(App, "select * from GYLXBMX where cun=? and xb=?", Village, "DE2").Rows.Count)
                       Assert.Equal({"0901DE1"}, Listed(f))
                       Assert.Contains(Village & "0901-DE2            删除", File.ReadAllText(Path.Combine(UI.AppBin, "..", "data", "Log.txt"), Text.Encoding.Default))
                   End Sub)
@@ -185,11 +120,11 @@ Public Class DataEntryTests
 
     ' 护林员经费 for a ranger: level 国家级重点(纳入补偿), the parcel ticked in 浏览小班 (township and
     ' village opened in the tree), rate 2 per mu.
-    Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal xb As String) As List(Of String)
-        Press(f, "btnhlyjf")
+    Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal xb As String) As String()
+        UI.Press(f, "btnhlyjf")
         Fill(f, "HLYJF_gljb", "11", "HLYJF_hlyxm", name)
-        Boxes(f, "choose_xiaoban", dialog:="xiaoban_ChooseWin",
-              onDialog:=Sub(w)
+        UI.Press(f, "choose_xiaoban",
+                 Sub(w)
                             Dim tree As TreeView = CType(UI.Find(w, "xiaoban_treeview"), TreeView)
                             Dim town As TreeNode = tree.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Township)
                             town.Expand()
@@ -199,10 +134,10 @@ Public Class DataEntryTests
                                 n.Checked = (CStr(n.Tag) = Village & "0901-" & xb)
                             Next
                             UI.Find(w, "SaveBtn").Select()
-                            Press(w, "SaveBtn")
+                            UI.Press(w, "SaveBtn")
                         End Sub)
         Pick(f, "TextEditBiaoZhun", "2")
-        Return Boxes(f, "btnSave")
+        Return UI.Press(f, "btnSave", Yes)
     End Function
 
     <Fact>
@@ -212,7 +147,7 @@ Public Class DataEntryTests
                       AddParcel(f, "DE2", "录入户乙", "3")
                       Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员甲", "DE1"))
                       Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员乙", "DE2"))
-                      Dim ids As DataTable = Rows("select hlyid, hlgz from HLYJF where cun='" & Village & "' order by hlyid")
+                      Dim ids As DataTable = Sql(App, "select hlyid, hlgz from HLYJF where cun=? order by hlyid", Village)
                       Assert.Equal({25.0, 6.0}, ids.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(1))))
                       Dim first As String = "录入员甲(" & CStr(ids.Rows(0)(0)) & ")", second As String = "录入员乙(" & CStr(ids.Rows(1)(0)) & ")"
                       Assert.Equal({first, second}, Listed(f))
@@ -220,17 +155,17 @@ Public Class DataEntryTests
                       Choose(f, first)
                       Assert.Equal({Village & "0901-DE1", "12.5", "25"}, {"HLYJFghxbh", "HLYJF_hlmj", "HLYJF_hlgz"}.Select(Function(n) Value(f, n)))
                       Pick(f, "HLYJF_zrqh", "一组")
-                      Assert.Equal({"数据修改成功！"}, Boxes(f, "btnSave"))
-                      Assert.Equal("一组", CStr(Rows("select zrqh from HLYJF where hlyid=" & CStr(ids.Rows(0)(0))).Rows(0)(0)))
+                      Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
+                      Assert.Equal("一组", CStr(Sql(App, "select zrqh from HLYJF where hlyid=?", ids.Rows(0)(0)).Rows(0)(0)))
 
                       Choose(f, second)
-                      Assert.Equal({"是否删除此信息？", "删除成功！"}, Boxes(f, "btnDelete"))
+                      Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
                       Assert.Equal({first}, Listed(f))
-                      Assert.Equal(0, Count("select * from HLYghXBH where hlyid=" & CStr(ids.Rows(1)(0))))
+                      Assert.Equal(0, Sql(App, "select * from HLYghXBH where hlyid=?", ids.Rows(1)(0)).Rows.Count)
 
-                      Press(f, "btnAdd")
+                      UI.Press(f, "btnAdd")
                       Fill(f, "HLYJF_gljb", "11", "HLYJF_hlyxm", "录入员丙", "TextEditBiaoZhun", "2")
-                      Assert.Equal({"(管护小班号)为必填字段，不能为空！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"(管护小班号)为必填字段，不能为空！"}, UI.Press(f, "btnSave", Yes))
                   End Sub)
     End Sub
 
@@ -238,18 +173,18 @@ Public Class DataEntryTests
     Public Sub ParcelDelete_AlsoDeletesItsCompensationAndRanger()
         WithEntry(Sub(f)
                       AddParcel(f, "DE1", "录入户甲", "12.5")
-                      Press(f, "btnnhbc")
+                      UI.Press(f, "btnnhbc")
                       FillCompensation(f, "录入户甲")
-                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
                       Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员甲", "DE1"))
 
-                      Press(f, "btnXiaoban")
+                      UI.Press(f, "btnXiaoban")
                       Choose(f, "0901DE1")
-                      Assert.Equal({"此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, Boxes(f, "btnDelete"))
+                      Assert.Equal({"此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
                       For Each t As String In {"GYLXBMX", "NHBCZJ", "HLYJF"}
-                          Assert.Equal(0, Count("select * from " & t & " where cun='" & Village & "'"))
+                          Assert.Equal(0, Sql(App, "select * from " & t & " where cun=?", Village).Rows.Count)
                       Next
-                      Assert.Equal(0, Count("select * from HLYghXBH where ghxbh like '" & Village & "%'"))
+                      Assert.Equal(0, Sql(App, "select * from HLYghXBH where ghxbh like ?", Village & "%").Rows.Count)
                   End Sub)
     End Sub
 
@@ -257,26 +192,26 @@ Public Class DataEntryTests
     Public Sub Supervisor_SaveTwoReadBackUpdateDeleteAndEmptyName()
         WithEntry(Sub(f)
                       For Each name As String In {"录入监管甲", "录入监管乙"}
-                          Press(f, "btnjgrjf")
+                          UI.Press(f, "btnjgrjf")
                           Fill(f, "JGRJF_gljb", "11", "JGRJF_jgrxm", name, "JGRJF_ysgz", "100", "JGRJF_bfje", "100", "JGRJF_sfgz", "90")
-                          Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                          Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
                       Next
-                      Dim ids As DataTable = Rows("select id from JGRJF where jgrxm like '录入%' order by id")
+                      Dim ids As DataTable = Sql(App, "select id from JGRJF where jgrxm like ? order by id", "录入%")
                       Dim first As String = "录入监管甲(" & CStr(ids.Rows(0)(0)) & ")", second As String = "录入监管乙(" & CStr(ids.Rows(1)(0)) & ")"
                       Assert.Equal({first, second}, Listed(f).Where(Function(s) s.StartsWith("录入")))
 
                       Choose(f, first)
                       Assert.Equal({"11", "100", "90"}, {"JGRJF_gljb", "JGRJF_ysgz", "JGRJF_sfgz"}.Select(Function(n) Value(f, n)))
                       Pick(f, "JGRJF_sfgz", "95")
-                      Assert.Equal({"数据修改成功！"}, Boxes(f, "btnSave"))
-                      Assert.Equal(95.0, CDbl(Rows("select sfgz from JGRJF where id=" & CStr(ids.Rows(0)(0))).Rows(0)(0)))
+                      Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
+                      Assert.Equal(95.0, CDbl(Sql(App, "select sfgz from JGRJF where id=?", ids.Rows(0)(0)).Rows(0)(0)))
 
                       Choose(f, second)
-                      Assert.Equal({"是否删除此信息？", "删除成功！"}, Boxes(f, "btnDelete"))
+                      Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
                       Assert.Equal({first}, Listed(f).Where(Function(s) s.StartsWith("录入")))
 
                       Fill(f, "JGRJF_gljb", "11", "JGRJF_ysgz", "100", "JGRJF_bfje", "100", "JGRJF_sfgz", "90")
-                      Assert.Equal({"(监管单位或监管人名称)为必填字段，不能为空！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"(监管单位或监管人名称)为必填字段，不能为空！"}, UI.Press(f, "btnSave", Yes))
                   End Sub)
     End Sub
 
@@ -285,19 +220,19 @@ Public Class DataEntryTests
     <Fact>
     Public Sub TendingFund_SaveOverwriteAndEmptyType()
         WithEntry(Sub(f)
-                      Press(f, "btnfybz")
+                      UI.Press(f, "btnfybz")
                       Pick(f, "FYBZJF_xiang", "990101002")
                       For Each area As String In {"20", "25"}
                           Fill(f, "FYBZJF_gljb", "11", "FYBZJF_lx", "1", "FYBZJF_mj", area, "FYBZJF_ysje", "200", "FYBZJF_bfje", "200", "FYBZJF_sfje", "180")
-                          Boxes(f, "btnSave")
+                          UI.Press(f, "btnSave", If(area = "20", {Yes}, {Yes, Yes}))
                       Next
-                      Dim saved As DataTable = Rows("select mj, sfje from FYBZJF where xiang='990101002'")
+                      Dim saved As DataTable = Sql(App, "select mj, sfje from FYBZJF where xiang=?", "990101002")
                       Assert.Equal(1, saved.Rows.Count)
                       Assert.Equal({25.0, 180.0}, {CDbl(saved.Rows(0)(0)), CDbl(saved.Rows(0)(1))})
                       Fill(f, "FYBZJF_gljb", "11", "FYBZJF_lx", "1", "FYBZJF_mj", "25", "FYBZJF_ysje", "200", "FYBZJF_bfje", "200", "FYBZJF_sfje", "180")
-                      Assert.Equal({"示例二乡中，年份为2026管理级别为国家级重点(纳入补偿)，类型为抚育的数据已存在，是否覆盖？", "数据覆盖成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"示例二乡中，年份为2026管理级别为国家级重点(纳入补偿)，类型为抚育的数据已存在，是否覆盖？", "数据覆盖成功！"}, UI.Press(f, "btnSave", Yes, Yes))
                       Fill(f, "FYBZJF_gljb", "11", "FYBZJF_mj", "25", "FYBZJF_ysje", "200", "FYBZJF_bfje", "200", "FYBZJF_sfje", "180")
-                      Assert.Equal({"(类型)为必选字段，不能为空！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"(类型)为必选字段，不能为空！"}, UI.Press(f, "btnSave", Yes))
                   End Sub)
     End Sub
 
@@ -306,16 +241,16 @@ Public Class DataEntryTests
     Public Sub PublicExpenditure_SaveOverwriteAndEmptyProject()
         WithEntry(Sub(f)
                       For Each budget As String In {"1000", "1200"}
-                          Press(f, "Btnggglzc")
+                          UI.Press(f, "Btnggglzc")
                           Fill(f, "GGGLZCXM_xmlb", "3", "GGGLZCXM_gcdm", "04", "GGGLZCXM_ggzb", "录入指标", "GGGLZCXM_sl", "2", "GGGLZCXM_dw", "个",
                                "GGGLZCXM_zjys", budget, "GGGLZCXM_sjtz", "800", "GGGLZCXM_sjzc", "700", "GGGLZCXM_gljb", "40")
-                          Assert.Equal(If(budget = "1000", {"数据保存成功！"}, {"示例县中，管理级别为县级，项目类别为森林资源监测，工程名称为其他本年完成项目的数据已存在，是否覆盖？", "数据覆盖成功！"}), Boxes(f, "btnSave"))
+                          Assert.Equal(If(budget = "1000", {"数据保存成功！"}, {"示例县中，管理级别为县级，项目类别为森林资源监测，工程名称为其他本年完成项目的数据已存在，是否覆盖？", "数据覆盖成功！"}), UI.Press(f, "btnSave", If(budget = "1000", {Yes}, {Yes, Yes})))
                       Next
-                      Dim saved As DataTable = Rows("select zjys, ywc, dwmc from GGGLZCXM where ggzb like '录入%'")
+                      Dim saved As DataTable = Sql(App, "select zjys, ywc, dwmc from GGGLZCXM where ggzb like ?", "录入%")
                       Assert.Equal(1, saved.Rows.Count)
                       Assert.Equal({"1200", "wc", "990101"}, {CDbl(saved.Rows(0)(0)).ToString(), CStr(saved.Rows(0)(1)), CStr(saved.Rows(0)(2))})
                       Fill(f, "GGGLZCXM_xmlb", "3", "GGGLZCXM_zjys", "1000", "GGGLZCXM_gljb", "40")
-                      Assert.Equal({"(工程名称)为必选字段，不能为空！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"(工程名称)为必选字段，不能为空！"}, UI.Press(f, "btnSave", Yes))
                   End Sub)
     End Sub
 
@@ -323,12 +258,12 @@ Public Class DataEntryTests
     <Fact>
     Public Sub ProtectionManagement_SaveAndNegativeDisasterArea()
         WithEntry(Sub(f)
-                      Press(f, "BTNBHGLQK")
+                      UI.Press(f, "BTNBHGLQK")
                       Fill(f, "BHGLQK_AJCS", "97", "BHGLQK_ZH", "10", "BHGLQK_ZHMJ", "-1")
-                      Assert.Equal({"(灾害面积)不能为负数,且不能为零！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"(灾害面积)不能为负数,且不能为零！"}, UI.Press(f, "btnSave", Yes))
                       Pick(f, "BHGLQK_ZHMJ", "5")
-                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
-                      Dim saved As DataTable = Rows("select zh, zhmj, bgyy, dwmc, nf from BHGLQK where ajcs=97")
+                      Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
+                      Dim saved As DataTable = Sql(App, "select zh, zhmj, bgyy, dwmc, nf from BHGLQK where ajcs=?", 97)
                       Assert.Equal({"10", "5", "0", "990101", "2026"}, saved.Rows(0).ItemArray.Select(Function(o) CStr(o)))
                   End Sub)
     End Sub
@@ -337,7 +272,7 @@ Public Class DataEntryTests
     <Fact>
     Public Sub FixedPointMonitoring_OpensWithItsDropDownsAndSwitchedOffButtons()
         WithEntry(Sub(f)
-                      Press(f, "BTNDingDianLR")
+                      UI.Press(f, "BTNDingDianLR")
                       Assert.Equal("定点监测数据录入", f.Text)
                       Assert.False(UI.Find(f, "btnSave").Enabled OrElse UI.Find(f, "btnAdd").Enabled OrElse UI.Find(f, "ListBoxID").Enabled)
                       Assert.Equal(15, CType(CObj(UI.Find(f, "DDJCSJ_DL")).Properties.DataSource, DataTable).Rows.Count)
@@ -355,8 +290,8 @@ Public Class DataEntryTests
     <Fact>
     Public Sub CodeEntry_FromTheParcelScreenSaveDuplicateAndWrongCode()
         WithEntry(Sub(f)
-                      Press(f, "btnXiaoban")
-                      Press(f, "SimpleButtonXBDMLR")
+                      UI.Press(f, "btnXiaoban")
+                      UI.Press(f, "SimpleButtonXBDMLR")
                       Assert.Equal("小班数据代码录入", f.Text)
                       Fill(f, "GYLXBMX_LB", "0902", "GYLXBMX_XB", "DM1", "GYLXBMX_QSZMC", "录入户丙", "GYLXBMX_XBMJ", "4", "GYLXBMX_ZBGD", "0.6")
                       For Each c As String() In {New String() {"GYLXBMX_BHDJ", "11"}, New String() {"GYLXBMX_DWXZ", "11"}, New String() {"GYLXBMX_BAOHUDJ", "1"},
@@ -368,14 +303,14 @@ Public Class DataEntryTests
                       Assert.Equal({"国家级重点(纳入补偿)", "灌丛地", "江河源头", "示例单位性质11", "统一管护"}, {"GYLXBMX_BHDJ", "GYLXBMX_DL", "GYLXBMX_STQW", "GYLXBMX_DWXZ", "GYLXBMX_GHXS"}.Select(Function(n) Value(f, n)))
                       Fill(f, "GYLXBMX_SSQW", "江河源头(示例)", "GYLXBMX_STQWMC", "示例江河源头")
                       Assert.Equal("0", Value(f, "GYLXBMX_STQWMS"))
-                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
-                      Dim saved As DataRow = Rows("select bhdj, dwxz, dl, stqw, ssqw, qszmc, xbmj, ghxs from GYLXBMX where cun='" & Village & "' and lb='0902' and xb='DM1'").Rows(0)
+                      Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
+                      Dim saved As DataRow = Sql(App, "select bhdj, dwxz, dl, stqw, ssqw, qszmc, xbmj, ghxs from GYLXBMX where cun=? and lb=? and xb=?", Village, "0902", "DM1").Rows(0)
                       Assert.Equal({"11", "11", "180", "110", "江河源头(示例)", "录入户丙", "4", "10"}, saved.ItemArray.Select(Function(o) CStr(o)))
 
                       Fill(f, "GYLXBMX_XB", "DM1", "GYLXBMX_XBMJ", "4", "GYLXBMX_ZBGD", "0.6")
-                      Assert.Equal({"示例二村已存在年份为2026年，林班为0902，小班为DM1的信息！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"示例二村已存在年份为2026年，林班为0902，小班为DM1的信息！"}, UI.Press(f, "btnSave", Yes))
                       Fill(f, "GYLXBMX_XB", "DM2", "GYLXBMX_DL", "999")
-                      Assert.Equal({"地类代码输入有误，请核对！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"地类代码输入有误，请核对！"}, UI.Press(f, "btnSave", Yes))
                   End Sub)
     End Sub
 
@@ -383,14 +318,14 @@ Public Class DataEntryTests
     <Fact>
     Public Sub Parcel_AddsVillagerGroupAndSpeciesToTheDictionaryOnce()
         WithEntry(Sub(f)
-                      Execute("delete from ZDWH where jtlx like '录入%'")
-                      Press(f, "btnXiaoban")
+                      Sql(App, "delete from ZDWH where jtlx like ?", "录入%")
+                      UI.Press(f, "btnXiaoban")
                       Fill(f, "GYLXBMX_ZU", "录入组", "GYLXBMX_SZJG", "录入树种")
-                      Assert.Equal({"村民组保存成功！"}, Boxes(f, "BtnCmzAdd"))
-                      Assert.Equal({"树种组成保存成功！"}, Boxes(f, "BtnAzzcAdd"))
-                      Assert.Equal({"该村民组已经存在！"}, Boxes(f, "BtnCmzAdd"))
-                      Assert.Equal(2, Count("select * from ZDWH where jtlx like '录入%'"))
-                      Execute("delete from ZDWH where jtlx like '录入%'")
+                      Assert.Equal({"村民组保存成功！"}, UI.Press(f, "BtnCmzAdd", Yes))
+                      Assert.Equal({"树种组成保存成功！"}, UI.Press(f, "BtnAzzcAdd", Yes))
+                      Assert.Equal({"该村民组已经存在！"}, UI.Press(f, "BtnCmzAdd", Yes))
+                      Assert.Equal(2, Sql(App, "select * from ZDWH where jtlx like ?", "录入%").Rows.Count)
+                      Sql(App, "delete from ZDWH where jtlx like ?", "录入%")
                   End Sub)
     End Sub
 
@@ -416,23 +351,23 @@ Public Class DataEntryTests
         Dim stored As String = Path.Combine(UI.AppBin, "..", "data", "image", "2026", Village & "0901DE1.jpg")
         File.Delete(stored)
         WithEntry(Sub(f)
-                      Press(f, "btnXiaoban")
+                      UI.Press(f, "btnXiaoban")
                       FillParcel(f, "DE1", "录入户甲", "12.5")
-                      Boxes(f, "BTNimg", dialog:="DialogForm", onDialog:=Sub(d) ChooseFile(d, first))
+                      UI.Press(f, "BTNimg", Sub(d) ChooseFile(d, first))
                       Assert.Equal(first, UI.Find(f, "XBimg").Text)
-                      Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
                       Assert.True(File.Exists(stored))
 
-                      Press(f, "btnAdd")
+                      UI.Press(f, "btnAdd")
                       Choose(f, "0901DE1")
                       Assert.Equal("查看小班图", UI.Find(f, "SimpleButton1").Text)
                       Dim shownWidth As Integer
-                      Boxes(f, "SimpleButton1", dialog:="FormXBIMG",
-                            onDialog:=Sub(w)
+                      UI.Press(f, "SimpleButton1",
+                               Sub(w)
                                           shownWidth = CType(UI.Find(w, "PictureBoxXBIMG"), PictureBox).Image.Width
-                                          Boxes(w, "SimpleButton1", dialog:="DialogForm", onDialog:=Sub(d) ChooseFile(d, second))
-                                          Assert.Equal({"小班图保存成功！"}, Boxes(w, "SimpleButton2"))
-                                          Press(w, "SimpleButtonClose")
+                                          UI.Press(w, "SimpleButton1", Sub(d) ChooseFile(d, second))
+                                          Assert.Equal({"小班图保存成功！"}, UI.Press(w, "SimpleButton2", Yes))
+                                          UI.Press(w, "SimpleButtonClose")
                                       End Sub)
                       Assert.Equal(10, shownWidth)
                       Using b As New Drawing.Bitmap(stored)
@@ -454,31 +389,31 @@ Public Class DataEntryTests
         WithEntry(Sub(f)
                       AddParcel(f, "DE1", "录入户甲", "12.5")
                       AddParcel(f, "DE2", "录入户乙", "3")
-                      Press(f, "btnnhbc")
+                      UI.Press(f, "btnnhbc")
                       For Each owner As String In {"录入户甲", "录入户乙"}
                           FillCompensation(f, owner)
-                          Assert.Equal({"数据保存成功！"}, Boxes(f, "btnSave"))
+                          Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
                       Next
-                      Dim ids As DataTable = Rows("select nhid, ysje from NHBCZJ where cun='" & Village & "' order by nhid")
+                      Dim ids As DataTable = Sql(App, "select nhid, ysje from NHBCZJ where cun=? order by nhid", Village)
                       Assert.Equal({125.0, 30.0}, ids.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(1))))
                       Dim first As String = "录入户甲(" & CStr(ids.Rows(0)(0)) & ")", second As String = "录入户乙(" & CStr(ids.Rows(1)(0)) & ")"
                       Assert.Equal({first, second}, Listed(f))
 
-                      Press(f, "btnAdd")
+                      UI.Press(f, "btnAdd")
                       Choose(f, first)
                       Assert.Equal({"12.5", "10", "125"}, {"NHBCZJ_fhmj", "NHBCZJ_bcbz", "NHBCZJ_ysje"}.Select(Function(n) Value(f, n)))
                       Pick(f, "NHBCZJ_bcbz", "12")
-                      Assert.Equal({"数据修改成功！"}, Boxes(f, "btnSave"))
-                      Assert.Equal(150.0, CDbl(Rows("select ysje from NHBCZJ where nhid=" & CStr(ids.Rows(0)(0))).Rows(0)(0)))
+                      Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
+                      Assert.Equal(150.0, CDbl(Sql(App, "select ysje from NHBCZJ where nhid=?", ids.Rows(0)(0)).Rows(0)(0)))
 
-                      Press(f, "btnAdd")
+                      UI.Press(f, "btnAdd")
                       FillCompensation(f, "录入户甲")
-                      Assert.Equal({"示例二村中权属者名称为录入户甲,管理级别为国家级重点(纳入补偿)'的信息已存在！"}, Boxes(f, "btnSave"))
+                      Assert.Equal({"示例二村中权属者名称为录入户甲,管理级别为国家级重点(纳入补偿)'的信息已存在！"}, UI.Press(f, "btnSave", Yes))
 
                       Choose(f, second)
-                      Assert.Equal({"是否删除此信息？", "删除成功！"}, Boxes(f, "btnDelete"))
+                      Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
                       Assert.Equal({first}, Listed(f))
-                      Assert.Equal(1, Count("select * from NHBCZJ where cun='" & Village & "'"))
+                      Assert.Equal(1, Sql(App, "select * from NHBCZJ where cun=?", Village).Rows.Count)
                   End Sub)
     End Sub
 End Class

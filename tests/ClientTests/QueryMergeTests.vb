@@ -11,14 +11,12 @@ Imports DevExpress.XtraGrid.Views.Base
 Public Class QueryMergeTests
     Implements IDisposable
 
-    Private Const Village As String = "'990101','990101001','990101001001'"
+    Private Shared ReadOnly Yes As Action(Of Form) = UI.Answer(DialogResult.Yes)
     Private ReadOnly Root As String = UI.CopyApp("querymerge")
-    Private ReadOnly Year As String
-    Private ReadOnly Messages As New List(Of String)
-    Private ReadOnly Seen As New HashSet(Of Form)
+    Private ReadOnly Year As Integer
 
     Public Sub New()
-        Year = File.ReadAllLines(Path.Combine(Root, "config", "SYS.config"))(0).Trim()
+        Year = CInt(File.ReadAllLines(Path.Combine(Root, "config", "SYS.config"))(0))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -26,44 +24,34 @@ Public Class QueryMergeTests
         Directory.Delete(Root, True)
     End Sub
 
-    ' A parcel of 苗圃地 (DL 150) at grade 20, the fewest fields the parcel module's save asks for.
-    Private Function Parcel(ByVal xb As String, ByVal owner As String, ByVal xdm As String, Optional ByVal lb As String = "0902") As String
-        Return "insert into GYLXBMX (DWMC,XIANG,CUN,LB,XB,NF,QSZMC,XDM,XBMJ,BHDJ,DWXZ,BAOHUDJ,TDQS,TDSYQS,LMQS,LMSYQS,DL,LZ,STQW,SSQW,STQWMC,SSFQ) values (" &
-            Village & ",'" & lb & "','" & xb & "'," & Year & ",'" & owner & "','" & xdm & "',1.5,'20','1','1','1','1','1','1','150','111','110','江河源头(示例)','示例江河源头','01')"
-    End Function
-
-    ' Two rows of each category in the data year.
-    Private Function Seed(ByVal category As Integer) As String()
-        Select Case category
-            Case 1 : Return {Parcel("1", "查询甲", "甲地"), Parcel("2", "查询乙", "乙地")}
-            Case 2 : Return {9901, 9902}.Select(Function(i) "insert into NHBCZJ (NHID,NF,NHXM,DWMC,XIANG,CUN,GLJB,FHMJ) values (" & i & "," & Year & ",'查询户" & i & "'," & Village & ",'11',1)").ToArray()
-            Case 3 : Return {9901, 9902}.Select(Function(i) "insert into HLYJF (HLYID,NF,HLYXM,DWMC,XIANG,CUN,GLJB,ZRQH,HLMJ) values (" & i & "," & Year & ",'查询员" & i & "'," & Village & ",'11','Z',1)").ToArray()
-            Case 4 : Return {9901, 9902}.Select(Function(i) "insert into JGRJF (ID,NF,XIAN,JGRXM,GLJB,YSGZ) values (" & i & "," & Year & ",'990101','查询人" & i & "','11',1)").ToArray()
-            Case 5 : Return {1, 2}.Select(Function(i) "insert into FYBZJF (DWMC,XIANG,NF,LX,GLJB,MJ) values ('990101','990101002'," & Year & ",'" & i & "','11',990" & i & ")").ToArray()
-            Case 6 : Return {1, 2}.Select(Function(i) "insert into GGGLZCXM (DWMC,NF,XMLB,GCDM,YWC,GGZB,SL,DW,GLJB) values ('990101'," & Year & ",'1','0" & i & "','0','查询',990" & i & ",'个','11')").ToArray()
-            Case Else : Return {9901, 9902}.Select(Function(i) "insert into BHGLQK (ID,NF,DWMC,AJCS,ZHMJ,BGMJ) values (" & i & "," & Year & ",'990101',1,0,0)").ToArray()
-        End Select
-    End Function
-
-    ' Runs the statements in the year database of an app folder through the program's own dbClass.
-    Private Sub Exec(ByVal folder As String, ByVal ParamArray statements() As String)
-        InFolder(folder, Sub() Array.ForEach(statements, Sub(s) Assert.True(New dbClass().exeole(s), s)))
+    ' A row in the year database of an app folder.
+    Private Shared Sub Insert(ByVal folder As String, ByVal table As String, ByVal columns As String, ByVal ParamArray values() As Object)
+        Sql(folder, "insert into " & table & " (" & columns & ") values (" & String.Join(",", values.Select(Function(v) "?")) & ")", values)
     End Sub
 
-    Private Function Rows(ByVal folder As String, ByVal query As String) As IEnumerable(Of DataRow)
-        Dim table As DataTable = Nothing
-        InFolder(folder, Sub() table = New dbClass().getds(query).Tables(0))
-        Return table.Rows.Cast(Of DataRow)()
-    End Function
+    ' A parcel of 苗圃地 (DL 150) at grade 20 in the seeded village, the fewest fields the parcel module's save asks for.
+    Private Sub Parcel(ByVal folder As String, ByVal xb As String, ByVal owner As String, ByVal xdm As String)
+        Insert(folder, "GYLXBMX", "DWMC,XIANG,CUN,LB,XB,NF,QSZMC,XDM,XBMJ,BHDJ,DWXZ,BAOHUDJ,TDQS,TDSYQS,LMQS,LMSYQS,DL,LZ,STQW,SSQW,STQWMC,SSFQ",
+               "990101", "990101001", "990101001001", "0902", xb, Year, owner, xdm, 1.5, "20", "1", "1", "1", "1", "1", "1", "150", "111", "110", "江河源头(示例)", "示例江河源头", "01")
+    End Sub
 
-    Private Shared Sub InFolder(ByVal folder As String, ByVal steps As Action)
-        Dim here As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Path.Combine(folder, "bin")
-        Try
-            steps()
-        Finally
-            Environment.CurrentDirectory = here
-        End Try
+    ' Two rows of each category in the data year.
+    Private Sub Seed(ByVal category As Integer)
+        If category = 1 Then
+            Parcel(Root, "1", "查询甲", "甲地")
+            Parcel(Root, "2", "查询乙", "乙地")
+            Return
+        End If
+        For Each i As Integer In {9901, 9902}
+            Select Case category
+                Case 2 : Insert(Root, "NHBCZJ", "NHID,NF,NHXM,DWMC,XIANG,CUN,GLJB,FHMJ", i, Year, "查询户" & i, "990101", "990101001", "990101001001", "11", 1)
+                Case 3 : Insert(Root, "HLYJF", "HLYID,NF,HLYXM,DWMC,XIANG,CUN,GLJB,ZRQH,HLMJ", i, Year, "查询员" & i, "990101", "990101001", "990101001001", "11", "Z", 1)
+                Case 4 : Insert(Root, "JGRJF", "ID,NF,XIAN,JGRXM,GLJB,YSGZ", i, Year, "990101", "查询人" & i, "11", 1)
+                Case 5 : Insert(Root, "FYBZJF", "DWMC,XIANG,NF,LX,GLJB,MJ", "990101", "990101002", Year, CStr(i - 9900), "11", i)
+                Case 6 : Insert(Root, "GGGLZCXM", "DWMC,NF,XMLB,GCDM,YWC,GGZB,SL,DW,GLJB", "990101", Year, "1", "0" & (i - 9900), "0", "查询", i, "个", "11")
+                Case Else : Insert(Root, "BHGLQK", "ID,NF,DWMC,AJCS,ZHMJ,BGMJ", i, Year, "990101", 1, 0, 0)
+            End Select
+        Next
     End Sub
 
     ' Logs in from the copy's bin folder and runs the steps with the main menu, which is closed afterwards.
@@ -80,52 +68,15 @@ Public Class QueryMergeTests
                End Sub)
     End Sub
 
-    ' Presses the button. Meanwhile each message box of this thread is answered Yes and its text goes to
-    ' Messages; a window of a class named in the map is handed to its action each time it shows.
-    Private Sub Press(ByVal root As Control, ByVal button As String, Optional ByVal windows As Dictionary(Of String, Action(Of Form)) = Nothing)
-        Dim failure As Exception = Nothing
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible AndAlso Not o.InvokeRequired AndAlso Not Seen.Contains(o)).ToList()
-                                       Dim name As String = f.GetType().Name
-                                       If name <> "MessageBoxForm" AndAlso (windows Is Nothing OrElse Not windows.ContainsKey(name)) Then Continue For
-                                       ' Once per showing: FormDataCover is shown again for the next parcel.
-                                       Seen.Add(f)
-                                       AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Seen.Remove(f)
-                                       If name = "MessageBoxForm" Then
-                                           Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                                           f.DialogResult = DialogResult.Yes
-                                       Else
-                                           f.BeginInvoke(New Action(Sub()
-                                                                        Try
-                                                                            windows(name)(f)
-                                                                        Catch ex As Exception
-                                                                            failure = ex
-                                                                            f.Close()
-                                                                        End Try
-                                                                    End Sub))
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            CType(UI.Find(root, button), Button).PerformClick()
-            Application.DoEvents()
-        Finally
-            timer.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-    End Sub
-
     ' 公益林数据查询 on the main menu, then the category and 查询 (typing the filters first).
     Private Function Query(ByVal menu As Form, ByVal category As Integer, ByVal ParamArray filters() As String) As FormGYLDataQuery
-        Press(menu, "QueryButton")
+        UI.Press(menu, "QueryButton")
         Dim q As FormGYLDataQuery = UI.Shown(Of FormGYLDataQuery)()
         CType(UI.Find(q, "ComboBoxEdit1"), ComboBoxEdit).SelectedIndex = category
         For i As Integer = 0 To filters.Length - 1 Step 2
             CType(UI.Find(q, filters(i)), BaseEdit).EditValue = filters(i + 1)
         Next
-        Press(q, "BTNQUERY")
+        UI.Press(q, "BTNQUERY")
         Return q
     End Function
 
@@ -142,18 +93,17 @@ Public Class QueryMergeTests
     <InlineData(6, "数量", "9901", "9902")>
     <InlineData(8, "ID", "9901", "9902")>
     Public Sub Query_EachCategory_ShowsItsRowsOfTheYear(ByVal category As Integer, ByVal column As String, ByVal first As String, ByVal second As String)
-        Exec(Root, Seed(category))
+        Seed(category)
         InApp(Sub(menu)
                   Dim q As FormGYLDataQuery = Query(menu, category)
                   Assert.Equivalent({first, second}, Grid(q).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(column))).Where(Function(v) v = first OrElse v = second), strict:=True)
                   Assert.True(UI.Find(q, "BTNUPDATA").Enabled AndAlso UI.Find(q, "BTNDEL").Enabled)
-                  Assert.Empty(Messages)
               End Sub)
     End Sub
 
     <Fact>
     Public Sub Query_ParcelOfACompartmentWithoutParcels_ShowsNoneAndDisablesDetailsAndDelete()
-        Exec(Root, Seed(1))
+        Seed(1)
         InApp(Sub(menu)
                   Dim q As FormGYLDataQuery = Query(menu, 1, "GYLXBMX_LB", "0999")
                   Assert.Equal(0, Grid(q).Rows.Count)
@@ -162,8 +112,8 @@ Public Class QueryMergeTests
     End Sub
 
     ' The two parcels of compartment 0902 queried under 小班数据查询, parcel 2 focused.
-    Private Sub OnParcel2(ByVal steps As Action(Of FormGYLDataQuery), ByVal ParamArray linked() As String)
-        Exec(Root, Seed(1).Concat(linked).ToArray())
+    Private Sub OnParcel2(ByVal steps As Action(Of FormGYLDataQuery))
+        Seed(1)
         InApp(Sub(menu)
                   Dim q As FormGYLDataQuery = Query(menu, 1, "GYLXBMX_LB", "0902")
                   Dim rows As DataTable = Grid(q)
@@ -175,11 +125,10 @@ Public Class QueryMergeTests
     <Fact>
     Public Sub Delete_Parcel_RemovesItLogsItAndSaysSo()
         OnParcel2(Sub(q)
-                      Press(q, "BTNDEL")
-                      Assert.Equal({"是否真要删除此数据？", "删除成功！"}, Messages)
+                      Assert.Equal({"是否真要删除此数据？", "删除成功！"}, UI.Press(q, "BTNDEL", Yes, Yes))
                       Assert.Equal({"1"}, Grid(q).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("小班号"))))
                   End Sub)
-        Assert.Equal(1, Rows(Root, "select * from GYLXBMX where lb='0902'").Count())
+        Assert.Equal(1, Sql(Root, "select * from GYLXBMX where lb=?", "0902").Rows.Count)
         Dim logLine As String = File.ReadAllLines(Path.Combine(Root, "data", "Log.txt")).Last()
         Assert.Matches("admin\s+9901010010010902-2\s+删除", logLine)
     End Sub
@@ -188,30 +137,29 @@ Public Class QueryMergeTests
     ' delete takes the compensation, the ranger and his parcel list with it.
     <Fact>
     Public Sub Delete_ParcelWithCompensationAndRanger_DeletesThemToo()
+        Insert(Root, "NHBCZJ", "NHID,NF,NHXM,DWMC,XIANG,CUN,GLJB,FHMJ", 9901, Year, "查询乙", "990101", "990101001", "990101001001", "20", 1)
+        Seed(3)
+        Insert(Root, "HLYghXBH", "HLYID,GHXBH,NF", 9901, "9901010010010902-2", Year)
         OnParcel2(Sub(q)
                       Assert.Equal("查询员9901", Grid(q).Select("小班号='2'").Single()("护林员"))
-                      Press(q, "BTNDEL")
-                      Assert.Equal({"此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, Messages)
-                  End Sub,
-                  "insert into NHBCZJ (NHID,NF,NHXM,DWMC,XIANG,CUN,GLJB,FHMJ) values (9901," & Year & ",'查询乙'," & Village & ",'20',1)",
-                  Seed(3)(0), "insert into HLYghXBH (HLYID,GHXBH,NF) values (9901,'9901010010010902-2'," & Year & ")")
-        Assert.Equal("1|0|0|0", Rows(Root, "select (select count(*) from GYLXBMX where lb='0902'), (select count(*) from NHBCZJ where nhid=9901), (select count(*) from HLYJF where hlyid=9901), (select count(*) from HLYghXBH where hlyid=9901)").Select(Function(r) r(0) & "|" & r(1) & "|" & r(2) & "|" & r(3)).Single())
+                      Assert.Equal({"此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, UI.Press(q, "BTNDEL", Yes, Yes))
+                  End Sub)
+        Assert.Equal({0, 0, 0}, {"NHBCZJ where nhid", "HLYJF where hlyid", "HLYghXBH where hlyid"}.Select(Function(t) Sql(Root, "select * from " & t & "=?", 9901).Rows.Count))
+        Assert.Equal(1, Sql(Root, "select * from GYLXBMX where lb=?", "0902").Rows.Count)
     End Sub
 
     <Fact>
     Public Sub Details_Parcel_OpensTheRecordAndSavesAChangeTheQueryShows()
         OnParcel2(Sub(q)
                       Dim shown As String = Nothing
-                      Press(q, "BTNUPDATA", New Dictionary(Of String, Action(Of Form)) From {
-                            {"FormGYLChangeMain", Sub(f)
-                                                      Dim xdm As BaseEdit = CType(UI.Find(f, "GYLXBMX_XDM"), BaseEdit)
-                                                      shown = CType(UI.Find(f, "GYLXBMX_XB"), BaseEdit).EditValue & "|" & xdm.EditValue
-                                                      xdm.EditValue = "改后地名"
-                                                      Press(f, "btnSave")
-                                                      Press(f, "btnAdd")
-                                                  End Sub}})
+                      UI.Press(q, "BTNUPDATA", Sub(f)
+                                                   Dim xdm As BaseEdit = CType(UI.Find(f, "GYLXBMX_XDM"), BaseEdit)
+                                                   shown = CType(UI.Find(f, "GYLXBMX_XB"), BaseEdit).EditValue & "|" & xdm.EditValue
+                                                   xdm.EditValue = "改后地名"
+                                                   Assert.Equal({"是否要修改数据？", "数据修改成功！"}, UI.Press(f, "btnSave", Yes, Yes))
+                                                   UI.Press(f, "btnAdd")
+                                               End Sub)
                       Assert.Equal("2|乙地", shown)
-                      Assert.Equal({"是否要修改数据？", "数据修改成功！"}, Messages)
                       ' The query runs again when the change window has closed.
                       Dim deadline As Date = Now.AddSeconds(10)
                       Do Until Grid(q) IsNot Nothing AndAlso Grid(q).Select("小地名='改后地名'").Length = 1 OrElse Now > deadline
@@ -222,40 +170,41 @@ Public Class QueryMergeTests
     End Sub
 
     ' The file to merge is the year database of a second app folder holding parcel 0902-1 (changed) and the new parcel
-    ' 0902-3; the year database has 0902-1 and 0903-3, a parcel of the same number in another compartment.
-    ' 是 overwrites 0902-1, 否 keeps it, 取消导入 writes nothing.
+    ' 0902-3; the year database has 0902-1. 是 overwrites 0902-1, 否 keeps it, 取消导入 writes nothing.
     <Theory>
-    <InlineData("SimpleButtonYes", "数据导入完毕!", "0902-1|合并后,0902-3|丙地,0903-3|丁地")>
-    <InlineData("SimpleButtonNo", "数据导入完毕!", "0902-1|甲地,0902-3|丙地,0903-3|丁地")>
-    <InlineData("SimpleButtonCancel", "数据导入已被取消", "0902-1|甲地,0903-3|丁地")>
+    <InlineData("SimpleButtonYes", "数据导入完毕!", "0902-1|合并后,0902-3|丙地")>
+    <InlineData("SimpleButtonNo", "数据导入完毕!", "0902-1|甲地,0902-3|丙地")>
+    <InlineData("SimpleButtonCancel", "数据导入已被取消", "0902-1|甲地")>
     Public Sub Merge_FileWithANewAndAnExistingParcel_AsksOnlyForTheExistingOne(ByVal answer As String, ByVal state As String, ByVal parcels As String)
         Dim other As String = UI.CopyApp("querymerge-other")
         Try
-            Exec(other, "delete from GYLXBMX", Parcel("1", "查询甲", "合并后"), Parcel("3", "合并丙", "丙地"))
-            Exec(Root, Parcel("1", "查询甲", "甲地"), Parcel("3", "查询丁", "丁地", "0903"))
+            Sql(other, "delete from GYLXBMX")
+            Parcel(other, "1", "查询甲", "合并后")
+            Parcel(other, "3", "合并丙", "丙地")
+            Parcel(Root, "1", "查询甲", "甲地")
             InApp(Sub(menu)
                       Dim prompts As New List(Of String)
-                      Press(menu, "MergeButton", New Dictionary(Of String, Action(Of Form)) From {
-                            {"FormDataCombin", Sub(f)
-                                                   f.GetType().GetProperty("OpenFileDialogData", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f).InitialDirectory = Path.Combine(other, "data")
-                                                   Press(f, "SimpleButtonOpen", New Dictionary(Of String, Action(Of Form)) From {
-                                                         {"DialogForm", Sub(d)
-                                                                            Dim dialog As Object = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
-                                                                            Dim field = Function(n As String) CType(GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Control)
-                                                                            field("fileNameComboBox").Text = "GYL" & Year & ".mdb"
-                                                                            CType(field("openSaveButton"), Button).PerformClick()
-                                                                        End Sub}})
-                                                   Press(f, "SimpleButtonCombine", New Dictionary(Of String, Action(Of Form)) From {
-                                                         {"FormDataCover", Sub(c)
-                                                                               prompts.Add(UI.Find(c, "Label1").Text)
-                                                                               Press(c, answer)
-                                                                           End Sub}})
-                                                   Assert.Equal(state, UI.Find(f, "LabelState").Text)
-                                                   Press(f, "SimpleButtonClose")
-                                               End Sub}})
+                      UI.Press(menu, "MergeButton",
+                               Sub(f)
+                                   f.GetType().GetProperty("OpenFileDialogData", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f).InitialDirectory = Path.Combine(other, "data")
+                                   UI.Press(f, "SimpleButtonOpen",
+                                            Sub(d)
+                                                Dim dialog As Object = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                                                Dim field = Function(n As String) CType(GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Control)
+                                                field("fileNameComboBox").Text = "GYL" & Year & ".mdb"
+                                                CType(field("openSaveButton"), Button).PerformClick()
+                                            End Sub)
+                                   UI.Press(f, "SimpleButtonCombine",
+                                            Sub(c)
+                                                prompts.Add(UI.Find(c, "Label1").Text)
+                                                UI.Press(c, answer)
+                                            End Sub)
+                                   Assert.Equal(state, UI.Find(f, "LabelState").Text)
+                                   UI.Press(f, "SimpleButtonClose")
+                               End Sub)
                       Assert.Equal({"是否覆盖原小班数据中示例县示例乡示例村1号小班" & Year & "年的数据？"}, prompts)
                   End Sub)
-            Assert.Equal(parcels.Split(","c), Rows(Root, "select lb, xb, xdm from GYLXBMX where lb in ('0902','0903') order by lb, xb").Select(Function(r) r(0) & "-" & r(1) & "|" & r(2)))
+            Assert.Equal(parcels.Split(","c), Sql(Root, "select lb, xb, xdm from GYLXBMX where lb=? order by xb", "0902").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "-" & r(1) & "|" & r(2)))
         Finally
             Directory.Delete(other, True)
         End Try

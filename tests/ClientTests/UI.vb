@@ -55,6 +55,7 @@ Friend Module UI
                                                    End If
                                                End Sub
                      Try
+                         Messages.Clear()
                          ' Mono's file dialog may start in the desktop folder (its last folder) and opens no file while that folder is missing.
                          Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
                          Environment.CurrentDirectory = AppBin
@@ -122,39 +123,64 @@ Friend Module UI
         Return f
     End Function
 
-    ' Presses the button and waits (30 s at most) for a window of the named class, closing it when
-    ' it shows (modal ones too). A message box on the way fails with its text.
-    Function Opens(ByVal button As Button, ByVal windowClass As String) As Boolean
-        Dim seen As Boolean
-        Dim message As String = Nothing
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
+    ' The texts of the message boxes that Press handled in this test (Run empties it).
+    Friend ReadOnly Messages As New List(Of String)
+
+    ' Presses the named button; each window that shows until the click returns (a dialog or a message box, whose text
+    ' goes to Messages) goes to the next handler, and every handler must be used; any other window fails.
+    ' When the next window has not come in 30 s, the windows shown since the click are closed, the top
+    ' one each second (the click may wait in one of them), and the test fails. Returns this click's texts.
+    Function Press(ByVal root As Control, ByVal button As String, ByVal ParamArray handlers() As Action(Of Form)) As String()
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim known As New HashSet(Of Form)(before)
+        Dim texts As New List(Of String)
+        Dim used As Integer
+        Dim failure As Exception = Nothing
+        Dim deadline As Date = Now.AddSeconds(30)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not f.Visible Then Continue For
-                                       If f.GetType().Name = windowClass Then
-                                           seen = True
-                                           f.Close()
-                                       ElseIf f.GetType().Name = "MessageBoxForm" Then
-                                           Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                           message = f.Text & ": " & If(field Is Nothing, "", CStr(field.GetValue(f)))
-                                           f.Close()
-                                       End If
-                                   Next
+                                   If Now > deadline Then
+                                       Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso Not before.Contains(x))
+                                       If failure Is Nothing Then failure = New Exception("window " & (used + 1) & " of " & handlers.Length & " did not show in 30 s; open: " & If(top Is Nothing, "", top.GetType().Name & " " & top.Text) & " " & String.Join(" / ", texts))
+                                       If top IsNot Nothing Then top.Close()
+                                       deadline = Now.AddSeconds(1)
+                                       Return
+                                   End If
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso Not known.Contains(x))
+                                   If f Is Nothing Then Return
+                                   known.Add(f)
+                                   timer.Stop()
+                                   Try
+                                       Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                       If field IsNot Nothing Then texts.Add(CStr(field.GetValue(f)))
+                                       If field IsNot Nothing Then Messages.Add(texts.Last())
+                                       If used = handlers.Length Then Throw New Exception("unexpected window " & f.GetType().Name & " " & f.Text & " " & String.Join(" / ", texts))
+                                       used += 1
+                                       handlers(used - 1)(f)
+                                   Catch ex As Exception
+                                       If failure Is Nothing Then failure = ex
+                                       If f.Visible Then f.Close()
+                                   End Try
+                                   deadline = Now.AddSeconds(30)
+                                   timer.Start()
                                End Sub
         timer.Start()
         Try
-            button.PerformClick()
-        Catch
-            timer.Stop() ' a timer left running would close the next tests' message boxes
-            Throw
+            CType(Find(root, button), Button).PerformClick()
+            ' A window shown without waiting (Show) is handled after the click returns.
+            Do While used < handlers.Length AndAlso failure Is Nothing AndAlso Now < deadline
+                Application.DoEvents()
+                Thread.Sleep(20)
+            Loop
+        Finally
+            timer.Dispose()
         End Try
-        Dim deadline As Date = Now.AddSeconds(30)
-        Do Until seen OrElse message IsNot Nothing OrElse Now > deadline
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        timer.Stop()
-        Assert.True(message Is Nothing, "message box: " & message)
-        Return seen
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Assert.Equal(handlers.Length, used)
+        Return texts.ToArray()
+    End Function
+
+    Function Answer(ByVal result As DialogResult) As Action(Of Form)
+        Return Sub(f) f.DialogResult = result
     End Function
 End Module

@@ -39,6 +39,7 @@ Public Class StringOperatorTests
         Assert.Equal(enumQueryRange.enumThisAndNext, StringOperator.JudgeDistRangeRelation(Codes("530102"), "530102001"))
         Assert.Equal(enumQueryRange.enumThisAndNext, StringOperator.JudgeDistRangeRelation(Codes("530102001"), "530102001002"))
         Assert.Equal(enumQueryRange.enumNone, StringOperator.JudgeDistRangeRelation(Codes("530102001"), "530102"))
+        Assert.Equal(enumQueryRange.enumThisAndNext, SQLStringOperatorAccess.JudgeDistRangeRelation(Codes("530102001"), "530102001002"))
         Assert.Equal(DORange.enumThisAndNext, New Access().JudgeDistRangeRelation(Codes("530102001"), "530102001002"))
         Assert.Equal(DORange.enumThisAndNext, New Oracle().JudgeDistRangeRelation(Codes("530102001"), "530102001002"))
     End Sub
