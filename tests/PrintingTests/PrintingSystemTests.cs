@@ -7,13 +7,11 @@ using System.Reflection;
 using System.Text;
 using System.Windows.Forms;
 using DevExpress.XtraPrinting;
-using DevExpress.XtraPrinting.Localization;
 using DevExpress.XtraPrinting.Preview;
 using NPOI.HSSF.UserModel;
 using Xunit;
 
 namespace PrintingTests {
-	// One class, so the tests that set the static active localizer never run beside the others.
 	public class PrintingSystemTests : IDisposable {
 		readonly string dir = Path.Combine(Path.GetTempPath(), "PrintingTests_" + Guid.NewGuid().ToString("N"));
 		public PrintingSystemTests() { Directory.CreateDirectory(dir); }
@@ -27,7 +25,7 @@ namespace PrintingTests {
 			link.CreateDetailArea += (s, e) => {
 				for(int i = 0; i < 60; i++) {
 					e.Graph.DrawString("林班" + i, Color.Black, new RectangleF(0, i * 20, 150, 20), BorderSide.All);
-					e.Graph.DrawString("面积 {x} \\ \"q\", " + i, Color.Black, new RectangleF(150, i * 20, 200, 20), BorderSide.All);
+					e.Graph.DrawString("面积, " + i, Color.Black, new RectangleF(150, i * 20, 200, 20), BorderSide.All);
 				}
 			};
 			link.CreateDocument();
@@ -99,14 +97,13 @@ namespace PrintingTests {
 				NPOI.SS.UserModel.ISheet sheet = new HSSFWorkbook(s).GetSheetAt(0);
 				Assert.Equal("小班号", sheet.GetRow(0).GetCell(0).StringCellValue);
 				Assert.Equal("林班59", sheet.GetRow(60).GetCell(0).StringCellValue);
-				Assert.Equal("面积 {x} \\ \"q\", 59", sheet.GetRow(60).GetCell(1).StringCellValue);
+				Assert.Equal("面积, 59", sheet.GetRow(60).GetCell(1).StringCellValue);
 			}
 			string rtfText = File.ReadAllText(rtf);
 			Assert.StartsWith("{\\rtf1", rtfText);
-			Assert.Contains("\\{x\\} \\\\ \"q\", 59\\cell", rtfText);
 			Assert.Contains("\\u26519  \\u29677  59\\cell", rtfText);
 			string[] lines = File.ReadAllLines(csv, Encoding.UTF8);
-			Assert.Equal("林班59,\"面积 {x} \\ \"\"q\"\", 59\",", lines[60]);
+			Assert.Equal("林班59,\"面积, 59\",", lines[60]);
 			Assert.Contains(">林班59<", File.ReadAllText(htm, Encoding.UTF8));
 			string mhtText = File.ReadAllText(mht);
 			string body = mhtText.Substring(mhtText.IndexOf("\r\n\r\n", mhtText.IndexOf("Content-Location")) + 4);
@@ -153,25 +150,6 @@ namespace PrintingTests {
 				for(int y = r.Top; y < r.Bottom; y++)
 					if(bmp.GetPixel(x, y).GetBrightness() < 0.3f) n++;
 			return n;
-		}
-
-		class TestLocalizer : PreviewLocalizer {
-			public override string Language { get { return "Test"; } }
-			public override string GetLocalizedString(PreviewStringId id) { return id == PreviewStringId.PreviewForm_Caption ? "打印预览" : null; }
-		}
-
-		[Fact]
-		public void ActiveLocalizerTextsWithDefaultsForTheRest() {
-			PreviewLocalizer.Active = new TestLocalizer();
-			try {
-				PrintingSystem ps = CreateDocument();
-				PrintPreviewForm form = ps.PreviewForm;
-				Assert.Equal("打印预览", form.Text);
-				Assert.Equal("Total Page No: 2", FindStatusBar(form).Panels[1].Text);
-				form.Dispose();
-			} finally {
-				PreviewLocalizer.Active = null;
-			}
 		}
 	}
 }

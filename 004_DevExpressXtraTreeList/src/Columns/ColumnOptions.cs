@@ -3,7 +3,9 @@ using System.ComponentModel;
 using DevExpress.Utils;
 using DevExpress.XtraEditors.Repository;
 using DevExpress.XtraTreeList;
+using DevExpress.XtraTreeList.Nodes;
 using DevExpress.XtraTreeList.Data;
+using DevExpress.XtraTreeList.Nodes.Operations;
 
 namespace DevExpress.XtraTreeList.Columns {
   [Flags]

@@ -3,11 +3,11 @@ using System.ComponentModel;
 
 namespace DevExpress.LookAndFeel
 {
-    public enum LookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, Skin }
+    public enum LookAndFeelStyle { Skin }
 
     public class UserLookAndFeel
     {
-        public LookAndFeelStyle Style { get; set; } = LookAndFeelStyle.Flat;
+        public LookAndFeelStyle Style { get; set; }
         public string SkinName { get; set; } = "";
         public bool UseWindowsXPTheme { get; set; }
     }

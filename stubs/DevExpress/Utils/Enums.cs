@@ -6,5 +6,5 @@ namespace DevExpress.Utils
     public enum DefaultBoolean { True, False, Default }
     public enum WordWrap { Default, Wrap, NoWrap }
     public enum FormatType { None, Numeric, DateTime, Custom }
-    public enum ToolTipIconType { None, Application, Asterisk, Error, Exclamation, Hand, Information, Question, Warning, WindLogo }
+    public enum ToolTipIconType { }
 }

@@ -5,7 +5,7 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors
 {
-    public enum NavigatorButtonsTextLocation { None, Begin, BeginButton, Center, End, EndButton }
+    public enum NavigatorButtonsTextLocation { BeginButton }
 
     /// <summary>What a navigator moves through: the focused record of a grid.</summary>
     public interface INavigatableControl

@@ -424,10 +424,8 @@ namespace DevExpress.XtraPrinting.Native.Navigation {
 }
 
 namespace DevExpress.XtraPrinting.Preview.Native {
-	// Copy of Native.StatusPanelID for PreviewStatus, where "Native" binds to this namespace.
-	public class StatusPanelID {
-		public const string None = "None", CurrentPageNo = "CurrentPageNo", TotalPageNo = "TotalPageNo", ZoomFactor = "ZoomFactor";
-	}
+	// Native.StatusPanelID for PreviewStatus, where "Native" binds to this namespace.
+	public class StatusPanelID : DevExpress.XtraPrinting.Native.StatusPanelID { }
 }
 
 namespace DevExpress.XtraPrinting.Control {

@@ -13,7 +13,7 @@ namespace DevExpress.Data.Filtering { }
 namespace DevExpress.Data.Utils { }
 namespace DevExpress.LookAndFeel { }
 namespace DevExpress.Utils.About {
-	internal enum ProductKind { XtraPrinting, DXperienceWin }
+	internal enum ProductKind { XtraPrinting }
 	internal static class AboutForm {
 		public static void Show(Type type, ProductKind kind, int[] ids) {
 			MessageBox.Show(type.FullName + " (" + kind + ")", "About");

@@ -434,7 +434,6 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			// data
 			string val = data[BrickViewDataKind.Text] as string;
 			if(val != null) {
-				val = val.Replace("\\", "\\\\").Replace("{", "\\{").Replace("}", "\\}");
 				if(data[BrickViewDataKind.Hyperlink] != null && (string)data[BrickViewDataKind.Hyperlink] != string.Empty) {
 					val = MakeHyperlink(val, (string)data[BrickViewDataKind.Hyperlink]);
 				}

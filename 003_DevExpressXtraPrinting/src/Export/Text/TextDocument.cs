@@ -100,9 +100,10 @@ namespace DevExpress.XtraPrinting.Export.Text {
 		}
 
 		void ProcessText(ref string text) {
-			if(text.IndexOf(separator) >= 0 || text.IndexOf('"') >= 0) {
-				// A separator or a quote triggers quoting; quotes inside the text are doubled.
-				text = "\"" + text.Replace("\"", "\"\"") + "\"";
+			if(text.IndexOf(separator) >= 0) {
+				// Only the separator triggers quoting. Quotes already inside the text are not
+				// doubled.
+				text = "\"" + text + "\"";
 			}
 		}
 

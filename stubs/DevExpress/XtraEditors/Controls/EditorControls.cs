@@ -5,9 +5,9 @@ using System.Collections.Generic;
 
 namespace DevExpress.XtraEditors.Controls
 {
-    public enum ButtonPredefines { Glyph, Close, Right, Left, Up, Down, Ok, Plus, Minus, Redo, Undo, Combo, Ellipsis, Delete, DropDown, SpinUp, SpinDown, SpinRight, SpinLeft }
+    public enum ButtonPredefines { Combo }
     public enum TextEditStyles { Standard, HideTextEditor, DisableTextEditor }
-    public enum BorderStyles { Default, NoBorder, Simple, Flat, HotFlat, UltraFlat, Style3D, Office2003 }
+    public enum BorderStyles { NoBorder }
 
     public class EditorButton
     {

@@ -1,8 +1,8 @@
 // Stand-in for DevExpress.XtraEditors.Mask (MaskType, AutoCompleteType, MaskProperties): settings read by TextEdit's input filter.
 namespace DevExpress.XtraEditors.Mask
 {
-    public enum MaskType { None, DateTime, DateTimeAdvancingCaret, Numeric, RegEx, Regular, Simple, Custom }
-    public enum AutoCompleteType { Default, None, Strong, Optimistic }
+    public enum MaskType { DateTimeAdvancingCaret, Numeric, RegEx, Regular }
+    public enum AutoCompleteType { }
 
     public class MaskProperties
     {
