@@ -412,4 +412,17 @@ Public Class SysMaintenanceTests
         Environment.CurrentDirectory = Path.Combine(Root, "bin")
         Return work(New dbClass)
     End Function
+
+    ' 选项 → 查看日志文件: Notepad (its stand-in) is started on ..\data\Log.txt in the program's folder, and the program goes on.
+    <Fact>
+    Public Sub Options_ViewLogFile_StartsNotepadOnTheLog()
+        Maintain(Sub(sys)
+                     Tab(sys, "选项")
+                     Click(sys, "SimpleButtonOpenLog")
+                     Dim notepad As Process = UI.Started("..\data\Log.txt", Path.Combine(Root, "bin"))
+                     Assert.NotNull(notepad)
+                     notepad.Kill()
+                     Assert.True(sys.Visible)
+                 End Sub)
+    End Sub
 End Class

@@ -157,4 +157,20 @@ Friend Module UI
         Assert.True(message Is Nothing, "message box: " & message)
         Return seen
     End Function
+
+    ' The process that the program started with arg among its arguments, in the folder dir (both read from /proc),
+    ' waiting 30 s at most for it; Nothing if none.
+    Function Started(ByVal arg As String, ByVal dir As String) As Process
+        Dim deadline As Date = Now.AddSeconds(30)
+        Do
+            For Each p As Process In Process.GetProcesses()
+                Try
+                    If File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(ChrW(0)).Contains(arg) AndAlso Mono.Unix.UnixPath.ReadLink("/proc/" & p.Id & "/cwd") = dir Then Return p
+                Catch ' it ended meanwhile
+                End Try
+            Next
+            Thread.Sleep(100)
+        Loop While Now < deadline
+        Return Nothing
+    End Function
 End Module
