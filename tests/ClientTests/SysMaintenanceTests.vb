@@ -304,4 +304,16 @@ Public Class SysMaintenanceTests
         Return Sql(Root, query).Rows.Cast(Of System.Data.DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
+    ' 选项 → 查看日志文件: Notepad (its stand-in) is started on ..\data\Log.txt in the program's folder, and the program goes on.
+    <Fact>
+    Public Sub Options_ViewLogFile_StartsNotepadOnTheLog()
+        Maintain(Sub(sys)
+                     Tab(sys, "选项")
+                     UI.Press(sys, "SimpleButtonOpenLog")
+                     Dim notepad As Process = UI.Started("..\data\Log.txt", Path.Combine(Root, "bin"))
+                     Assert.NotNull(notepad)
+                     notepad.Kill()
+                     Assert.True(sys.Visible)
+                 End Sub)
+    End Sub
 End Class
