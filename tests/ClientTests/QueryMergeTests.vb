@@ -260,4 +260,18 @@ Public Class QueryMergeTests
             Directory.Delete(other, True)
         End Try
     End Sub
+
+    ' 查询 for 小班数据, then for 农户补偿资金 on the same screen: the grid shows the second category's headers and rows.
+    <Fact>
+    Public Sub Query_AnotherCategoryOnTheSameScreen_ShowsItsColumnsAndRows()
+        Exec(Root, Seed(1).Concat(Seed(2)).ToArray())
+        InApp(Sub(menu)
+                  Dim q As FormGYLDataQuery = Query(menu, 1)
+                  CType(UI.Find(q, "ComboBoxEdit1"), ComboBoxEdit).SelectedIndex = 2
+                  Press(q, "BTNQUERY")
+                  Dim shown As DataGridView = UI.Find(q, "GridControl1").Controls.OfType(Of DataGridView)().Single()
+                  Assert.Equal({"村（工区）", "权属者名称", "分户面积", "预算金额", "拨付金额", "实发金额"}, shown.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText))
+                  Assert.Equal({"查询户9901", "查询户9902"}, shown.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
+              End Sub)
+    End Sub
 End Class

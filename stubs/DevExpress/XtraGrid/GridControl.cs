@@ -43,7 +43,7 @@ namespace DevExpress.XtraGrid
         public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
         public GridControlNavigator EmbeddedNavigator { get; } = new GridControlNavigator();
 
-        public object DataSource { get => dataSource; set { dataSource = value; RefreshView(); } }
+        public object DataSource { get => dataSource; set { dataSource = value; RefreshView(true); } }
 
         public BaseView MainView
         {
@@ -56,8 +56,8 @@ namespace DevExpress.XtraGrid
 
         internal void OnViewChanged(BaseView view) { if (view == mainView) RefreshView(); }
 
-        /// <summary>Rebuilds the shown columns from the main view and binds the rows.</summary>
-        void RefreshView()
+        /// <summary>Rebuilds the shown columns from the main view and binds the rows; a newly assigned source makes the columns of a view that has none.</summary>
+        void RefreshView(bool newSource = false)
         {
             if (initCount > 0 || refreshing) return;
             refreshing = true;
@@ -71,7 +71,7 @@ namespace DevExpress.XtraGrid
                 grid.DataSource = null;
                 grid.Columns.Clear();
                 if (view == null) return;
-                if (view.Columns.Count == 0 && dataSource != null)
+                if (newSource && view.Columns.Count == 0 && dataSource != null)
                     foreach (PropertyDescriptor p in ListBindingHelper.GetListItemProperties(dataSource))
                         view.Columns.Add(new GridColumn { FieldName = p.Name, Caption = p.Name, Name = "col" + p.Name, Visible = true });
                 foreach (var c in view.ShownColumns())
