@@ -481,4 +481,23 @@ Public Class DataEntryTests
                       Assert.Equal(1, Count("select * from NHBCZJ where cun='" & Village & "'"))
                   End Sub)
     End Sub
+
+    ' 增加 lays the module anew while its button has the focus; then, the level picked, the first press of the mouse
+    ' button on 权属者名称 opens the village's owners.
+    <Fact>
+    Public Sub Compensation_OwnerListOpensOnTheFirstClickAfterAdd()
+        WithEntry(Sub(f)
+                      AddParcel(f, "DE1", "录入户甲", "12.5")
+                      Press(f, "btnnhbc")
+                      UI.Find(f, "btnAdd").Focus()
+                      Press(f, "btnAdd")
+                      Pick(f, "NHBCZJ_gljb", "11")
+                      Dim box As ComboBox = UI.Find(f, "NHBCZJ_NHXM").Controls.OfType(Of ComboBox)().Single()
+                      Dim buttonDown As Message = Message.Create(box.Handle, &H201, New IntPtr(1), New IntPtr(10 << 16 Or 10)) ' WM_LBUTTONDOWN
+                      GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {buttonDown})
+                      Assert.True(box.DroppedDown)
+                      Assert.Equal({"录入户甲"}, box.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
+                      box.DroppedDown = False
+                  End Sub)
+    End Sub
 End Class

@@ -274,4 +274,20 @@ Public Class QueryMergeTests
                   Assert.Equal({"查询户9901", "查询户9902"}, shown.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
               End Sub)
     End Sub
+
+    ' 详情 on a compensation row: 数据修改 shows the owner's name in 权属者名称.
+    <Fact>
+    Public Sub Details_Compensation_ShowsTheOwnersName()
+        Exec(Root, Seed(2))
+        InApp(Sub(menu)
+                  Dim q As FormGYLDataQuery = Query(menu, 2)
+                  Dim shown As String = Nothing
+                  Press(q, "BTNUPDATA", New Dictionary(Of String, Action(Of Form)) From {
+                        {"FormGYLChangeMain", Sub(f)
+                                                  shown = UI.Find(f, "NHBCZJ_NHXM").Controls.OfType(Of ComboBox)().Single().Text
+                                                  f.Close()
+                                              End Sub}})
+                  Assert.Equal("查询户9901", shown)
+              End Sub)
+    End Sub
 End Class

@@ -10,7 +10,7 @@ namespace DevExpress.XtraEditors
     {
         bool rebuilding;
 
-        public ComboBoxEdit() : base(new ComboBox(), new RepositoryItemComboBox())
+        public ComboBoxEdit() : base(new InnerBox(), new RepositoryItemComboBox())
         {
             Box.SelectedIndexChanged += (s, e) =>
             {
@@ -68,6 +68,31 @@ namespace DevExpress.XtraEditors
             if (Box.Items.Count != Properties.Items.Count) return false;
             for (int i = 0; i < Box.Items.Count; i++) if (!Equals(Box.Items[i], Properties.Items[i] ?? "")) return false;
             return true;
+        }
+
+        /// <summary>
+        /// The inner box. A click gives it the focus before it opens its list (Mono's may not take it once the focused control
+        /// has left the form), so GotFocus handlers fill the list first; a drop-down list shows its Text also where no item holds it.
+        /// </summary>
+        sealed class InnerBox : ComboBox
+        {
+            string text = "";
+            public InnerBox() { DrawMode = DrawMode.OwnerDrawFixed; }
+
+            public override string Text
+            {
+                get => SelectedIndex < 0 && DropDownStyle == ComboBoxStyle.DropDownList ? text : base.Text;
+                set { text = value ?? ""; base.Text = value; Invalidate(); }
+            }
+
+            protected override void OnMouseDown(MouseEventArgs e) { if (!Focused) Focus(); base.OnMouseDown(e); }
+
+            protected override void OnDrawItem(DrawItemEventArgs e)
+            {
+                e.DrawBackground();
+                TextRenderer.DrawText(e.Graphics, e.Index < 0 ? Text : GetItemText(Items[e.Index]), e.Font, e.Bounds,
+                    Enabled ? e.ForeColor : System.Drawing.SystemColors.GrayText, TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine);
+            }
         }
     }
 }
