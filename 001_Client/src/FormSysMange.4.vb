@@ -182,22 +182,26 @@ Partial Public Class FormSysMange
             If IsDBNull(tempRow.Item(0)) Or IsDBNull(tempRow.Item(1)) Or IsDBNull(tempRow.Item(2)) And bIsHave Then
                 MsgBox("第" & i & "行数据不规范，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
                 oleDBCon.Close()
+                oleDBConOne.Close()
                 Exit Sub
             End If
             If Len(Trim(tempRow.Item(0))) > 100 Or Len(Trim(tempRow.Item(1))) > 100 Or IsNumeric(tempRow.Item(2)) = False And bIsHave Then
                 MsgBox("第" & i & "行数据单位名称过长或单位代码不是数值，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
                 oleDBCon.Close()
+                oleDBConOne.Close()
                 Exit Sub
             End If
             If bIsHave Then
                 If Len(Trim(tempRow.Item(2))) <> 12 Then
                     MsgBox("第" & i & "行数据单位代码不是12位数值，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
                     oleDBCon.Close()
+                    oleDBConOne.Close()
                     Exit Sub
                 End If
                 If Trim(tempRow.Item(2)).Substring(0, 6) <> xianBM Then
                     MsgBox("第" & i & "行数据单位代码前6位与县级单位代码不同，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
                     oleDBCon.Close()
+                    oleDBConOne.Close()
                     Exit Sub
                 End If
             End If
@@ -227,6 +231,7 @@ Partial Public Class FormSysMange
                 If strXiangDM <> Trim(tempRow.Item(2)).Substring(0, 9) Then     '开启bIsHave后要判断数据库中相同行政村下两个单位代码前9位相同
                     MsgBox("第" & i & "行数据单位代码有误，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
                     oleDBCon.Close()
+                    oleDBConOne.Close()
                     Exit Sub
                 End If
                 strCunDM = tempRow.Item(2)

@@ -412,4 +412,27 @@ Public Class SysMaintenanceTests
         Environment.CurrentDirectory = Path.Combine(Root, "bin")
         Return work(New dbClass)
     End Function
+
+    ' Row 2 good, row 3 with a letter in its code: the import is refused, none of the file is written, and 添加新单位
+    ' writes to the year database after it.
+    <Fact>
+    Public Sub Units_ImportRefusedAtRow3_WritesNothingAndAddingWorks()
+        Dim xls As String = Path.Combine(Root, "bad.xls")
+        Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook()
+        Dim sheet = book.CreateSheet("ts_district")
+        For Each r As String() In {New String() {"乡镇", "村", "代码"}, New String() {"北乡", "北一村", "990101003001"}, New String() {"北乡", "北二村", "99010100300X"}}
+            Dim row = sheet.CreateRow(sheet.PhysicalNumberOfRows)
+            Array.ForEach({0, 1, 2}, Sub(c) row.CreateCell(c).SetCellValue(r(c)))
+        Next
+        Using fs As New FileStream(xls, FileMode.Create)
+            book.Write(fs)
+        End Using
+        Maintain(Sub(sys)
+                     sys.GetType().GetProperty("OpenFileDialogImp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sys).InitialDirectory = Root
+                     Modal(Sub() Click(sys, "SimpleButtonIpt"), Sub(dialog) ChooseFile(dialog, xls), Answer(DialogResult.OK))
+                     AddUnit(sys, CType(UI.Find(sys, "twOrg"), TreeView).Nodes(0), "东乡")
+                 End Sub)
+        Assert.Equal("提示: 第3行数据单位名称过长或单位代码不是数值，不能导入！", Messages.Single())
+        Assert.Equal({"990101003|东乡"}, Rows("SELECT distcode, distname FROM ts_district WHERE distcode LIKE '990101003%'"))
+    End Sub
 End Class
