@@ -11,10 +11,10 @@ namespace DevExpress.Utils.Localization {
 		public abstract string Language { get; }
 		public abstract string GetLocalizedString(T id);
 
-		// What the controls show: the active localizer's text, or the default where it answers nothing (null or empty).
+		// What the controls show: the active localizer's text, or the default where there is none (null); an empty answer is shown empty.
 		public static string GetString(T id) {
 			string s = active != null ? active.GetLocalizedString(id) : null;
-			return string.IsNullOrEmpty(s) ? DefaultString(id) : s;
+			return s ?? DefaultString(id);
 		}
 
 		// The default text: the id's [Description], or else its name.
