@@ -209,4 +209,34 @@ Public Class QueryMergeTests
             Directory.Delete(other, True)
         End Try
     End Sub
+
+    ' 查询 for 小班数据, then for 农户补偿资金 on the same screen: the grid shows the second category's headers and rows.
+    <Fact>
+    Public Sub Query_AnotherCategoryOnTheSameScreen_ShowsItsColumnsAndRows()
+        Seed(1)
+        Seed(2)
+        InApp(Sub(menu)
+                  Dim q As FormGYLDataQuery = Query(menu, 1)
+                  CType(UI.Find(q, "ComboBoxEdit1"), ComboBoxEdit).SelectedIndex = 2
+                  UI.Press(q, "BTNQUERY")
+                  Dim shown As DataGridView = UI.Find(q, "GridControl1").Controls.OfType(Of DataGridView)().Single()
+                  Assert.Equal({"村（工区）", "权属者名称", "分户面积", "预算金额", "拨付金额", "实发金额"}, shown.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText))
+                  Assert.Equal({"查询户9901", "查询户9902"}, shown.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
+              End Sub)
+    End Sub
+
+    ' 详情 on a compensation row: 数据修改 shows the owner's name in 权属者名称.
+    <Fact>
+    Public Sub Details_Compensation_ShowsTheOwnersName()
+        Seed(2)
+        InApp(Sub(menu)
+                  Dim q As FormGYLDataQuery = Query(menu, 2)
+                  Dim shown As String = Nothing
+                  UI.Press(q, "BTNUPDATA", Sub(f)
+                                               shown = UI.Find(f, "NHBCZJ_NHXM").Controls.OfType(Of ComboBox)().Single().Text
+                                               f.Close()
+                                           End Sub)
+                  Assert.Equal("查询户9901", shown)
+              End Sub)
+    End Sub
 End Class

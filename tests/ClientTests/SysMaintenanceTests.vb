@@ -103,7 +103,7 @@ Public Class SysMaintenanceTests
                      Assert.Equal({"北一村", "北二村"}, north.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
                  End Sub)
         Assert.Equal("数据导入成功！", UI.Messages.Single())
-        Assert.Equal({"990101003|北乡", "990101003001|北一村", "990101003002|北二村"}, Rows("SELECT distcode, distname FROM ts_district WHERE distcode LIKE '990101003%' ORDER BY distcode"))
+        Assert.Equal({"990101003|北乡", "990101003001|北一村", "990101003002|北二村"}, Rows("SELECT distcode, distname FROM ts_district WHERE distcode LIKE ? ORDER BY distcode", "990101003%"))
     End Sub
 
     ' Types the file's path into the file dialog's name box and presses Open.
@@ -300,8 +300,8 @@ Public Class SysMaintenanceTests
     End Sub
 
     ' The rows of a query on the copy's year database, columns joined by "|".
-    Private Function Rows(ByVal query As String) As String()
-        Return Sql(Root, query).Rows.Cast(Of System.Data.DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
+    Private Function Rows(ByVal query As String, ByVal ParamArray values() As Object) As String()
+        Return Sql(Root, query, values).Rows.Cast(Of System.Data.DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
     ' 选项 → 查看日志文件: Notepad (its stand-in) is started on ..\data\Log.txt in the program's folder, and the program goes on.
@@ -315,5 +315,28 @@ Public Class SysMaintenanceTests
                      notepad.Kill()
                      Assert.True(sys.Visible)
                  End Sub)
+    End Sub
+
+    ' Row 2 good, row 3 with a letter in its code: the import is refused, none of the file is written, and 添加新单位
+    ' writes to the year database after it.
+    <Fact>
+    Public Sub Units_ImportRefusedAtRow3_WritesNothingAndAddingWorks()
+        Dim xls As String = Path.Combine(Root, "bad.xls")
+        Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook()
+        Dim sheet = book.CreateSheet("ts_district")
+        For Each r As String() In {New String() {"乡镇", "村", "代码"}, New String() {"北乡", "北一村", "990101003001"}, New String() {"北乡", "北二村", "99010100300X"}}
+            Dim row = sheet.CreateRow(sheet.PhysicalNumberOfRows)
+            Array.ForEach({0, 1, 2}, Sub(c) row.CreateCell(c).SetCellValue(r(c)))
+        Next
+        Using fs As New FileStream(xls, FileMode.Create)
+            book.Write(fs)
+        End Using
+        Maintain(Sub(sys)
+                     sys.GetType().GetProperty("OpenFileDialogImp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sys).InitialDirectory = Root
+                     UI.Press(sys, "SimpleButtonIpt", Sub(dialog) ChooseFile(dialog, xls), UI.Answer(DialogResult.OK))
+                     AddUnit(sys, CType(UI.Find(sys, "twOrg"), TreeView).Nodes(0), "东乡")
+                 End Sub)
+        Assert.Equal("第3行数据单位名称过长或单位代码不是数值，不能导入！", UI.Messages.Single())
+        Assert.Equal({"990101003|东乡"}, Rows("SELECT distcode, distname FROM ts_district WHERE distcode LIKE ?", "990101003%"))
     End Sub
 End Class
