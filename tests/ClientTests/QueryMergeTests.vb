@@ -9,19 +9,12 @@ Imports DevExpress.XtraGrid.Views.Base
 ''' the app folder (config and year database).
 ''' </summary>
 Public Class QueryMergeTests
-    Implements IDisposable
+    Inherits AppCopyTests
 
     Private Shared ReadOnly Yes As Action(Of Form) = UI.Answer(DialogResult.Yes)
-    Private ReadOnly Root As String = UI.CopyApp("querymerge")
-    Private ReadOnly Year As Integer
 
     Public Sub New()
-        Year = CInt(File.ReadAllLines(Path.Combine(Root, "config", "SYS.config"))(0))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.CurrentDirectory = Path.GetTempPath()
-        Directory.Delete(Root, True)
+        MyBase.New("querymerge")
     End Sub
 
     ' A row in the year database of an app folder.

@@ -6,17 +6,11 @@ Imports System.Linq
 ''' copies the database and ends the program).
 ''' </summary>
 Public Class SysMaintenanceTests
-    Implements IDisposable
-
-    Private ReadOnly Root As String = UI.CopyApp("sysmange")
+    Inherits AppCopyTests
 
     Public Sub New()
+        MyBase.New("sysmange")
         Directory.CreateDirectory(Path.Combine(Root, "data", "image", "2026"))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.CurrentDirectory = Path.GetTempPath()
-        Directory.Delete(Root, True)
     End Sub
 
     <Fact>

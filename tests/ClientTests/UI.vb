@@ -200,3 +200,21 @@ Friend Module UI
         Return Nothing
     End Function
 End Module
+
+' A test class that works in a copy of the app folder of its own (UI.CopyApp), deleted afterwards.
+Public MustInherit Class AppCopyTests
+    Implements IDisposable
+
+    Protected ReadOnly Root As String
+    Protected ReadOnly Year As Integer ' the copy's data year
+
+    Protected Sub New(ByVal name As String)
+        Root = UI.CopyApp(name)
+        Year = CInt(File.ReadAllLines(Path.Combine(Root, "config", "SYS.config"))(0))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Directory.Delete(Root, True)
+    End Sub
+End Class
