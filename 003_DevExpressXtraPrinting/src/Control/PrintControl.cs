@@ -1264,8 +1264,8 @@ namespace DevExpress.XtraPrinting.Control {
 			ToolBarButton tbButton;
 
 			public void HandleCommand(PrintingSystemCommand command, object[] args, PrintControl printControl, ref bool handled) {
-				// Nothing is done only when there is no printing system and the control is hidden.
-				if(PrintingSystem == null && !printControl.Visible) return;
+				// Nothing is done when there is no printing system or the control is hidden.
+				if(PrintingSystem == null || !printControl.Visible) return;
 				// The progress bar is registered as the reflector only for the length of the
 				// command. The status shows the creating-document message meanwhile.
 				DevExpress.XtraPrinting.ProgressReflector.RegisterReflector(printControl.ProgressReflector);
