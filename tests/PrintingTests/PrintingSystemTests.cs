@@ -102,6 +102,13 @@ namespace PrintingTests {
 			string rtfText = File.ReadAllText(rtf);
 			Assert.StartsWith("{\\rtf1", rtfText);
 			Assert.Contains("\\u26519  \\u29677  59\\cell", rtfText);
+			// Braces and a backslash in a brick's text are written escaped, so they stay text.
+			PrintingSystem marks = new PrintingSystem();
+			Link link = new Link(marks);
+			link.CreateDetailArea += (s, e) => e.Graph.DrawString(@"{a}\b", Color.Black, new RectangleF(0, 0, 150, 20), BorderSide.All);
+			link.CreateDocument();
+			marks.ExportToRtf(rtf);
+			Assert.Contains(@"\{a\}\\b\cell", File.ReadAllText(rtf));
 			string[] lines = File.ReadAllLines(csv, Encoding.UTF8);
 			Assert.Equal("林班59,\"面积, 59\",", lines[60]);
 			Assert.Contains(">林班59<", File.ReadAllText(htm, Encoding.UTF8));

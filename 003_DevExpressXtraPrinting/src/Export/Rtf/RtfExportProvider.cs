@@ -158,9 +158,13 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			writer.Write(sb.ToString());
 		}
 		string MakeHyperlink(string content, string hyperlink) {
-			// Braces are doubled to escape them inside string.Format. The link text goes in
-			// unescaped, and the content becomes the visible field result.
+			// Braces are doubled to escape them inside string.Format. The link text is escaped
+			// for the field instruction and for RTF, and the content becomes the visible field result.
+			hyperlink = EscapeRtfText(hyperlink.Replace("\\", "\\\\").Replace("\"", "\\\""));
 			return string.Format("{{\\field{{\\*\\fldinst{{HYPERLINK \"{0}\" }}}}{{\\fldrslt{{{1}}}}}}}", hyperlink, content);
+		}
+		static string EscapeRtfText(string text) {
+			return text.Replace("\\", "\\\\").Replace("{", "\\{").Replace("}", "\\}");
 		}
 		void MakeStringUnicodeCompatible(ref string stringData) {
 			int i = 0;
@@ -236,12 +240,12 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			sb.Append(@"{\pict\emfblip" + "\r\n");
 			sb.Append(@"\picw").Append(imageWidth);
 			sb.Append(@"\pich").Append(imageHeight);
-			sb.Append(@"\picwgoal").Append(picwgoal);
-			sb.Append(@"\pichgoal").Append(pichgoal);
+			sb.Append(@"\picwgoal").Append(imageWidth);
+			sb.Append(@"\pichgoal").Append(imageHeight);
 			if(imageWidth != picwgoal)
-				sb.Append(@"\picscalex").Append(ConvertToHundredthsOfAnInch(picwgoal / imageWidth));
+				sb.Append(@"\picscalex").Append(ConvertToHundredthsOfAnInch((float)picwgoal / imageWidth));
 			if(imageHeight != pichgoal)
-				sb.Append(@"\picscaley").Append(ConvertToHundredthsOfAnInch(pichgoal / imageHeight));
+				sb.Append(@"\picscaley").Append(ConvertToHundredthsOfAnInch((float)pichgoal / imageHeight));
 			sb.Append("\r\n");
 		}
 		int ConvertToHundredthsOfAnInch(float value) {
@@ -434,6 +438,7 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			// data
 			string val = data[BrickViewDataKind.Text] as string;
 			if(val != null) {
+				val = EscapeRtfText(val);
 				if(data[BrickViewDataKind.Hyperlink] != null && (string)data[BrickViewDataKind.Hyperlink] != string.Empty) {
 					val = MakeHyperlink(val, (string)data[BrickViewDataKind.Hyperlink]);
 				}
