@@ -121,7 +121,7 @@ namespace DevExpress.XtraPrinting.Native.WinControls {
 			get { return startIndex; }
 			// Rounds down to the start of the block that holds the value. With 10 pages and 4
 			// places the upper bound is 8. places must not be empty here.
-			set { startIndex = Math.Max(0, Math.Min(value, ((PageCount) / (places.Count)) * (places.Count))); }
+			set { startIndex = Math.Max(0, Math.Min(value, ((PageCount - 1) / (places.Count)) * (places.Count))); }
 		}
 		[Browsable(false)]
 		public PointF ScrollPos {
