@@ -53,13 +53,11 @@ namespace DevExpress.XtraTreeList.Data {
 			ArrayList wait = new ArrayList();
 			object key, parentKey;
 			TreeListNode node;
-			int id = 0;
 			for(int n = 0; n < DataList.Count; n++) {
 				key = GetKeyValue(n, keyFieldDescriptor);
-				// Rows with a null or empty key get sequential integers 0, 1, 2 and so on. A
-				// duplicate key, including a generated one equal to a real key, makes
-				// Hashtable.Add throw.
-				if(key == null || key.ToString() == string.Empty) key = id ++;
+				// Rows with a null or empty key get a unique placeholder key that no real key can
+				// equal. A duplicate real key makes Hashtable.Add throw.
+				if(key == null || key.ToString() == string.Empty) key = new object();
 				parentKey = GetParentValue(n, parentFieldDescriptor);
 				TreeListNode parentNode = keys[parentKey] as TreeListNode;
 				if(parentNode != null)
