@@ -160,10 +160,14 @@ namespace DevExpress.XtraTreeList.Design
 				return;
 			
 			treeList.BeginUpdate();
-
-			this.LoadSchemeMain(node, stylename, treeList);
-
-			treeList.EndUpdate();
+			try
+			{
+				this.LoadSchemeMain(node, stylename, treeList);
+			}
+			finally
+			{
+				treeList.EndUpdate();
+			}
 		}
 		#endregion
 	}
