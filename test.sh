@@ -4,5 +4,5 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 bash stubs/setup.sh
-bash 007_LoginService/host/start.sh || echo "LoginService did not start: tests/ServiceTests will fail" >&2
+bash LoginService/host/start.sh || echo "LoginService did not start: tests/ServiceTests will fail" >&2
 xvfb-run -a dotnet test Enterprise.sln

@@ -9,7 +9,7 @@ Imports System.Threading
 ''' app folder (its ..\config and ..\data).
 ''' </summary>
 Friend Module UI
-    Friend ReadOnly AppBin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "001_Client", "app", "bin"))
+    Friend ReadOnly AppBin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "Client", "app", "bin"))
 
     ' One UI thread for all tests: Mono's WinForms keeps per-thread state that a second UI thread trips over.
     Private Work As System.Collections.Concurrent.BlockingCollection(Of Action) = StartWorker()

@@ -1,7 +1,7 @@
 Imports Quanevo.MIS.DataOperator
 Imports Quanevo.MIS.DataOperator.DataService
 
-' Needs the service running: 007_LoginService/host/start.sh (test.sh starts it). The seed is 007_LoginService/sql/LoginService.sql.
+' Needs the service running: LoginService/host/start.sh (test.sh starts it). The seed is LoginService/sql/LoginService.sql.
 Public Class LoginServiceTests
     Private Const ORGAN As String = "990101000"
     Private Const DEPT As String = "990101001"

@@ -43,5 +43,5 @@ for _ in range(120):
     except Exception as e:
         err = e
     time.sleep(1)
-sys.exit("LoginService did not answer at %s: %s (see 007_LoginService/host/run/)" % (sys.argv[1], err))
+sys.exit("LoginService did not answer at %s: %s (see LoginService/host/run/)" % (sys.argv[1], err))
 PY
