@@ -144,7 +144,7 @@ Public Class LoginService
     End Function
 
     Public Shared Function GenerateMD5String(ByVal strSource As String) As String
-        Return System.Web.Security.FormsAuthentication.HashPasswordForStoringInConfigFile(CType(strSource.ToString, String), "MD5").ToLower
+        Return System.Web.Security.FormsAuthentication.HashPasswordForStoringInConfigFile(strSource, "MD5").ToLower
 
     End Function
 

@@ -66,10 +66,9 @@ Friend Module modXMLOperator
     Public Function getFieldCodesFromXml(ByVal tableCode As String, ByVal oXmlData As String) As String
         Dim oXmlDoc As New XmlDocument
         Dim fieldCodes As String
-        Dim strXmlData As String = oXmlData
 
         oXmlDoc.XmlResolver = Nothing
-        oXmlDoc.LoadXml(strXmlData)
+        oXmlDoc.LoadXml(oXmlData)
         'Êý¾Ý×ÖµäXMLÎÄ¼þ
         Dim oTable As XmlElement
         Dim oTableSet As XmlElement = CType(oXmlDoc.DocumentElement.ChildNodes(0), XmlElement)
@@ -272,16 +271,12 @@ Public Class UserInfo
 
     Public Function GetRolesByUser(ByVal oAccess As DBAccessOracleClient) As String
         Dim sSql As String = "select ROLE_ID from V_USER_ROLE where T_USER.USER_ID = '" & Me.mUserID & "'"
-        Dim sRoleIDs As String
-        sRoleIDs = oAccess.GetDataReaderItemstring(sSql)
-        Return sRoleIDs
+        Return oAccess.GetDataReaderItemstring(sSql)
     End Function
 
     Public Function GetPrivsByRoles(ByVal oAccess As DBAccessOracleClient, ByVal sRoleIDs As String) As String
         Dim sSql As String = "select PRIV_ID from T_ROLE_PRIVILEGE where ROLE_ID IN(" & sRoleIDs & ")"
-        Dim sPrivIDs As String
-        sPrivIDs = oAccess.GetDataReaderItemstring(sSql)
-        Return sPrivIDs
+        Return oAccess.GetDataReaderItemstring(sSql)
     End Function
 
     Public Function GetPrivsByUser(ByVal oAccess As DBAccessOracleClient) As String

@@ -57,9 +57,7 @@ Public Class DataOperatorLocal
             m_oConn.ConnectionString = m_ConnString
         End If
         Dim db As New DBAccessOledb(m_oConn)
-        Dim ds As New DataSet
-        ds = db.GetDataSet(sSql)
-        Return ds
+        Return db.GetDataSet(sSql)
     End Function
 
     Public Function ExecuteSQL(ByVal SQL As String) As Boolean Implements IDataOperator.ExecuteSQL

@@ -55,7 +55,7 @@ Public Class SQLStringOperatorOracle
         'high有可能是1个county或n个county、1个city或n个city、1个省或n个省，但肯定不可能是一个township和几个township，而一个township和几个county、city、省肯定是不可能的
 
         Dim HlvlNum As enumDistLevel = GetLevelbyDistCode(CStr(distHigh.Item(1)))
-        Dim Llvlnum As enumDistLevel = GetLevelbyDistCode(CStr(distLow))
+        Dim Llvlnum As enumDistLevel = GetLevelbyDistCode(distLow)
 
         Dim count As Integer = distHigh.Count
 
@@ -103,14 +103,10 @@ Public Class SQLStringOperatorOracle
         Return enumQueryRange.enumNone
     End Function
     Public Function GetDistWhereClause(ByVal sDistCode As String) As String Implements ISQLStringOperator.GetDistWhereClause
-        Dim sWhereClause As String
-        sWhereClause = " distcode In (" & sDistCode & ") order by distcode"
-        Return sWhereClause
+        Return " distcode In (" & sDistCode & ") order by distcode"
     End Function
     Public Function GetDistWhereClause(ByVal sDistCode As String, ByVal TableName As String) As String Implements ISQLStringOperator.GetDistWhereClause
-        Dim sWhereClause As String
-        sWhereClause = " " & TableName & ".distcode In (" & sDistCode & ") order by distcode"
-        Return sWhereClause
+        Return " " & TableName & ".distcode In (" & sDistCode & ") order by distcode"
     End Function
     Public Function GetDistWhereClause(ByVal sDistCode As String, ByVal TableName As String, ByVal OrderbyField As String) As String Implements ISQLStringOperator.GetDistWhereClause
         Dim sWhereClause As String
