@@ -47,21 +47,21 @@ Public Class SQLStringOperatorAccess
     Public Function JudgeDistRangeRelation(ByVal distHigh As Collection, ByVal distLow As String) As enumQueryRange _
         Implements ISQLStringOperator.JudgeDistRangeRelation
 
-        Dim l As enumDistLevel = GetLevelbyDistCode(distHigh(1))
-        Dim ll As enumDistLevel = GetLevelbyDistCode(distLow)
+        Dim levelHigh As enumDistLevel = GetLevelbyDistCode(distHigh(1))
+        Dim levelLow As enumDistLevel = GetLevelbyDistCode(distLow)
         Dim i As Integer
         Dim i_n As Integer = distHigh.Count
-        If l < ll Then
+        If levelHigh < levelLow Then
             Return enumQueryRange.enumNone
-        ElseIf l = ll Then
+        ElseIf levelHigh = levelLow Then
             For i = 1 To i_n
                 If distHigh.Item(i) = distLow Then
                     Return enumQueryRange.enumThisLevelOnly
                 End If
             Next
-        ElseIf l > ll Then
-            If l - 1 = ll Then
-                Select Case l
+        ElseIf levelHigh > levelLow Then
+            If levelHigh - 1 = levelLow Then
+                Select Case levelHigh
                     Case enumDistLevel.LevelProvince
                         For i = 1 To i_n
                             If distHigh.Item(i).Substring(0, 2) = distLow.Substring(0, 2) Then

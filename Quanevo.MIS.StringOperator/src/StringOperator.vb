@@ -46,25 +46,25 @@ Public Class StringOperator
     ' 用法：JudgeDistRangeRelation(rs!distcode,TextBox1.Text);
     Public Shared Function JudgeDistRangeRelation(ByVal distHigh As Collection, ByVal distLow As String) As enumQueryRange
         Dim iNum, iCount As Integer
-        Dim lowerLevel, higherLevel As enumDistLevel
-        lowerLevel = GetLevelbyDistCode(CType(distHigh(1), String))
-        higherLevel = GetLevelbyDistCode(distLow)
+        Dim levelHigh, levelLow As enumDistLevel
+        levelHigh = GetLevelbyDistCode(CType(distHigh(1), String))
+        levelLow = GetLevelbyDistCode(distLow)
         ' 如果两个级别相同
         iCount = distHigh.Count
-        If lowerLevel < higherLevel Then
+        If levelHigh < levelLow Then
             Return enumQueryRange.enumNone
         End If
-        If lowerLevel = higherLevel Then
+        If levelHigh = levelLow Then
             For iNum = 1 To iCount
                 If distHigh(iNum) = distLow Then
                     Return enumQueryRange.enumThisLevelOnly
                 End If
             Next
-        ElseIf lowerLevel > higherLevel Then
-            ' 记录集中的行政区代码级别高于参照的行政区代码级别,即lowerLevel-1 = higherLevel
+        ElseIf levelHigh > levelLow Then
+            ' 记录集中的行政区代码级别高于参照的行政区代码级别,即levelHigh-1 = levelLow
             ' 如果两个级别相邻
-            If lowerLevel - 1 = higherLevel Then
-                Select Case lowerLevel
+            If levelHigh - 1 = levelLow Then
+                Select Case levelHigh
                     Case enumDistLevel.LevelProvince
                         For iNum = 1 To iCount
                             If distHigh(iNum).Substring(0, 2) = distLow.Substring(0, 2) Then
