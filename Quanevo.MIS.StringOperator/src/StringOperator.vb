@@ -374,9 +374,9 @@ Public Class StringOperator
         Dim CaseSec() As String
         Dim CaseDec() As String
         Dim sYuan, sJiao, sFen, sZheng, intPart, pointPart As String
-        Dim tp, de, sf, bi, sz, bq, sw, si, th, bs As String
-        Dim mx As String
-        Dim jj, py, lh, HN As String
+        Dim sZero, sOne, sTwo, sThree, sFour, sFive, sSix, sSeven, sEight, sNine As String
+        Dim sTen As String
+        Dim sHundred, sThousand, sTenThousand, sHundredMillion As String
         Dim max As Double
         Dim j, i, m, k As Integer
         Dim x1 As String
@@ -386,21 +386,21 @@ Public Class StringOperator
         max = 99999999999.99R
 
         '所在的位置
-        tp = "零"
-        de = "壹"
-        sf = "贰"
-        bi = "叁"
-        sz = "肆"
-        bq = "伍"
-        sw = "陆"
-        si = "柒"
-        th = "捌"
-        bs = "玖"
-        mx = "拾"
-        jj = "佰"
-        py = "仟"
-        lh = "万"
-        HN = "亿"
+        sZero = "零"
+        sOne = "壹"
+        sTwo = "贰"
+        sThree = "叁"
+        sFour = "肆"
+        sFive = "伍"
+        sSix = "陆"
+        sSeven = "柒"
+        sEight = "捌"
+        sNine = "玖"
+        sTen = "拾"
+        sHundred = "佰"
+        sThousand = "仟"
+        sTenThousand = "万"
+        sHundredMillion = "亿"
         sTail = ""        '尾
 
         '大写
@@ -433,11 +433,11 @@ Public Class StringOperator
             intPart = mdArr(0)
             pointPart = ""
         End If
-        CaseNum = New String() {tp, de, sf, bi, sz, bq, sw, si, th, bs}
+        CaseNum = New String() {sZero, sOne, sTwo, sThree, sFour, sFive, sSix, sSeven, sEight, sNine}
 
         '+x以避免为 Null，方便检查是否为数值型
-        CaseDW = New String() {"", mx, jj, py}
-        CaseSec = New String() {"", lh, HN}
+        CaseDW = New String() {"", sTen, sHundred, sThousand}
+        CaseSec = New String() {"", sTenThousand, sHundredMillion}
         CaseDec = New String() {sJiao, sFen}
 
         '***********************************************************************
@@ -445,7 +445,7 @@ Public Class StringOperator
         '***********************************************************************
 
         '生成结果
-        Dim xz As String = ""
+        Dim sResult As String = ""
         If CDbl(intPart) > 0.0R Then
             For i = 0 To intPart.Length - 1
                 j = intPart.Length - i - 1 '转化为在Casg
@@ -458,13 +458,13 @@ Public Class StringOperator
                     sZeroCount = CStr(CDbl(sZeroCount) + 1)
                 Else
                     '原来数据为0，进行标记
-                    If CDbl(sZeroCount) > 0.0R Then xz = xz & CaseNum(0)
+                    If CDbl(sZeroCount) > 0.0R Then sResult = sResult & CaseNum(0)
                     sZeroCount = CStr(0)
-                    xz = xz & CaseNum(CType(x1, Integer)) & CaseDW(k)
+                    sResult = sResult & CaseNum(CType(x1, Integer)) & CaseDW(k)
                 End If
-                If k = 0 And CDbl(sZeroCount) < 4.0R Then xz = xz & CaseSec(m)
+                If k = 0 And CDbl(sZeroCount) < 4.0R Then sResult = sResult & CaseSec(m)
             Next
-            xz = xz & sYuan
+            sResult = sResult & sYuan
         End If
         '如果有小数存在
         If StrComp(pointPart, "") <> 0 Then
@@ -472,16 +472,16 @@ Public Class StringOperator
                 x1 = pointPart.Substring(i, 1)
                 If StrComp(x1, "0") <> 0 Then
                     '检测到不是零的小数部分
-                    xz = xz & CaseNum(CType(x1, Integer)) & CaseDec(i)
+                    sResult = sResult & CaseNum(CType(x1, Integer)) & CaseDec(i)
                 End If
             Next
         End If
         '末尾处理
-        If StrComp(xz, "") = 0 Then xz = tp & sYuan
-        If StrComp(pointPart, "") = 0 Then xz = xz & sZheng
-        xz = sTail & xz
+        If StrComp(sResult, "") = 0 Then sResult = sZero & sYuan
+        If StrComp(pointPart, "") = 0 Then sResult = sResult & sZheng
+        sResult = sTail & sResult
         '返回值
-        ToCaseMoney = xz
+        ToCaseMoney = sResult
     End Function
 
     Private Shared Function ToCaseChinese(ByVal number As String) As String
