@@ -114,8 +114,7 @@ namespace DevExpress.XtraPrinting.Native {
 
 	public static class Measurement {
 		static Graphics Graphics() {
-			Graphics g = System.Drawing.Graphics.FromImage(new Bitmap(1, 1));
-			return g;
+			return System.Drawing.Graphics.FromImage(new Bitmap(1, 1));
 		}
 		public static SizeF MeasureString(string text, Font font, GraphicsUnit unit) {
 			using(Graphics g = Graphics()) { g.PageUnit = unit; return g.MeasureString(text, font); }
