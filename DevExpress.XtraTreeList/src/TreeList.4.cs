@@ -55,7 +55,7 @@ namespace DevExpress.XtraTreeList {
 			return true;
 		}
 		protected override bool ProcessDialogKey(Keys keyData) {
-			Keys key = (Keys)keyData & Keys.KeyCode;
+			Keys key = keyData & Keys.KeyCode;
 			if (key == Keys.Down || key == Keys.Up || key == Keys.Left || key == Keys.Right) return false;
 			if (key == Keys.Tab && CanUseTab) return false;
 			if (key == Keys.Enter || key == Keys.Escape)
