@@ -635,8 +635,7 @@ namespace DevExpress.XtraPrinting {
 			// The type name is resolved in the DevExpress.XtraPrinting namespace of the calling
 			// assembly; a non-IBrick type fails at the cast.
 			ObjectHandle handle = Activator.CreateInstance(null, "DevExpress.XtraPrinting." + typeName);
-			object obj = handle.Unwrap();
-			return (IBrick)obj;
+			return (IBrick)handle.Unwrap();
 		}
 		
 		public void InsertPageBreak(float pos) {

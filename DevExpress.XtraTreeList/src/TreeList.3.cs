@@ -45,8 +45,7 @@ using DevExpress.Utils.VisualEffects;
 namespace DevExpress.XtraTreeList {
 	public partial class TreeList : EditorContainer, IPrintable, IBasePrintable, IXtraSerializable, INavigatableControl, IToolTipControlClient, IAppearanceOwner, ISupportLookAndFeel {
 		protected virtual object XtraCreateColumnsItem(XtraItemEventArgs e) {
-			TreeListColumn col = Columns.Add();
-			return col;
+			return Columns.Add();
 		}
 		protected virtual object XtraFindColumnsItem(XtraItemEventArgs e) {
 			// An item is matched by Name first and falls back to FieldName when Name is empty or
@@ -92,8 +91,7 @@ namespace DevExpress.XtraTreeList {
 		/// </summary>
 		protected internal virtual int GetColumnMinWidth(TreeListColumn column) {
 			int unit = 20;
-			int res = unit + GetColumnIndent(column);
-			return res;
+			return unit + GetColumnIndent(column);
 		}
 		internal int GetColumnAbsoluteIndex(TreeListColumn column) {
 			return Columns.IndexOf(column);

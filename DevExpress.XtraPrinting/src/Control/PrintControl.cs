@@ -895,10 +895,9 @@ namespace DevExpress.XtraPrinting.Control {
 		}
 		#region event helpers
 		ChangeEventArgs CreateEventArgs(string eventName, BrickEventArgs e) {
-			string eventName1 = eventName;
 			object[,] args = { { "Brick", e.Brick }, { "X", e.X }, { "Y", e.Y },
 								 { "PrintControl", this }, { "PreviewControl", docViewer } };
-			return PrintingSystem.CreateEventArgs(eventName1, args);
+			return PrintingSystem.CreateEventArgs(eventName, args);
 		}
 		#endregion
 		#region mouse

@@ -22,8 +22,7 @@ namespace DevExpress.XtraTreeList.Design
 		#region Private Methods
 		private string FindFileName()
 		{
-			string Path = System.Environment.GetFolderPath(Environment.SpecialFolder.System) + @"\DevExpress.XtraTreeList.Styles.xml";
-			return Path;
+			return System.Environment.GetFolderPath(Environment.SpecialFolder.System) + @"\DevExpress.XtraTreeList.Styles.xml";
 		}
 		#endregion
 
