@@ -306,10 +306,10 @@ namespace DevExpress.XtraPrinting.Control {
 				CreateParams cp = base.CreateParams;
 				if(borderStyle == BorderStyle.Fixed3D) {
 					// Sets the Win32 client-edge extended style for a sunken 3D border.
-					cp.ExStyle |= 0x200;
+					cp.ExStyle |= Win32.WS_EX_CLIENTEDGE;
 				} else if(borderStyle == BorderStyle.FixedSingle) {
 					// Sets the Win32 border window style for a single-line border.
-					cp.Style |= 0x800000;
+					cp.Style |= Win32.WS_BORDER;
 				}
 				return cp;
 			}

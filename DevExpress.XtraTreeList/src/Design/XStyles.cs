@@ -89,7 +89,7 @@ namespace DevExpress.XtraTreeList.Design
 				ViewStyle vs = treeList.Styles[nname.Value];
 				if (vs == null) return;
 
-				FontStyle fs = (FontStyle)0;
+				FontStyle fs = FontStyle.Regular;
 				if (Convert.ToBoolean(node.Attributes["b"].Value)) fs |= FontStyle.Bold;
 				if (Convert.ToBoolean(node.Attributes["i"].Value)) fs |= FontStyle.Italic;
 				if (Convert.ToBoolean(node.Attributes["u"].Value)) fs |= FontStyle.Underline;
