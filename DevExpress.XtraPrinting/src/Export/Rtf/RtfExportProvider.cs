@@ -48,41 +48,37 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			}
 		}
 
-		static Hashtable gAlignTable;
-		/// <summary>
-		/// Despite its name, this table maps alignment to the vertical cell tags, while gAlignTable
-		/// holds the horizontal paragraph tags.
-		/// </summary>
 		static Hashtable hAlignTable;
+		static Hashtable vAlignTable;
 
 		static RtfExportProvider() {
-			gAlignTable = new Hashtable();
 			hAlignTable = new Hashtable();
-			hAlignTable[TextAlignment.TopLeft]		= "\\clvertalt";
-			hAlignTable[TextAlignment.MiddleLeft]	= "\\clvertalc";
-			hAlignTable[TextAlignment.BottomLeft]	= "\\clvertalb";
-			hAlignTable[TextAlignment.TopCenter]	= "\\clvertalt";
-			hAlignTable[TextAlignment.MiddleCenter]	= "\\clvertalc";
-			hAlignTable[TextAlignment.BottomCenter]	= "\\clvertalb";
-			hAlignTable[TextAlignment.TopJustify]	= "\\clvertalt";
-			hAlignTable[TextAlignment.MiddleJustify] = "\\clvertalc";
-			hAlignTable[TextAlignment.BottomJustify] = "\\clvertalb";
-			hAlignTable[TextAlignment.TopRight]		= "\\clvertalt ";
-			hAlignTable[TextAlignment.MiddleRight]	= "\\clvertalc ";
-			hAlignTable[TextAlignment.BottomRight]	= "\\clvertalb ";
+			vAlignTable = new Hashtable();
+			vAlignTable[TextAlignment.TopLeft]		= "\\clvertalt";
+			vAlignTable[TextAlignment.MiddleLeft]	= "\\clvertalc";
+			vAlignTable[TextAlignment.BottomLeft]	= "\\clvertalb";
+			vAlignTable[TextAlignment.TopCenter]	= "\\clvertalt";
+			vAlignTable[TextAlignment.MiddleCenter]	= "\\clvertalc";
+			vAlignTable[TextAlignment.BottomCenter]	= "\\clvertalb";
+			vAlignTable[TextAlignment.TopJustify]	= "\\clvertalt";
+			vAlignTable[TextAlignment.MiddleJustify] = "\\clvertalc";
+			vAlignTable[TextAlignment.BottomJustify] = "\\clvertalb";
+			vAlignTable[TextAlignment.TopRight]		= "\\clvertalt ";
+			vAlignTable[TextAlignment.MiddleRight]	= "\\clvertalc ";
+			vAlignTable[TextAlignment.BottomRight]	= "\\clvertalb ";
 
-			gAlignTable[TextAlignment.TopLeft]		= "\\ql ";
-			gAlignTable[TextAlignment.MiddleLeft]	= "\\ql ";
-			gAlignTable[TextAlignment.BottomLeft]	= "\\ql ";
-			gAlignTable[TextAlignment.TopCenter]	= "\\qc ";
-			gAlignTable[TextAlignment.MiddleCenter]	= "\\qc ";
-			gAlignTable[TextAlignment.BottomCenter]	= "\\qc ";
-			gAlignTable[TextAlignment.TopJustify]	= "\\qj ";
-			gAlignTable[TextAlignment.MiddleJustify] = "\\qj ";
-			gAlignTable[TextAlignment.BottomJustify] = "\\qj ";
-			gAlignTable[TextAlignment.TopRight]		= "\\qr ";
-			gAlignTable[TextAlignment.MiddleRight]	= "\\qr ";
-			gAlignTable[TextAlignment.BottomRight]	= "\\qr ";
+			hAlignTable[TextAlignment.TopLeft]		= "\\ql ";
+			hAlignTable[TextAlignment.MiddleLeft]	= "\\ql ";
+			hAlignTable[TextAlignment.BottomLeft]	= "\\ql ";
+			hAlignTable[TextAlignment.TopCenter]	= "\\qc ";
+			hAlignTable[TextAlignment.MiddleCenter]	= "\\qc ";
+			hAlignTable[TextAlignment.BottomCenter]	= "\\qc ";
+			hAlignTable[TextAlignment.TopJustify]	= "\\qj ";
+			hAlignTable[TextAlignment.MiddleJustify] = "\\qj ";
+			hAlignTable[TextAlignment.BottomJustify] = "\\qj ";
+			hAlignTable[TextAlignment.TopRight]		= "\\qr ";
+			hAlignTable[TextAlignment.MiddleRight]	= "\\qr ";
+			hAlignTable[TextAlignment.BottomRight]	= "\\qr ";
 		}
 		Stream stream;
 		StreamWriter writer;
@@ -226,11 +222,11 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 				SetCellBorderSide(columnIndex, rowIndex, style, "\n\\clbrdrb");
 			}
 		}
-		void SetCellGAlign(int columnIndex, int rowIndex, TextAlignment align) {
-			SetCellText(columnIndex, rowIndex, (string)gAlignTable[align]);
+		void SetCellHAlign(int columnIndex, int rowIndex, TextAlignment align) {
+			SetCellText(columnIndex, rowIndex, (string)hAlignTable[align]);
 		}
 		void SetCellVAlign(int columnIndex, int rowIndex, TextAlignment align) {
-			SetCellTag(columnIndex, rowIndex, (string)hAlignTable[align]);
+			SetCellTag(columnIndex, rowIndex, (string)vAlignTable[align]);
 		}
 		int GetColorIndex(Color color) {
 			Color blendedColor = DevExpress.XtraPrinting.Native.PSNativeMethods.BlendColor(color);
@@ -431,7 +427,7 @@ namespace DevExpress.XtraPrinting.Export.Rtf {
 			// Font
 			SetCellText(columnIndex, rowIndex, GetFontString(brickStyle.Font));
 			// alignment
-			SetCellGAlign(columnIndex, rowIndex, brickStyle.TextAlignment);
+			SetCellHAlign(columnIndex, rowIndex, brickStyle.TextAlignment);
 			SetCellVAlign(columnIndex, rowIndex, brickStyle.TextAlignment);
 		}
 		public void SetCellData(int columnIndex, int rowIndex, BrickViewData data) {

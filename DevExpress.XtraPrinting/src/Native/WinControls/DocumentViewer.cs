@@ -528,12 +528,12 @@ namespace DevExpress.XtraPrinting.Native.WinControls {
 			}
 		}
 		public void Draw(Graphics graph, RectangleF clipRectangle) {
-			bool modeChanged = false;
-			// MajorOffsetMode is turned off while pages draw. modeChanged holds its previous
+			bool oldMajorOffsetMode = false;
+			// MajorOffsetMode is turned off while pages draw. oldMajorOffsetMode holds its previous
 			// value, which the finally block restores even if drawing throws.
 			PrintingDocument doc = pc.PrintingSystem.Document as PrintingDocument;
 			if(doc != null && doc.Root != null) {
-				modeChanged = doc.Root.MajorOffsetMode;
+				oldMajorOffsetMode = doc.Root.MajorOffsetMode;
 				doc.Root.MajorOffsetMode = false;
 			}
 			try {
@@ -555,7 +555,7 @@ namespace DevExpress.XtraPrinting.Native.WinControls {
 				}
 			} finally {
 				if(doc != null && doc.Root != null)
-					doc.Root.MajorOffsetMode = modeChanged;
+					doc.Root.MajorOffsetMode = oldMajorOffsetMode;
 			}
 		}
 		/// <summary>
@@ -595,9 +595,9 @@ namespace DevExpress.XtraPrinting.Native.WinControls {
 		public float GetZoomFactor(SizeF pageSize, int columns, int rows) {
 			float width = (pageSize.Width + innerMargin * 2) * columns;
 			float height = (pageSize.Height + innerMargin * 2) * rows;
-			float vert = Width / GraphicsUnitConverter.DocToPixel(width);
-			float horz = Height / GraphicsUnitConverter.DocToPixel(height);
-			return Math.Min(vert, horz);
+			float horz = Width / GraphicsUnitConverter.DocToPixel(width);
+			float vert = Height / GraphicsUnitConverter.DocToPixel(height);
+			return Math.Min(horz, vert);
 		}
 		/// <summary>
 		/// Adds a single innerMargin, unlike GetZoomFactor, which adds two per page.
