@@ -306,10 +306,10 @@ namespace DevExpress.XtraPrinting.Control {
 				CreateParams cp = base.CreateParams;
 				if(borderStyle == BorderStyle.Fixed3D) {
 					// Sets the Win32 client-edge extended style for a sunken 3D border.
-					cp.ExStyle |= 0x200;
+					cp.ExStyle |= Win32.WS_EX_CLIENTEDGE;
 				} else if(borderStyle == BorderStyle.FixedSingle) {
 					// Sets the Win32 border window style for a single-line border.
-					cp.Style |= 0x800000;
+					cp.Style |= Win32.WS_BORDER;
 				}
 				return cp;
 			}
@@ -895,10 +895,9 @@ namespace DevExpress.XtraPrinting.Control {
 		}
 		#region event helpers
 		ChangeEventArgs CreateEventArgs(string eventName, BrickEventArgs e) {
-			string eventName1 = eventName;
 			object[,] args = { { "Brick", e.Brick }, { "X", e.X }, { "Y", e.Y },
 								 { "PrintControl", this }, { "PreviewControl", docViewer } };
-			return PrintingSystem.CreateEventArgs(eventName1, args);
+			return PrintingSystem.CreateEventArgs(eventName, args);
 		}
 		#endregion
 		#region mouse
