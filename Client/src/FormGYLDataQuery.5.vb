@@ -50,8 +50,8 @@ Partial Public Class FormGYLDataQuery
                 ' K and J pick one of four prompts, so each combination of linked data gets its
                 ' own warning.
                 If K > 0 And J > 0 Then
-                    ' Style 4 is Yes/No. Answering No exits before any row is deleted.
-                    If MsgBox("此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", 4, "") = MsgBoxResult.No Then
+                    ' Answering No exits before any row is deleted.
+                    If MsgBox("此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", MsgBoxStyle.YesNo, "") = MsgBoxResult.No Then
                         Exit Sub
                     End If
                     ' These linked deletes run before the GYLXBMX delete, and their results are
@@ -79,7 +79,7 @@ Partial Public Class FormGYLDataQuery
                         IFQueryUpdata = True
                     End If
                 ElseIf K > 0 And J = 0 Then
-                    If MsgBox("此小班已经做了补偿资金分配，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", 4, "") = MsgBoxResult.No Then
+                    If MsgBox("此小班已经做了补偿资金分配，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", MsgBoxStyle.YesNo, "") = MsgBoxResult.No Then
                         Exit Sub
                     End If
                     sql = "delete * from NHBCZJ where nhxm='" & Replace(iQSZ, "'", "''") & "' and gljb='" & Replace(GridView1.GetRowCellValue(NRow, "管理级别") & "", "'", "''") & "'"
@@ -93,7 +93,7 @@ Partial Public Class FormGYLDataQuery
                         IFQueryUpdata = True
                     End If
                 ElseIf K = 0 And J > 0 Then
-                    If MsgBox("此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", 4, "") = MsgBoxResult.No Then
+                    If MsgBox("此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", MsgBoxStyle.YesNo, "") = MsgBoxResult.No Then
                         Exit Sub
                     End If
 
@@ -113,7 +113,7 @@ Partial Public Class FormGYLDataQuery
                         IFQueryUpdata = True
                     End If
                 Else
-                    If MsgBox("是否真要删除此数据？", 4, "提示") = MsgBoxResult.No Then
+                    If MsgBox("是否真要删除此数据？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.No Then
                         Exit Sub
                     End If
                     ' Unlike the branches above, the result is not checked. The log and success
@@ -129,7 +129,7 @@ Partial Public Class FormGYLDataQuery
             Else
                 ' This single prompt covers indexes 0 and above 8 too. Those match no Case, so
                 ' they delete nothing but still refresh at the end.
-                If MsgBox("是否真要删除此数据？", 4, "提示") = MsgBoxResult.No Then
+                If MsgBox("是否真要删除此数据？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.No Then
                     Exit Sub
                 End If
                 Select Case ComboBoxEdit1.SelectedIndex ''删除操作

@@ -68,7 +68,7 @@ Public Class FormGYLHLYJFList
     Private Sub SButton_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SButton_Delete.Click
         Try
             '如果单击的是“否” 则 退出本函数
-            If MsgBox("是否真要删除此条信息？！", 4, "提示") = MsgBoxResult.No Then
+            If MsgBox("是否真要删除此条信息？！", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.No Then
                 Exit Sub
             End If
             MsgBox("删除成功！", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "提示")

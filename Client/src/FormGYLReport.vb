@@ -230,7 +230,7 @@ Public Class FormGYLReport
                 ' four-digit year first.
                 If CInt(yeartxtBox.Text) < 1995 Or CInt(yeartxtBox.Text) > CInt(Strings.Left(Date.Now, 4)) + 1 Then
                     ' Style 64 shows the information icon.
-                    MsgBox("年份范围不正确！", 64, "提示")
+                    MsgBox("年份范围不正确！", MsgBoxStyle.Information, "提示")
                     yeartxtBox.Text = ""
                     yeartxtBox.Focus()
                 End If
@@ -239,7 +239,7 @@ Public Class FormGYLReport
             End If
         Else
             ' Empty text fails IsNumeric, so it also ends up here.
-            MsgBox("年份必须填写且为数字！", 64, "提示")
+            MsgBox("年份必须填写且为数字！", MsgBoxStyle.Information, "提示")
             yeartxtBox.Text = ""
             yeartxtBox.Focus()
         End If
@@ -278,64 +278,63 @@ Public Class FormGYLReport
                 Dim UCGYLReport As UCGYLReport1
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                ' MsgBox style 4 is Yes/No, and a result of 6 means Yes.
-                If (MsgBox("国家级公益林面积按权属分地类统计表已生成，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("国家级公益林面积按权属分地类统计表已生成，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 1
                 Dim UCGYLReport As UCGYLReport2
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("国家级公益林面积按生态区位分地类统计表，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("国家级公益林面积按生态区位分地类统计表，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 2
                 Dim UCGYLReport As UCGYLReport3
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("国家级公益林面积分级统计表，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("国家级公益林面积分级统计表，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 3
                 Dim UCGYLReport As UCGYLReportFundSumUP
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("中央补偿基金支出情况总结表已生成，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("中央补偿基金支出情况总结表已生成，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 4
                 Dim UCGYLReport As UCGYLReportProtectManage
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("重点公益林保护管理情况表已生成，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("重点公益林保护管理情况表已生成，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 5
                 Dim UCGYLReport As UCGYLReportFundPayout
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("中央补偿基金公共管护支出计划申请总表已生成，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("中央补偿基金公共管护支出计划申请总表已生成，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 6
                 Dim UCGYLReport As UCGYLReportFundPayoutDetail1
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("森林火灾预防与扑救支出计划申请明细表已生成，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("森林火灾预防与扑救支出计划申请明细表已生成，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 7
                 Dim UCGYLReport As UCGYLReportFundPayoutDetail2
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("林业病虫害预防与救治支出计划申请明细表已生成，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("林业病虫害预防与救治支出计划申请明细表已生成，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
             Case 8
                 Dim UCGYLReport As UCGYLReportFundPayoutDetail3
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.GridControl1.ExportToExcel(strNewFileName)
-                If (MsgBox("森林资源监测支出计划申请明细表已生成，是否打开？", 4, "提示") = 6) Then
+                If (MsgBox("森林资源监测支出计划申请明细表已生成，是否打开？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes) Then
                     OpenExcelFile(strNewFileName)
                 End If
         End Select
@@ -418,7 +417,7 @@ Public Class FormGYLReport
                 Next
             Next
         Catch ex As Exception
-            MsgBox("未安装Excel或未找到文件！", 64, "提示")
+            MsgBox("未安装Excel或未找到文件！", MsgBoxStyle.Information, "提示")
         End Try
     End Sub
 End Class

@@ -14,15 +14,15 @@ Partial Public Class FormSysMange
     '事件处理======================================================================================================
     Private Sub SimpleButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
         If FormOpenNumber <> 0 Then
-            MsgBox("要修改单位请先关闭录入窗体和查询窗体！", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("要修改单位请先关闭录入窗体和查询窗体！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         If twOrg.SelectedNode.Tag Is Nothing Then
-            MsgBox("请选择要修改的单位!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("请选择要修改的单位!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         If Len(twOrg.SelectedNode.Tag) = 6 Then
-            MsgBox("不允许修改县!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("不允许修改县!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             twOrg.Focus()
             Exit Sub
         End If
@@ -42,19 +42,19 @@ Partial Public Class FormSysMange
     End Sub
     Private Sub SimpleButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton4.Click
         If FormOpenNumber <> 0 Then
-            MsgBox("要添删除单位请先关闭录入窗体和查询窗体！", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("要添删除单位请先关闭录入窗体和查询窗体！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         Dim CO As New dbClass
         Dim strSQL As String
 
         If twOrg.SelectedNode.Tag Is Nothing Then
-            MsgBox("请选择要删除的单位!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("请选择要删除的单位!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             twOrg.Focus()
             Exit Sub
         End If
         If Len(twOrg.SelectedNode.Tag) = 6 Then
-            MsgBox("不允许删除县!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("不允许删除县!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             twOrg.Focus()
             Exit Sub
         End If
@@ -98,7 +98,7 @@ Partial Public Class FormSysMange
     End Sub
     Private Sub SimpleButtonIpt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButtonIpt.Click
         If FormOpenNumber <> 0 Then
-            MsgBox("要导入单位数据请先关闭录入窗体和查询窗体！", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("要导入单位数据请先关闭录入窗体和查询窗体！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         Dim szCurrentDrectory As String
@@ -113,7 +113,7 @@ Partial Public Class FormSysMange
         Dim str123 As String
         str123 = strFileName.Substring(InStrRev(strFileName, ".", , CompareMethod.Binary), 3)
         If str123.ToLower <> "xls" Then
-            MsgBox("请选择正确的xls数据文件!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("请选择正确的xls数据文件!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
 
@@ -149,7 +149,7 @@ Partial Public Class FormSysMange
         strCunDM = ""
         Try
             If odsStandar.Tables(0).Rows.Count = 0 Then
-                MsgBox("数据文件中没有单位数据，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
+                MsgBox("数据文件中没有单位数据，不能导入！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                 oleDBCon.Close()
                 Exit Sub
             End If
@@ -165,7 +165,7 @@ Partial Public Class FormSysMange
                 End If
             End If
         Catch ex As Exception
-            MsgBox("数据导入失败！", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("数据导入失败！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End Try
 
@@ -180,26 +180,26 @@ Partial Public Class FormSysMange
                 Exit For
             End If
             If IsDBNull(tempRow.Item(0)) Or IsDBNull(tempRow.Item(1)) Or IsDBNull(tempRow.Item(2)) And bIsHave Then
-                MsgBox("第" & i & "行数据不规范，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
+                MsgBox("第" & i & "行数据不规范，不能导入！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                 oleDBCon.Close()
                 oleDBConOne.Close()
                 Exit Sub
             End If
             If Len(Trim(tempRow.Item(0))) > 100 Or Len(Trim(tempRow.Item(1))) > 100 Or IsNumeric(tempRow.Item(2)) = False And bIsHave Then
-                MsgBox("第" & i & "行数据单位名称过长或单位代码不是数值，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
+                MsgBox("第" & i & "行数据单位名称过长或单位代码不是数值，不能导入！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                 oleDBCon.Close()
                 oleDBConOne.Close()
                 Exit Sub
             End If
             If bIsHave Then
                 If Len(Trim(tempRow.Item(2))) <> 12 Then
-                    MsgBox("第" & i & "行数据单位代码不是12位数值，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
+                    MsgBox("第" & i & "行数据单位代码不是12位数值，不能导入！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                     oleDBCon.Close()
                     oleDBConOne.Close()
                     Exit Sub
                 End If
                 If Trim(tempRow.Item(2)).Substring(0, 6) <> xianBM Then
-                    MsgBox("第" & i & "行数据单位代码前6位与县级单位代码不同，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
+                    MsgBox("第" & i & "行数据单位代码前6位与县级单位代码不同，不能导入！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                     oleDBCon.Close()
                     oleDBConOne.Close()
                     Exit Sub
@@ -221,7 +221,7 @@ Partial Public Class FormSysMange
                 Try
                     oleDBComOne.ExecuteNonQuery()
                 Catch ex As Exception
-                    MsgBox("数据导入失败！" & Chr(13) & "原因可能是数据库中已存在相同代码的单位或导入数据字符过长。", MsgBoxStyle.OKOnly + 64, "提示")
+                    MsgBox("数据导入失败！" & Chr(13) & "原因可能是数据库中已存在相同代码的单位或导入数据字符过长。", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                     oleDBComOne.Transaction.Rollback()
                     Exit Sub
                 End Try
@@ -229,7 +229,7 @@ Partial Public Class FormSysMange
 
             If bIsHave Then
                 If strXiangDM <> Trim(tempRow.Item(2)).Substring(0, 9) Then     '开启bIsHave后要判断数据库中相同行政村下两个单位代码前9位相同
-                    MsgBox("第" & i & "行数据单位代码有误，不能导入！", MsgBoxStyle.OKOnly + 64, "提示")
+                    MsgBox("第" & i & "行数据单位代码有误，不能导入！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                     oleDBCon.Close()
                     oleDBConOne.Close()
                     Exit Sub
@@ -242,7 +242,7 @@ Partial Public Class FormSysMange
             Try
                 oleDBComOne.ExecuteNonQuery()
             Catch ex As Exception
-                MsgBox("数据导入失败！" & Chr(13) & "原因可能是数据库中已存在相同代码的单位或导入数据字符过长。", MsgBoxStyle.OKOnly + 64, "提示")
+                MsgBox("数据导入失败！" & Chr(13) & "原因可能是数据库中已存在相同代码的单位或导入数据字符过长。", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                 oleDBComOne.Transaction.Rollback()
                 Exit Sub
             End Try
@@ -255,7 +255,7 @@ Partial Public Class FormSysMange
 
         oleDBCon.Close()
         oleDBConOne.Close()
-        MsgBox("数据导入成功！", MsgBoxStyle.OKOnly + 64, "提示")
+        MsgBox("数据导入成功！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
         RefreshOrgTree()
 
     End Sub
@@ -278,7 +278,7 @@ Partial Public Class FormSysMange
 
     Private Sub SimpleButtonModify_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButtonModify.Click
         If ListViewUser.SelectedItems.Count = 0 Then
-            MsgBox("请选择要修改的用户!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("请选择要修改的用户!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         Dim rst As DialogResult
@@ -297,11 +297,11 @@ Partial Public Class FormSysMange
 
     Private Sub SimpleButtonDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButtonDel.Click
         If ListViewUser.SelectedItems.Count = 0 Then
-            MsgBox("请选择要删除的用户!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("请选择要删除的用户!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         If ListViewUser.SelectedItems(0).SubItems(1).Text = "admin" Then
-            MsgBox("管理员不允许删除!", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("管理员不允许删除!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         Dim strSql As String
@@ -332,14 +332,14 @@ Partial Public Class FormSysMange
 
     Private Sub BTNaddQW_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTNaddQW.Click
         If qwFormOpenNumber <> 0 Then
-            MsgBox("要添加区位请先关闭录入窗体！", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("要添加区位请先关闭录入窗体！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         Dim aForm As New FormQWAdd
         aForm.Text = "区位添加"
         aForm.IsUPdata = False
         If Len(TreeViewQW.SelectedNode.Tag) = 3 Then
-            MsgBox("请选择具体的生态区位！", MsgBoxStyle.OKOnly + 64, "提示")
+            MsgBox("请选择具体的生态区位！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         If Len(TreeViewQW.SelectedNode.Tag) = 6 Then '乡镇

@@ -12,7 +12,7 @@ Partial Public Class FormSysMange
         Dim strSQL As String
         ' Deleting is only allowed while qwFormOpenNumber is zero, meaning no entry form is open.
         If qwFormOpenNumber <> 0 Then
-            MsgBox("要删除区位请先关闭录入窗体！", 64, "提示")
+            MsgBox("要删除区位请先关闭录入窗体！", MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         If Me.TreeViewQW.SelectedNode.Tag Is Nothing Then
@@ -56,7 +56,7 @@ Partial Public Class FormSysMange
         Dim qwms As String
 
         If qwFormOpenNumber <> 0 Then
-            MsgBox("要添修改区位名称请先关闭录入窗体！", 64, "提示")
+            MsgBox("要添修改区位名称请先关闭录入窗体！", MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
         Dim frmQWAdd As New FormQWAdd
@@ -101,13 +101,13 @@ Partial Public Class FormSysMange
 
         With Me
             If Not IsNumeric(.TextEditYear.Text) Then
-                MsgBox("当前系统数据年份设置有误！", 64, "提示")
+                MsgBox("当前系统数据年份设置有误！", MsgBoxStyle.Information, "提示")
                 Exit Sub
             End If
 
             ' 2000 itself is rejected; only years from 2001 on pass.
             If CInt(.TextEditYear.Text) <= 2000 Then
-                MsgBox("年份应在2000年以后！", 64, "提示")
+                MsgBox("年份应在2000年以后！", MsgBoxStyle.Information, "提示")
                 Exit Sub
             End If
 
@@ -126,7 +126,7 @@ Partial Public Class FormSysMange
                 sr.WriteLine(sLevel)
                 sr.Close()
             Catch ee As Exception
-                MsgBox("写入配置数据失败！", 64, "提示")
+                MsgBox("写入配置数据失败！", MsgBoxStyle.Information, "提示")
                 MsgBox(ee.Message)
                 Exit Sub
             End Try
@@ -173,7 +173,7 @@ Partial Public Class FormSysMange
         End With
         ' The application exits after every year change that gets this far. Choosing the year
         ' already in use returns earlier, with no message and no exit.
-        MsgBox("当前系统数据年份设置成功！公益林管理系统将被关闭。", 64, "提示")
+        MsgBox("当前系统数据年份设置成功！公益林管理系统将被关闭。", MsgBoxStyle.Information, "提示")
         Application.Exit()
 
     End Sub
@@ -259,7 +259,7 @@ Partial Public Class FormSysMange
         oleDBCmd.CommandText = "UPDATE ldzmj SET area = " & CDbl(Me.TextEditQT_MIAOPU.Text) & " WHERE kind = 'QT_MIAOPU'"
         oleDBCmd.ExecuteNonQuery()
 
-        MsgBox("保存成功！", 64, "提示")
+        MsgBox("保存成功！", MsgBoxStyle.Information, "提示")
     End Sub
 
 
@@ -323,7 +323,7 @@ Partial Public Class FormSysMange
         Try
             ' Index 0 of the field list is not a maintainable field.
             If Me.CobWH.SelectedIndex = 0 Then
-                MsgBox("请选择要维护的字段！", 64, "提示")
+                MsgBox("请选择要维护的字段！", MsgBoxStyle.Information, "提示")
                 Me.CobWH.Focus()
                 Exit Sub
             End If
@@ -340,7 +340,7 @@ Partial Public Class FormSysMange
                 Me.BtnUpdate.Enabled = False
                 Me.BtnDel.Enabled = False
                 If Trim(Me.TxtTJ.EditValue) = "" Then
-                    MsgBox("请填写你要添加的项！", 64, "提示")
+                    MsgBox("请填写你要添加的项！", MsgBoxStyle.Information, "提示")
                     Me.TxtTJ.Focus()
                     Exit Sub
                 End If
@@ -352,7 +352,7 @@ Partial Public Class FormSysMange
                 dss = DBC.getds(sqltjs)
                 ' The same value may appear only once within a category.
                 If dss.Tables(0).Rows.Count > 0 Then
-                    MsgBox("字段" & Me.CobWH.SelectedItem & "中，已存在‘" & Me.TxtTJ.EditValue & "’项！", 64, "提示")
+                    MsgBox("字段" & Me.CobWH.SelectedItem & "中，已存在‘" & Me.TxtTJ.EditValue & "’项！", MsgBoxStyle.Information, "提示")
                     Me.TxtTJ.Focus()
                     Exit Sub
                 End If
@@ -393,7 +393,7 @@ Partial Public Class FormSysMange
         Try
 
             If Trim(Me.TxtTJ.EditValue) = "" Then
-                MsgBox("请填写你要修改的项！", 64, "提示")
+                MsgBox("请填写你要修改的项！", MsgBoxStyle.Information, "提示")
                 Exit Sub
             End If
             dss = New DataSet
@@ -404,7 +404,7 @@ Partial Public Class FormSysMange
             ' Any existing row with the new value blocks the update, including the row being
             ' edited. Saving an unchanged value therefore reports it as already existing.
             If dss.Tables(0).Rows.Count > 0 Then
-                MsgBox("字段" & Me.CobWH.SelectedItem & "中，已存在‘" & Trim(Me.TxtTJ.EditValue) & "’项！", 64, "提示")
+                MsgBox("字段" & Me.CobWH.SelectedItem & "中，已存在‘" & Trim(Me.TxtTJ.EditValue) & "’项！", MsgBoxStyle.Information, "提示")
                 Me.TxtTJ.Focus()
                 Exit Sub
             End If
@@ -417,9 +417,9 @@ Partial Public Class FormSysMange
                 Me.TxtTJ.EditValue = ""
                 '得到相应的列表项目
                 Call GetList()
-                MsgBox("修改成功！", 64, "提示")
+                MsgBox("修改成功！", MsgBoxStyle.Information, "提示")
             Else
-                MsgBox("修改失败，请重新操作！", 64, "提示")
+                MsgBox("修改失败，请重新操作！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex
             ex.ToString()

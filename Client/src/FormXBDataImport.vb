@@ -118,15 +118,15 @@ Public Class FormXBDataImport
                 FromDistcode2Name(drNew.Item("村")) & _
                 drNew.Item("小班") & "号小班" & drNew.Item("年份") & "年的数据？", _
                 MsgBoxStyle.YesNoCancel, "是否覆盖已有数据")
-                ' 6 is Yes and 7 is No; anything else, meaning Cancel, stops the import.
-                If iResult = 6 Then
+                ' Anything but Yes or No, meaning Cancel, stops the import.
+                If iResult = MsgBoxResult.Yes Then
                     strSQLDelete = "DELETE FROM gylxbmx WHERE dwmc = '" & SqlText(drNew.Item("县")) & "' AND xiang = '" & SqlText(drNew.Item("乡")) & "' AND cun = '" & SqlText(drNew.Item("村")) & "' AND xb = '" & SqlText(drNew.Item("小班")) & "' AND nf = " & SqlNumber(drNew.Item("年份"))
                     ' The delete runs at once, while the new row waits for Update.
                     gDataOperator.ExecuteSQL(strSQLDelete)
                     dr = tableXB.NewRow
                     dr.ItemArray = drNew.ItemArray.Clone
                     tableXB.Rows.Add(dr)
-                ElseIf iResult = 7 Then
+                ElseIf iResult = MsgBoxResult.No Then
                     Continue For
                 Else
                     ' Leaving here skips Update, so rows queued so far are not saved.

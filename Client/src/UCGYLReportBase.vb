@@ -37,7 +37,7 @@ Public Class UCGYLReportBase
             Dim dbsqlobj4 As dbClass
             dbsqlobj4 = New dbClass
             If Not dbsqlobj4.exeole(sqlstr1) Then
-                MsgBox("生成统计表出错！", 64, "提示")
+                MsgBox("生成统计表出错！", MsgBoxStyle.Information, "提示")
                 oConnOld.Close()
                 ' When clearing fails, the old rows stay and no new rows are written.
                 Exit Function

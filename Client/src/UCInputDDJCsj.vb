@@ -185,9 +185,8 @@ Public Class UCInputDDJCsj
         Try
             Dim strSql As String
             If Me.btnSave.Tag = "updata" Then '修改数据
-                ' MsgBox style 4 is Yes/No; a result of 7 means No.
-                Dim iResult As Integer = MsgBox("是否要修改数据？", 4, "提示")
-                If iResult = 7 Then
+                Dim iResult As Integer = MsgBox("是否要修改数据？", MsgBoxStyle.YesNo, "提示")
+                If iResult = MsgBoxResult.No Then
                     Exit Sub
                 End If
 
@@ -207,7 +206,7 @@ Public Class UCInputDDJCsj
                 Me.DDJCSJ_BW.Text = JWDFromStr2Number(Me.TextEditBeiDu.Text, Me.TextEditBeiFen.Text, Me.TextEditBeiMiao.Text)
 
                 CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(strFiledsXml, rst, enumBuildType.enumUpdate)
-                MsgBox("数据修改成功！", 64, "提示 ")
+                MsgBox("数据修改成功！", MsgBoxStyle.Information, "提示 ")
 
                 ' Re-running the parent's entry handler reloads the panel after an update.
                 CType(Me.ParentForm, FormGYLInputMain).BTNDingDianLR_Click(Nothing, Nothing)
@@ -215,22 +214,22 @@ Public Class UCInputDDJCsj
             Else   '保存数据
                 '进行数据完整性检查
                 If ControlNameXian.EditValue = "" Then
-                    MsgBox("(县)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(县)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     ControlNameXian.Focus()
                     Exit Sub
                 End If
                 If ControlNameXiang.EditValue = "" Then
-                    MsgBox("(乡)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(乡)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     ControlNameXiang.Focus()
                     Exit Sub
                 End If
                 If ControlNameCun.EditValue = "" Then
-                    MsgBox("(村)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(村)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     ControlNameCun.Focus()
                     Exit Sub
                 End If
                 If DDJCSJ_BIANHAO.EditValue = "" Then
-                    MsgBox("(编号)为必填字段，不能为空！", 64, "提示")
+                    MsgBox("(编号)为必填字段，不能为空！", MsgBoxStyle.Information, "提示")
                     DDJCSJ_BIANHAO.Focus()
                     Exit Sub
                 End If
@@ -240,8 +239,8 @@ Public Class UCInputDDJCsj
                 Dim DTTemp As New DataSet
                 DTTemp = gDataOperator.GetDS(strSql)
                 If DTTemp.Tables(0).Rows.Count > 0 Then
-                    Dim iResult As Integer = MsgBox(ControlNameCun.Text + "中，年份为" + ControlNameNf.Text + "，编号为" & Me.DDJCSJ_BIANHAO.EditValue & "的数据已存在，是否覆盖？", 4, "提示")
-                    If iResult = 7 Then
+                    Dim iResult As Integer = MsgBox(ControlNameCun.Text + "中，年份为" + ControlNameNf.Text + "，编号为" & Me.DDJCSJ_BIANHAO.EditValue & "的数据已存在，是否覆盖？", MsgBoxStyle.YesNo, "提示")
+                    If iResult = MsgBoxResult.No Then
                         Exit Sub
                     End If
 
@@ -261,7 +260,7 @@ Public Class UCInputDDJCsj
                     ' Overwrite uses the update builder, so the row count for this number does not
                     ' grow.
                     CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(strFiledsXml, rst, enumBuildType.enumUpdate)
-                    MsgBox("数据覆盖成功！", 64, "提示 ")
+                    MsgBox("数据覆盖成功！", MsgBoxStyle.Information, "提示 ")
                     '清空所有文本框
                     TextToNull()
                 Else
@@ -280,7 +279,7 @@ Public Class UCInputDDJCsj
                     Me.DDJCSJ_BW.Text = JWDFromStr2Number(Me.TextEditBeiDu.Text, Me.TextEditBeiFen.Text, Me.TextEditBeiMiao.Text)
 
                     CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(strFiledsXml, rst, enumBuildType.enumInsert)
-                    MsgBox("数据保存成功！", 64, "提示 ")
+                    MsgBox("数据保存成功！", MsgBoxStyle.Information, "提示 ")
                     ' Captured so AddListBox can append the new number without requerying the
                     ' list.
                     strBH = Me.DDJCSJ_BIANHAO.EditValue
@@ -299,8 +298,8 @@ Public Class UCInputDDJCsj
     End Sub
     Public Overrides Sub DelData()
         Try
-            Dim iResult As Integer = MsgBox("是否删除此信息？", 4, "提示")
-            If iResult = 7 Then
+            Dim iResult As Integer = MsgBox("是否删除此信息？", MsgBoxStyle.YesNo, "提示")
+            If iResult = MsgBoxResult.No Then
                 Exit Sub
             End If
             ' Deletes the row for this number and year only. The panel reloads only when exeole
@@ -308,7 +307,7 @@ Public Class UCInputDDJCsj
             Dim strSql As String = "delete * from DDJCSJ where BIANHAO='" & Replace(Convert.ToString(Me.DDJCSJ_BIANHAO.EditValue), "'", "''") & "' and nf=" & ControlNameNf.EditValue & ""
             Dim DBbase As New dbClass
             If DBbase.exeole(strSql) Then
-                MsgBox("删除成功！", 64, "提示")
+                MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
                 CType(Me.ParentForm, FormGYLInputMain).BTNDingDianLR_Click(Nothing, Nothing)
             End If
 

@@ -160,25 +160,25 @@ Public Class UCInputGGGLzcxm
                 ' Only the budget needs checking here. The key fields are locked and already
                 ' filled from the loaded record.
                 If CStr(GGGLZCXM_zjys.EditValue) = "" Then
-                    MsgBox("(资金预算)为必填字段，不能为空！", 64, "提示")
+                    MsgBox("(资金预算)为必填字段，不能为空！", MsgBoxStyle.Information, "提示")
                     GGGLZCXM_zjys.Focus()
                     Return
                 End If
                 ' The empty check above must run first, because CDbl of an empty string throws.
                 If CDbl(GGGLZCXM_zjys.EditValue) < 0 Then
-                    MsgBox("(资金预算)不能为负数！", 64, "提示")
+                    MsgBox("(资金预算)不能为负数！", MsgBoxStyle.Information, "提示")
                     GGGLZCXM_zjys.Focus()
                     Return
                 End If
                 If CStr(GGGLZCXM_sjtz.EditValue) <> "" Then
                     If CDbl(GGGLZCXM_sjtz.EditValue) < 0 Then
-                        MsgBox("(实际投资)不能为负数！", 64, "提示")
+                        MsgBox("(实际投资)不能为负数！", MsgBoxStyle.Information, "提示")
                         GGGLZCXM_sjtz.Focus()
                         Return
                     End If
                 ElseIf CStr(GGGLZCXM_sjzc.EditValue) <> "" Then
                     If CDbl(GGGLZCXM_sjzc.EditValue) < 0 Then
-                        MsgBox("(实际支出)不能为负数！", 64, "提示")
+                        MsgBox("(实际支出)不能为负数！", MsgBoxStyle.Information, "提示")
                         GGGLZCXM_sjzc.Focus()
                         Return
                     End If
@@ -215,66 +215,65 @@ Public Class UCInputGGGLzcxm
                     ds = New DataSet
                     ds = gDataOperator.GetDS(sqlstr)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        MsgBox(ControlNameXian.Text & "中，管理级别为" & GGGLZCXM_gljb.Text & "，项目类别为" & GGGLZCXM_xmlb.Text & "，工程名称为" & GGGLZCXM_gcdm.Text & yinyon & "的数据已存在！", 64, "提示")
+                        MsgBox(ControlNameXian.Text & "中，管理级别为" & GGGLZCXM_gljb.Text & "，项目类别为" & GGGLZCXM_xmlb.Text & "，工程名称为" & GGGLZCXM_gcdm.Text & yinyon & "的数据已存在！", MsgBoxStyle.Information, "提示")
                         Return
                     Else
-                        ' The MsgBox style 4 shows Yes/No buttons, and a return value of 7 means
-                        ' No, which cancels the save.
-                        If MsgBox("是否要修改数据？", 4, "提示") = 7 Then Return
+                        ' Answering No cancels the save.
+                        If MsgBox("是否要修改数据？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.No Then Return
                         sqlstr = "update GGGLZCXM set DWMC='" & SqlText(ControlNameXian.EditValue) & "',nf=" & ControlNameNf.EditValue & ",xmlb='" & SqlText(GGGLZCXM_xmlb.EditValue) & "',gcdm='" & SqlText(GGGLZCXM_gcdm.EditValue) & "',ywc='" & sqlstrRadio & "',ggzb='" & SqlText(GGGLZCXM_ggzb.EditValue) & "',sl=" & GGGLZCXM_sl.EditValue & ",dw='" & SqlText(GGGLZCXM_dw.EditValue) & "',zjys=" & GGGLZCXM_zjys.EditValue & ",sjtz=" & GGGLZCXM_sjtz.EditValue & ",sjzc=" & GGGLZCXM_sjzc.EditValue & ",gljb='" & SqlText(GGGLZCXM_gljb.EditValue) & "' where DWMC='" & SqlText(ControlNameXian.EditValue) & "' and nf=" & ControlNameNf.EditValue & " and xmlb='" & SqlText(GGGLZCXM_xmlb.EditValue) & "' and gcdm='" & SqlText(GGGLZCXM_gcdm.EditValue) & "' and ywc='" & yineyonWZ & "' and gljb='" & SqlText(GGGLZCXM_gljb.EditValue) & "'"
                         Dim myDb As New dbClass
                         myDb.exeole(sqlstr)
-                        MsgBox("数据修改成功！", 64, "提示 ")
+                        MsgBox("数据修改成功！", MsgBoxStyle.Information, "提示 ")
                     End If
                 Else
-                    If MsgBox("是否要修改数据？", 4, "提示") = 7 Then Return
+                    If MsgBox("是否要修改数据？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.No Then Return
                     sqlstr = "update GGGLZCXM set DWMC='" & SqlText(ControlNameXian.EditValue) & "',nf=" & ControlNameNf.EditValue & ",xmlb='" & SqlText(GGGLZCXM_xmlb.EditValue) & "',gcdm='" & SqlText(GGGLZCXM_gcdm.EditValue) & "',ywc='" & sqlstrRadio & "',ggzb='" & SqlText(GGGLZCXM_ggzb.EditValue) & "',sl=" & GGGLZCXM_sl.EditValue & ",dw='" & SqlText(GGGLZCXM_dw.EditValue) & "',zjys=" & GGGLZCXM_zjys.EditValue & ",sjtz=" & GGGLZCXM_sjtz.EditValue & ",sjzc=" & GGGLZCXM_sjzc.EditValue & " where DWMC='" & SqlText(ControlNameXian.EditValue) & "' and nf=" & ControlNameNf.EditValue & " and xmlb='" & SqlText(GGGLZCXM_xmlb.EditValue) & "' and gcdm='" & SqlText(GGGLZCXM_gcdm.EditValue) & "' and ywc='" & sqlstrRadio & "' and gljb='" & SqlText(GGGLZCXM_gljb.EditValue) & "'"
                     Dim myDb As New dbClass
                     myDb.exeole(sqlstr)
-                    MsgBox("数据修改成功！", 64, "提示 ")
+                    MsgBox("数据修改成功！", MsgBoxStyle.Information, "提示 ")
                 End If
             Else
                 ' Required fields are checked in screen order, and focus goes to the first empty
                 ' one. Later checks call CDbl on the budget, which relies on it being non-empty.
                 If ControlNameXian.EditValue = "" Then
-                    MsgBox("(县)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(县)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     ControlNameXian.Focus()
                     Return
                 End If
                 If GGGLZCXM_xmlb.EditValue = "" Then
-                    MsgBox("(项目类别)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(项目类别)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     GGGLZCXM_xmlb.Focus()
                     Return
                 End If
                 If GGGLZCXM_gcdm.EditValue = "" Then
-                    MsgBox("(工程名称)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(工程名称)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     GGGLZCXM_gcdm.Focus()
                     Return
                 End If
                 If GGGLZCXM_zjys.EditValue = "" Then
-                    MsgBox("(资金预算)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(资金预算)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     GGGLZCXM_zjys.Focus()
                     Return
                 End If
                 If GGGLZCXM_gljb.EditValue = "" Then
-                    MsgBox("(管理级别)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(管理级别)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     GGGLZCXM_gljb.Focus()
                     Return
                 End If
                 If CDbl(GGGLZCXM_zjys.EditValue) < 0 Then
-                    MsgBox("(资金预算)不能为负数！", 64, "提示")
+                    MsgBox("(资金预算)不能为负数！", MsgBoxStyle.Information, "提示")
                     GGGLZCXM_zjys.Focus()
                     Return
                 End If
                 If GGGLZCXM_sjtz.EditValue <> "" Then
                     If CDbl(GGGLZCXM_sjtz.EditValue) < 0 Then
-                        MsgBox("(实际投资)不能为负数！", 64, "提示")
+                        MsgBox("(实际投资)不能为负数！", MsgBoxStyle.Information, "提示")
                         GGGLZCXM_sjtz.Focus()
                         Return
                     End If
                 ElseIf GGGLZCXM_sjzc.EditValue <> "" Then
                     If CDbl(GGGLZCXM_sjzc.EditValue) < 0 Then
-                        MsgBox("(实际支出)不能为负数！", 64, "提示")
+                        MsgBox("(实际支出)不能为负数！", MsgBoxStyle.Information, "提示")
                         GGGLZCXM_sjzc.Focus()
                         Return
                     End If
@@ -300,11 +299,11 @@ Public Class UCInputGGGLzcxm
                 If ds.Tables(0).Rows.Count > 0 Then
                     ' An existing key in add mode is overwritten after confirmation with an
                     ' update, instead of inserting a second row.
-                    If MsgBox(ControlNameXian.Text & "中，管理级别为" & GGGLZCXM_gljb.Text & "，项目类别为" & GGGLZCXM_xmlb.Text & "，工程名称为" & GGGLZCXM_gcdm.Text & yinyon & "的数据已存在，是否覆盖？", 4, "提示") = 7 Then Return
+                    If MsgBox(ControlNameXian.Text & "中，管理级别为" & GGGLZCXM_gljb.Text & "，项目类别为" & GGGLZCXM_xmlb.Text & "，工程名称为" & GGGLZCXM_gcdm.Text & yinyon & "的数据已存在，是否覆盖？", MsgBoxStyle.YesNo, "提示") = MsgBoxResult.No Then Return
                     sqlstr = "update GGGLZCXM set DWMC='" & SqlText(ControlNameXian.EditValue) & "',nf=" & ControlNameNf.EditValue & ",xmlb='" & SqlText(GGGLZCXM_xmlb.EditValue) & "',gcdm='" & SqlText(GGGLZCXM_gcdm.EditValue) & "',ywc='" & sqlstrRadio & "',ggzb='" & SqlText(GGGLZCXM_ggzb.EditValue) & "',sl=" & GGGLZCXM_sl.EditValue & ",dw='" & SqlText(GGGLZCXM_dw.EditValue) & "',zjys=" & GGGLZCXM_zjys.EditValue & ",sjtz=" & GGGLZCXM_sjtz.EditValue & ",sjzc=" & GGGLZCXM_sjzc.EditValue & " where DWMC='" & SqlText(ControlNameXian.EditValue) & "' and nf=" & ControlNameNf.EditValue & " and xmlb='" & SqlText(GGGLZCXM_xmlb.EditValue) & "' and gcdm='" & SqlText(GGGLZCXM_gcdm.EditValue) & "' and ywc='" & sqlstrRadio & "' and gljb='" & SqlText(GGGLZCXM_gljb.EditValue) & "'"
                     Dim myDb As New dbClass
                     myDb.exeole(sqlstr)
-                    MsgBox("数据覆盖成功！", 64, "提示 ")
+                    MsgBox("数据覆盖成功！", MsgBoxStyle.Information, "提示 ")
                     CType(Me.ParentForm, FormGYLInputMain).Btnggglzc_Click(Nothing, Nothing)
                 Else
                     ' The column order here must match the values list: DWMC, nf, xmlb, gcdm, ywc,
@@ -312,7 +311,7 @@ Public Class UCInputGGGLzcxm
                     sqlstr = "insert into GGGLZCXM (DWMC,nf,xmlb,gcdm,ywc,ggzb,sl,dw,zjys,sjtz,sjzc,gljb) values ('" & SqlText(ControlNameXian.EditValue) & "'," & ControlNameNf.EditValue & ",'" & SqlText(GGGLZCXM_xmlb.EditValue) & "','" & SqlText(GGGLZCXM_gcdm.EditValue) & "','" & sqlstrRadio & "','" & SqlText(GGGLZCXM_ggzb.EditValue) & "'," & GGGLZCXM_sl.EditValue & ",'" & SqlText(GGGLZCXM_dw.EditValue) & "'," & GGGLZCXM_zjys.EditValue & "," & GGGLZCXM_sjtz.EditValue & "," & GGGLZCXM_sjzc.EditValue & ",'" & SqlText(GGGLZCXM_gljb.EditValue) & "')"
                     Dim myDb As New dbClass
                     myDb.exeole(sqlstr)
-                    MsgBox("数据保存成功！", 64, "提示 ")
+                    MsgBox("数据保存成功！", MsgBoxStyle.Information, "提示 ")
                     CType(Me.ParentForm, FormGYLInputMain).Btnggglzc_Click(Nothing, Nothing)
                 End If
             End If

@@ -153,7 +153,7 @@ Partial Public Class UCInputXiaoBanDaiMa
 
         Try
             If Trim(Me.GYLXBMX_ZU.EditValue) = "" Then
-                MsgBox("请输入要保存的村民组！", 64, "提示")
+                MsgBox("请输入要保存的村民组！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_ZU.Focus()
                 Exit Sub
             End If
@@ -165,7 +165,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             Dim sql As String = "select * from zdwh where dlb='村民组' and jtlx='" & Replace(Trim(Me.GYLXBMX_ZU.EditValue), "'", "''") & "'"
             ds = db.getds(sql)
             If ds.Tables(0).Rows.Count > 0 Then
-                MsgBox("该村民组已经存在！", 64, "提示")
+                MsgBox("该村民组已经存在！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_ZU.Focus()
                 Exit Sub
             End If
@@ -173,7 +173,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             sql = "insert into zdwh (dlb,jtlx) values ('村民组','" & Replace(Trim(Me.GYLXBMX_ZU.EditValue), "'", "''") & "')"
             ' Success is reported only when exeole returns True. A False result shows no message.
             If db.exeole(sql) = True Then
-                MsgBox("村民组保存成功！", 64, "提示")
+                MsgBox("村民组保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
             ex.ToString()
@@ -190,7 +190,7 @@ Partial Public Class UCInputXiaoBanDaiMa
     Private Sub BtnAzzcAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAzzcAdd.Click
         Try
             If Trim(Me.GYLXBMX_SZJG.EditValue) = "" Then
-                MsgBox("请输入要保存的树种组成！", 64, "提示")
+                MsgBox("请输入要保存的树种组成！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_SZJG.Focus()
                 Exit Sub
             End If
@@ -202,14 +202,14 @@ Partial Public Class UCInputXiaoBanDaiMa
             Dim sql As String = "select * from zdwh where dlb='树种组成' and jtlx='" & Replace(Trim(Me.GYLXBMX_SZJG.EditValue), "'", "''") & "'"
             ds = db.getds(sql)
             If ds.Tables(0).Rows.Count > 0 Then
-                MsgBox("该树种组成数据已经存在！", 64, "提示")
+                MsgBox("该树种组成数据已经存在！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_SZJG.Focus()
                 Exit Sub
             End If
             sql = ""
             sql = "insert into zdwh (dlb,jtlx) values ('树种组成','" & Replace(Trim(Me.GYLXBMX_SZJG.EditValue), "'", "''") & "')"
             If db.exeole(sql) = True Then
-                MsgBox("树种组成保存成功！", 64, "提示")
+                MsgBox("树种组成保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
             ex.ToString()
