@@ -199,180 +199,180 @@ Public Class FixedPointMonitorEditForm
     ''' through the handlers below and ends in DDJCSJ_STQWMS_KeyPress, which saves.
     ''' </summary>
     Private Sub DDJCSJ_BIANHAO_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CodeEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.AuxLatLongEdit2.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_DJ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AuxLatLongEdit2.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.AuxLatLongEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_BW_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AuxLatLongEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.BoundaryDocNumberEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_JDSH_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BoundaryDocNumberEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.UnitNatureLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_XBLX_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles UnitNatureLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.SubCompartmentAreaEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_XBMJ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubCompartmentAreaEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.SlopeAspectLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_PX_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SlopeAspectLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.SlopePositionLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_PW_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SlopePositionLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.SlopeDegreeEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_PD_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SlopeDegreeEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.LandOwnershipLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_TDQS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles LandOwnershipLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.ForestOwnershipLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_LMQS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ForestOwnershipLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.LandTypeLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_DL_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles LandTypeLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.ForestTypeLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_LZ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ForestTypeLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.ForestRightNumberEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_LQZH_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ForestRightNumberEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.OriginLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_QY_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles OriginLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.StandStructureEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_SZJG_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles StandStructureEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.StandAgeGroupLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_LZU_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles StandAgeGroupLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.AverageDbhEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_PJXJ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AverageDbhEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.AverageHeightEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_PJSG_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AverageHeightEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DominantSpeciesLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_YSSZ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DominantSpeciesLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.VegCoverEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_ZBGD_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles VegCoverEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.CanopyDensityEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_YBD_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CanopyDensityEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.PerAreaStemCountEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_MMZS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PerAreaStemCountEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.PerAreaVolumeEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_MMXJ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PerAreaVolumeEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.StemCountEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_ZLZS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles StemCountEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.ManagementFormLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_GHXS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ManagementFormLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.SubZoneCombo.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_SSFQ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubZoneCombo.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.EcoLocationLookUp.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_STQW_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EcoLocationLookUp.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.EcoZoneNameCombo.Focus()
         End If
     End Sub
     Private Sub DDJCSJ_STQWMC_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EcoZoneNameCombo.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.EcoLocationDescEdit.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_STQWMS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EcoLocationDescEdit.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' BTNSAVE_Click reads neither argument, so Nothing is passed for both.
             Me.BTNSAVE_Click(Nothing, Nothing)
         End If

@@ -11,7 +11,7 @@ Partial Public Class LandDetailInputControl
     Private Sub BTNimg_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BTNimg.KeyPress
         ' Character code 13 is the carriage return that the Enter key produces; every other
         ' key falls through with no effect.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' Passes Nothing for both sender and e, so BTNimg_Click must not read either
             ' argument, or this keyboard path fails where a mouse click would not.
             Call Me.BTNimg_Click(Nothing, Nothing)

@@ -390,7 +390,7 @@ Public Class UCInoputFYBZjf
     Private Sub ActualAmountEdit_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ActualAmountEdit.KeyPress
         ' Enter (13) in the actual amount field saves the entry. This field is last in the tab
         ' order and has no EnterMoveNextControl.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             SaveData()
         End If
     End Sub

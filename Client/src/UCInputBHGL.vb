@@ -323,7 +323,7 @@ Public Class UCInputBHGL
     Private Sub BHGLQK_AJCS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BHGLQK_AJCS.KeyPress
         ' Enter (13) in this box saves at once. This box has no EnterMoveNextControl, unlike the
         ' other editors.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             SaveData()
         End If
     End Sub

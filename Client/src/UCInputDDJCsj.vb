@@ -323,130 +323,130 @@ Public Class UCInputDDJCsj
     Private Sub DDJCSJ_BIANHAO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_BIANHAO.KeyPress
         ' Enter (character 13) moves focus to the next field, giving a keyboard entry chain
         ' through the form.
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_DJ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_DJ.Focus()
     End Sub
 
     Private Sub DDJCSJ_DJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_DJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_BW.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_BW.Focus()
     End Sub
 
     Private Sub DDJCSJ_BW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_BW.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_JDSH.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_JDSH.Focus()
     End Sub
 
     Private Sub DDJCSJ_JDSH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_JDSH.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_DWXZ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_DWXZ.Focus()
     End Sub
 
     Private Sub DDJCSJ_XBLX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_DWXZ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_XBMJ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_XBMJ.Focus()
     End Sub
 
     Private Sub DDJCSJ_XBMJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_XBMJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
     Private Sub DDJCSJ_PX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
 
     Private Sub DDJCSJ_PW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_PD.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_PD.Focus()
     End Sub
 
     Private Sub DDJCSJ_PD_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_PD.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_TDQS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_TDQS.Focus()
     End Sub
 
     Private Sub DDJCSJ_TDQS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_TDQS.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_LMQS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_LMQS.Focus()
     End Sub
 
     Private Sub DDJCSJ_LMQS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LMQS.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_DL.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_DL.Focus()
     End Sub
 
     Private Sub DDJCSJ_DL_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_DL.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_LZ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_LZ.Focus()
     End Sub
 
     Private Sub DDJCSJ_LZ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LZ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_LQZH.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_LQZH.Focus()
     End Sub
 
     Private Sub DDJCSJ_LQZH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LQZH.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_QY.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_QY.Focus()
     End Sub
 
     Private Sub DDJCSJ_QY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_QY.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_SZJG.Focus()
         End If
     End Sub
     Private Sub DDJCSJ_SZJG_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_SZJG.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_LZU.Focus()
         End If
     End Sub
     Private Sub DDJCSJ_LZU_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LZU.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_PJXJ.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_PJXJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_PJXJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_PJSG.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_PJSG.Focus()
     End Sub
 
     Private Sub DDJCSJ_PJSG_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_PJSG.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_YSSZ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_YSSZ.Focus()
     End Sub
 
     Private Sub DDJCSJ_YSSZ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_YSSZ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_ZBGD.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_ZBGD.Focus()
     End Sub
 
     Private Sub DDJCSJ_ZBGD_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_ZBGD.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_YBD.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_YBD.Focus()
     End Sub
 
     Private Sub DDJCSJ_YBD_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_YBD.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
     Private Sub DDJCSJ_MMZS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_MMXJ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_MMXJ.Focus()
     End Sub
 
     Private Sub DDJCSJ_MMXJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_MMXJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
 
     Private Sub DDJCSJ_ZLZS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_GHXS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_GHXS.Focus()
     End Sub
 
     Private Sub DDJCSJ_GHXS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_GHXS.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_SSFQ.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_STQW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_STQW.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_STQWMC.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_STQWMC.Focus()
     End Sub
     Private Sub DDJCSJ_STQWMC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_STQWMC.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_STQWMS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_STQWMS.Focus()
     End Sub
     Private Sub DDJCSJ_STQWMS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_STQWMS.KeyPress
         ' Enter in the last field of the chain saves the record.
-        If Asc(e.KeyChar) = 13 Then Me.SaveData()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.SaveData()
     End Sub
 
     Private Sub DDJCSJ_SSFQ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_SSFQ.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_STQW.Focus()
         End If
     End Sub

@@ -355,7 +355,7 @@ Public Class UCInputGGGLzcxm
     ''' Enter on the radio group triggers a save. Key code 13 is the carriage return.
     ''' </summary>
     Private Sub RadioGroupXM_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RadioGroupXM.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             SaveData()
         End If
     End Sub

@@ -156,13 +156,13 @@ Public Class frmLogin
     End Sub
 
     Private Sub txtUserAccount_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUserAccount.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.txtPassWord.Focus()
         End If
     End Sub
 
     Private Sub txtPassWord_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPassWord.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             btnLogin_Click(sender, e)
         End If
     End Sub

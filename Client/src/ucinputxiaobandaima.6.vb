@@ -121,7 +121,7 @@ Partial Public Class UCInputXiaoBanDaiMa
 
     Private Sub BTNimg_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BTNimg.KeyPress
         ' Character 13 is Enter, so pressing Enter on the button acts like a click.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             BTNimg_Click(Nothing, Nothing)
         End If
     End Sub
