@@ -410,8 +410,8 @@ Public Class FormGYLReport
                         ' with a backslash. The file name is quoted so that paths containing
                         ' spaces stay one argument.
                         exePath = CStr(m_regResult.GetValue("Path")) & "EXCEL.EXE " & """" & strFileName & """"
-                        ' Style 1 is NormalFocus. Shell returns without waiting for Excel to exit.
-                        Shell(exePath, 1)
+                        ' Shell returns without waiting for Excel to exit.
+                        Shell(exePath, AppWinStyle.NormalFocus)
                         Exit Sub
                     End If
                 Next
