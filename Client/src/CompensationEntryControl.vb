@@ -67,7 +67,7 @@ Public Class CompensationEntryControl
                 Next
             End If
         Catch err As Exception
-            MsgBox(err.Message.ToString)
+            MsgBox(err.Message)
         End Try
     End Sub
     ''' <summary>
@@ -554,7 +554,7 @@ Public Class CompensationEntryControl
                 End If
             End If
         Catch err As Exception
-            MsgBox(err.Message.ToString)
+            MsgBox(err.Message)
         End Try
     End Sub
     ''' <summary>
@@ -581,7 +581,7 @@ Public Class CompensationEntryControl
                 AddData()
             End If
         Catch err As Exception
-            MsgBox(err.Message.ToString)
+            MsgBox(err.Message)
         End Try
     End Sub
 

@@ -500,8 +500,7 @@ Public Class FormDataEdit
             oClass(i) = oInfo
         Next
         oNode.FiledsRuleNode = oClass
-        Dim sXML As String = Serializer(oNode)
-        Return sXML
+        Return Serializer(oNode)
     End Function
 #End Region
 

@@ -215,7 +215,7 @@ Partial Public Class FormGYLDataQuery
             End If
         Catch ex As Exception
             ' Any exception only shows its message. Rows deleted before the failure stay deleted.
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub

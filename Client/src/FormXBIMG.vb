@@ -20,7 +20,7 @@ Public Class FormXBIMG
             System.IO.Directory.SetCurrentDirectory(CurrentPath)
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -105,7 +105,7 @@ Public Class FormXBIMG
             PictureBoxXBIMG.Tag = ""
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
 
         End Try
 

@@ -128,7 +128,7 @@ Partial Public Class LandDetailInputControl
                 ' image path here is built from it.
                 System.IO.Directory.SetCurrentDirectory(currentpath)
             Catch ex As Exception
-                MsgBox(ex.Message.ToString)
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub

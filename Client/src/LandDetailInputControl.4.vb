@@ -799,7 +799,7 @@ Partial Public Class LandDetailInputControl
             ' Any failure lands here, including CDbl or CInt on non-numeric text. Deletes already
             ' run through exeole earlier in this call are not undone, and the save, upload and log
             ' steps after the failing line are skipped.
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

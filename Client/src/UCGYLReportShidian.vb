@@ -96,8 +96,7 @@ Partial Public Class UCGYLReportShidian
 
         ' The land-class code picks the row inside the block. For example, ownership 02 (headID
         ' 17) with land class 03 goes to row index 19. Other land-class codes are dropped.
-        Dim strLz As String = strDL
-        Select Case (strLz)
+        Select Case (strDL)
             Case "01"
                 GetLZData(oDS, TDQS_dataSet, headID, i)
                 ' Area_Column is assigned, not added. Every group with the same ownership and land

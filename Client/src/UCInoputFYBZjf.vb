@@ -270,7 +270,7 @@ Public Class UCInoputFYBZjf
                 End If
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -280,7 +280,7 @@ Public Class UCInputBHGL
         Catch objException As Exception
             ' Any exception, including a failed conversion or database call, is only shown to the
             ' user and not raised again.
-            MsgBox(objException.Message.ToString)
+            MsgBox(objException.Message)
         End Try
     End Sub
 

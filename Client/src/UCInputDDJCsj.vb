@@ -293,7 +293,7 @@ Public Class UCInputDDJCsj
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString())
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Overrides Sub DelData()
@@ -312,7 +312,7 @@ Public Class UCInputDDJCsj
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString())
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Overrides Sub AddData()

@@ -31,7 +31,7 @@ Public Class UCInputGGGLzcxm
                 ListBoxID.Items.Add(gdsview.Tables(0).Rows(i).Item(0))
             Next
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -318,7 +318,7 @@ Public Class UCInputGGGLzcxm
 
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

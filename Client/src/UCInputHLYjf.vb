@@ -59,7 +59,7 @@ Public Class UCInputHLYjf
                 Next
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -598,7 +598,7 @@ Public Class UCInputHLYjf
             CType(Me.ParentForm, FormGYLInputMain).btnhlyjf_Click(Nothing, Nothing)
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Overrides Sub DelData()
@@ -620,7 +620,7 @@ Public Class UCInputHLYjf
             MsgBox("删除成功！", vbOKOnly + vbInformation, "提示")
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Overrides Sub AddData()
@@ -691,7 +691,7 @@ Public Class UCInputHLYjf
 
             Dim tmp As New xiaoban_ChooseWin
             tmp.Tag = Me.HLYJF_gljb.EditValue
-            Dim xbString As String = tmp.ShowMe(HLYJFghxbh.Text.ToString, ControlNameNf.Text.ToString)
+            Dim xbString As String = tmp.ShowMe(HLYJFghxbh.Text, ControlNameNf.Text)
             If xbString = "0" Then
                 HLYJFghxbh.Text = ""
                 HLYJF_hlmj.Text = ""

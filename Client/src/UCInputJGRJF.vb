@@ -35,7 +35,7 @@ Public Class UCInputJGRJF
                 Next
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -391,7 +391,7 @@ Public Class UCInputJGRJF
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -411,7 +411,7 @@ Public Class UCInputJGRJF
             CType(Me.ParentForm, FormGYLInputMain).btnjgrjf_Click(Nothing, Nothing)
             MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -106,7 +106,7 @@ Partial Public Class UCInputXiaoBanDaiMa
         Catch ex As Exception
             ' Every failure is shown to the user and swallowed, so the caller cannot tell whether
             ' the copy happened.
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 #End Region

@@ -17,7 +17,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             End If
             Dim StrSQL As String
             Dim strcontval() As String
-            Dim strcont As String = ConName.Name.ToString
+            Dim strcont As String = ConName.Name
             strcontval = strcont.Split("_")
             Dim strcontname As String = strcontval(1)
             ' Single quotes in the text are doubled so the value stays inside the SQL string
@@ -52,7 +52,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             End If
             Dim StrSQL As String
             Dim strcontval() As String
-            Dim strcont As String = ConName.Name.ToString
+            Dim strcont As String = ConName.Name
             strcontval = strcont.Split("_")
             Dim strcontname As String = strcontval(1)
             StrSQL = "select a.codeid from TS_CODEDICTIONARY a, TS_DATADICTIONARY b where b.tablename='公益林小班明细' and b.fieldcode='" & strcontname & "' and b.includeitem=a.codeclass and a.codename='" & Replace(ConText, "'", "''") & "'"

@@ -385,7 +385,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             IfOderRedDM = True
             FontToRed()
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -43,9 +43,9 @@ Public Class xiaoban_ChooseWin
         doubleXBMJ = 0
         ' Both buttons only close the form, so the clicked button is still the active control
         ' and decides the result. Cancel returns the literal "Cancle".
-        If Me.ActiveControl.Name.ToString = "CancleBtn" Then
+        If Me.ActiveControl.Name = "CancleBtn" Then
             sXiaoBanId = "Cancle"
-        ElseIf Me.ActiveControl.Name.ToString = "SaveBtn" Then
+        ElseIf Me.ActiveControl.Name = "SaveBtn" Then
             sXiaoBanId = ""
             Me.Cursor = Cursors.WaitCursor
             Dim oNode1 As TreeNode
