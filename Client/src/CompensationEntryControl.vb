@@ -75,23 +75,23 @@ Public Class CompensationEntryControl
     ''' if no more than two digits follow, it returns the value unchanged. Otherwise it checks the
     ''' third decimal digit: 12.344 gives 12.34, and 12.345 gives 12.34 + 0.01.
     ''' </summary>
-    Private Function MakeTwo(ByVal iii As Double)
+    Private Function MakeTwo(ByVal value As Double)
         Try
             Dim i As Int32
-            If iii <> 0 Then
-                For i = 1 To Len(CStr(iii))
-                    If Mid(iii, i, 1) = "." Then
+            If value <> 0 Then
+                For i = 1 To Len(CStr(value))
+                    If Mid(value, i, 1) = "." Then
                         Exit For
                     End If
                 Next i
                 ' With no ".", the loop ends with i = Len + 1, so whole numbers such as 150 also
                 ' return unchanged here.
-                If Len(CStr(iii)) <= i + 2 Then MakeTwo = iii : Exit Function
-                If CInt(Mid(iii, i + 3, 1)) < 5 Then
-                    iii = CDbl(Mid(iii, 1, i + 2))
-                Else : iii = CDbl(Mid(iii, 1, i + 2)) + 0.01
+                If Len(CStr(value)) <= i + 2 Then MakeTwo = value : Exit Function
+                If CInt(Mid(value, i + 3, 1)) < 5 Then
+                    value = CDbl(Mid(value, 1, i + 2))
+                Else : value = CDbl(Mid(value, 1, i + 2)) + 0.01
                 End If
-                MakeTwo = iii
+                MakeTwo = value
                 Exit Function
             End If
         Catch ex As Exception

@@ -110,9 +110,9 @@ Partial Public Class FormSysMange
         End If
         Dim strFileName As String
         strFileName = OpenFileDialogImp.FileName
-        Dim str123 As String
-        str123 = strFileName.Substring(InStrRev(strFileName, ".", , CompareMethod.Binary), 3)
-        If str123.ToLower <> "xls" Then
+        Dim strFileExt As String
+        strFileExt = strFileName.Substring(InStrRev(strFileName, ".", , CompareMethod.Binary), 3)
+        If strFileExt.ToLower <> "xls" Then
             MsgBox("请选择正确的xls数据文件!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
             Exit Sub
         End If

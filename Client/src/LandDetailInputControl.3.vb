@@ -190,19 +190,19 @@ Partial Public Class LandDetailInputControl
         myTable(0).KeyControlValues(3) = "GYLXBMX_NF"
         Dim mRDset As DataSet
         Dim strSQL As String
-        Dim Sint As Integer
-        Dim Sint2 As Integer
+        Dim idLength As Integer
+        Dim lbLength As Integer
 
         Dim data As New dbClass
-        Sint = Len(sID)
+        idLength = Len(sID)
         ' sID is LB and XB joined, so the stored lb of the matching row gives the split point. For
         ' example, sID "0312" with lb "03" gives LB "03" and XB "12". Rows(0) is read without a
         ' count check, so sID must match a parcel in the selected village.
         strSQL = "SELECT lb FROM gylxbmx WHERE lb & xb = '" & SqlText(sID) & "' and cun = '" & SqlText(gcun) & "'"
         mRDset = data.getds(strSQL)
-        Sint2 = Len(mRDset.Tables(0).Rows(0).Item(0))
-        GYLXBMX_LB.Text = sID.Substring(0, Sint2)
-        GYLXBMX_XB.Text = sID.Substring(Sint2, Sint - Sint2)
+        lbLength = Len(mRDset.Tables(0).Rows(0).Item(0))
+        GYLXBMX_LB.Text = sID.Substring(0, lbLength)
+        GYLXBMX_XB.Text = sID.Substring(lbLength, idLength - lbLength)
         CType(Me.ParentForm, FormGYLInputMain).VillageLookUp.EditValue = gcun
         ' The year comes from the configuration, and the area query below uses the same year.
         CType(Me.ParentForm, FormGYLInputMain).YearTextEdit.EditValue = CInt(GetConfigYear())
@@ -211,7 +211,7 @@ Partial Public Class LandDetailInputControl
         Dim sAreaSql As String
         mDset = New DataSet
         Dim cData As New dbClass
-        sAreaSql = "select ssqw,STQWMC from GYLXBMX where cun='" & SqlText(gcun) & "' and NF=" & CType(GetConfigYear(), Integer) & " and xb='" & SqlText(sID.Substring(Sint2, Sint - Sint2)) & "' and LB='" & SqlText(sID.Substring(0, Sint2)) & "'"
+        sAreaSql = "select ssqw,STQWMC from GYLXBMX where cun='" & SqlText(gcun) & "' and NF=" & CType(GetConfigYear(), Integer) & " and xb='" & SqlText(sID.Substring(lbLength, idLength - lbLength)) & "' and LB='" & SqlText(sID.Substring(0, lbLength)) & "'"
         mDset = cData.getds(sAreaSql)
         If mDset.Tables(0).Rows.Count > 0 Then
             AreaComboBox.SelectedItem = mDset.Tables(0).Rows(0)(0)

@@ -133,15 +133,15 @@ Partial Public Class LandDetailInputControl
 
     Public Overrides Sub OpenImage()
         Try
-            Dim aa As New FormXBIMG
+            Dim imgForm As New FormXBIMG
             ' The image name is village & lb & xb & ".jpg" with no dash, unlike the ranger key.
-            ' When SimpleButton1.Tag is not "CK", aa.Tag is left unset but the dialog still opens.
+            ' When SimpleButton1.Tag is not "CK", imgForm.Tag is left unset but the dialog still opens.
             If Me.Tag = "update" And SimpleButton1.Tag = "CK" Then
-                aa.Tag = CType(ParentForm, FormGYLChangeMain).GYLXBMX_CUN.EditValue & GYLXBMX_LB.EditValue & GYLXBMX_XB.EditValue & ".jpg"
+                imgForm.Tag = CType(ParentForm, FormGYLChangeMain).GYLXBMX_CUN.EditValue & GYLXBMX_LB.EditValue & GYLXBMX_XB.EditValue & ".jpg"
             ElseIf SimpleButton1.Tag = "CK" Then
-                aa.Tag = CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue & GYLXBMX_LB.EditValue & GYLXBMX_XB.EditValue & ".jpg"
+                imgForm.Tag = CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue & GYLXBMX_LB.EditValue & GYLXBMX_XB.EditValue & ".jpg"
             End If
-            aa.ShowDialog()
+            imgForm.ShowDialog()
         Catch ex As Exception
 
         End Try

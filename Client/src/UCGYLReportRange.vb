@@ -37,7 +37,7 @@ Public Class UCGYLReportRange
     '填充数据。
     Overrides Function FillData(ByVal yearText As String) As DataSet
         Dim sSql As String
-        Dim iaa As Integer
+        Dim iRow As Integer
 
         Dim istrNFValue As Integer
         Dim oDS As DataSet
@@ -88,26 +88,26 @@ Public Class UCGYLReportRange
         AddColumn(oDS)
 
         sSSQWString = ""
-        For iaa = 0 To oDS.Tables(0).Rows.Count - 1
+        For iRow = 0 To oDS.Tables(0).Rows.Count - 1
 
             ' This must run before the land-class loop so the += cases start from 0. Zones with no
             ' areas also show 0, which feeds the footer sums.
-            InitData(oDS, iaa)
+            InitData(oDS, iRow)
 
-            sSTQWCode = oDS.Tables(0).Rows(iaa)(0)
+            sSTQWCode = oDS.Tables(0).Rows(iRow)(0)
 
             ' The list collects every STQW code with a trailing comma, e.g. "110,210,". The same
             ' code may appear more than once when it has several SSQW/STQWMC groups.
             sSSQWString = sSSQWString + sSTQWCode + ","
 
-            oDS.Tables(0).Rows(iaa)("columnID") = iaa + 1
-            oDS.Tables(0).Rows(iaa)("STQWcodeID_Column") = FromSTQWName(sSTQWCode)
-            oDS.Tables(0).Rows(iaa)("SSQW_Column") = IIf(IsDBNull(oDS.Tables(0).Rows(iaa)(1)), "", oDS.Tables(0).Rows(iaa)(1))
-            oDS.Tables(0).Rows(iaa)("STQWMC_Column") = IIf(IsDBNull(oDS.Tables(0).Rows(iaa)(2)), "", oDS.Tables(0).Rows(iaa)(2))
-            oDS.Tables(0).Rows(iaa)("STQWMS_Column") = oDS.Tables(0).Rows(iaa)(3)
+            oDS.Tables(0).Rows(iRow)("columnID") = iRow + 1
+            oDS.Tables(0).Rows(iRow)("STQWcodeID_Column") = FromSTQWName(sSTQWCode)
+            oDS.Tables(0).Rows(iRow)("SSQW_Column") = IIf(IsDBNull(oDS.Tables(0).Rows(iRow)(1)), "", oDS.Tables(0).Rows(iRow)(1))
+            oDS.Tables(0).Rows(iRow)("STQWMC_Column") = IIf(IsDBNull(oDS.Tables(0).Rows(iRow)(2)), "", oDS.Tables(0).Rows(iRow)(2))
+            oDS.Tables(0).Rows(iRow)("STQWMS_Column") = oDS.Tables(0).Rows(iRow)(3)
 
-            sSTQWMC = IIf(IsDBNull(oDS.Tables(0).Rows(iaa)(2)), "", oDS.Tables(0).Rows(iaa)(2))
-            sSSQW = IIf(IsDBNull(oDS.Tables(0).Rows(iaa)(1)), "", oDS.Tables(0).Rows(iaa)(1))
+            sSTQWMC = IIf(IsDBNull(oDS.Tables(0).Rows(iRow)(2)), "", oDS.Tables(0).Rows(iRow)(2))
+            sSSQW = IIf(IsDBNull(oDS.Tables(0).Rows(iRow)(1)), "", oDS.Tables(0).Rows(iRow)(1))
 
             sSql = " Select  DL,SUM(XBMJ) from  GYLXBMX where STQW = '"
             sSql = sSql + Replace(sSTQWCode, "'", "''") + "'"
@@ -130,50 +130,50 @@ Public Class UCGYLReportRange
                 dArea = Convert.ToDouble(CDec(oDSInner.Tables(0).Rows(k)(1)))
                 Select Case sDL
                     Case "110" '有林地
-                        oDS.Tables(0).Rows(iaa)("YLD_Column") = dArea
+                        oDS.Tables(0).Rows(iRow)("YLD_Column") = dArea
                         AreaSum += dArea
                     Case "120" '疏林地
-                        oDS.Tables(0).Rows(iaa)("SLD_Column") = dArea
+                        oDS.Tables(0).Rows(iRow)("SLD_Column") = dArea
                         AreaSum += dArea
                     Case "131", "132" '灌木林地
                         ' Several land-class codes share this column, so it accumulates with +=.
                         ' That only works because InitData has already set it to 0; DBNull would
                         ' fail.
-                        oDS.Tables(0).Rows(iaa)("GMLD_Column") += dArea
+                        oDS.Tables(0).Rows(iRow)("GMLD_Column") += dArea
                         AreaSum += dArea
                     Case "180" '灌丛地
-                        oDS.Tables(0).Rows(iaa)("GCD_Column") = dArea
+                        oDS.Tables(0).Rows(iRow)("GCD_Column") = dArea
                         AreaSum += dArea
                     Case "140" '未成林地
-                        oDS.Tables(0).Rows(iaa)("WCLD_Column") = dArea
+                        oDS.Tables(0).Rows(iRow)("WCLD_Column") = dArea
                         AreaSum += dArea
                     Case "171", "172", "174" '宜林地
                         ' This also accumulates across several codes and relies on InitData
                         ' zeroing the column first.
-                        oDS.Tables(0).Rows(iaa)("YL_Column") += dArea
+                        oDS.Tables(0).Rows(iRow)("YL_Column") += dArea
                         AreaSum += dArea
                     Case "150" '苗圃地
-                        oDS.Tables(0).Rows(iaa)("MPD_Column") = dArea
+                        oDS.Tables(0).Rows(iRow)("MPD_Column") = dArea
                         AreaSum += dArea
                     Case Else
                 End Select
 
             Next
 
-            oDS.Tables(0).Rows(iaa)("AllArea_Column") = AreaSum
+            oDS.Tables(0).Rows(iRow)("AllArea_Column") = AreaSum
             ' AreaSum is shared across zones, so it is reset here. Otherwise each zone's total
             ' would include every earlier zone.
             AreaSum = 0
 
             Select Case sSTQWCode
                 Case "110", "310", "320", "410", "610"
-                    oDS.Tables(0).Rows(iaa)("DWID_Column") = "平方公里"
+                    oDS.Tables(0).Rows(iRow)("DWID_Column") = "平方公里"
                 Case "210", "510", "710", "730"
-                    oDS.Tables(0).Rows(iaa)("DWID_Column") = "公里"
+                    oDS.Tables(0).Rows(iRow)("DWID_Column") = "公里"
                 Case "420"
-                    oDS.Tables(0).Rows(iaa)("DWID_Column") = "亿立方米"
+                    oDS.Tables(0).Rows(iRow)("DWID_Column") = "亿立方米"
                 Case "720"
-                    oDS.Tables(0).Rows(iaa)("DWID_Column") = "亩"
+                    oDS.Tables(0).Rows(iRow)("DWID_Column") = "亩"
                 ' Zone codes not listed here get no unit, and the cell stays empty.
                 Case Else
             End Select

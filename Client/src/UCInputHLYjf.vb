@@ -68,29 +68,29 @@ Public Class UCInputHLYjf
     ''' 3 and its third decimal digit is 5, so "12.34" + 0.01 gives 12.35. A value with no "." ends
     ''' the loop at Len + 1 and comes back unchanged, e.g. 150. For 0 nothing is returned.
     ''' </summary>
-    Private Function MakeTwo(ByVal iii As Double)
+    Private Function MakeTwo(ByVal value As Double)
 
         Try
-            Dim tempx As Integer
+            Dim dotPos As Integer
 
-            If iii <> 0 Then
+            If value <> 0 Then
 
-                For tempx = 1 To Len(CStr(iii))
+                For dotPos = 1 To Len(CStr(value))
 
-                    If Mid(iii, tempx, 1) = "." Then Exit For
+                    If Mid(value, dotPos, 1) = "." Then Exit For
                 Next
                 ' At most two decimals: 12.3 has length 4 and its "." is at 3, so 4 <= 5 and it is
                 ' returned as is.
-                If Len(CStr(iii)) <= tempx + 2 Then
-                    Return iii
+                If Len(CStr(value)) <= dotPos + 2 Then
+                    Return value
                 Else
                     ' Only the third decimal digit decides; digits after it are dropped.
-                    If CInt(Mid(iii, tempx + 3, 1)) < 5 Then
-                        iii = Mid(iii, 1, tempx + 2)
+                    If CInt(Mid(value, dotPos + 3, 1)) < 5 Then
+                        value = Mid(value, 1, dotPos + 2)
                     Else
-                        iii = Mid(iii, 1, tempx + 2) + 0.01
+                        value = Mid(value, 1, dotPos + 2) + 0.01
                     End If
-                    Return iii
+                    Return value
                 End If
             End If
         Catch ex As Exception
@@ -796,10 +796,10 @@ Public Class UCInputHLYjf
         ' Example: rate 1.25 and area 10.37 give 12.9625, rounded to 12.96 in all three wage
         ' fields.
         If HLYJF_hlmj.Text <> "" AndAlso TextEditBiaoZhun.Text <> "" Then
-            Dim temp1 As Double = Double.Parse(TextEditBiaoZhun.Text)
-            HLYJF_hlgz.Text = MakeTwo(temp1 * Double.Parse(HLYJF_hlmj.Text))
-            HLYJF_bfje.Text = MakeTwo(temp1 * Double.Parse(HLYJF_hlmj.Text))
-            HLYJF_sfgz.Text = MakeTwo(temp1 * Double.Parse(HLYJF_hlmj.Text))
+            Dim rate As Double = Double.Parse(TextEditBiaoZhun.Text)
+            HLYJF_hlgz.Text = MakeTwo(rate * Double.Parse(HLYJF_hlmj.Text))
+            HLYJF_bfje.Text = MakeTwo(rate * Double.Parse(HLYJF_hlmj.Text))
+            HLYJF_sfgz.Text = MakeTwo(rate * Double.Parse(HLYJF_hlmj.Text))
         End If
     End Sub
 End Class

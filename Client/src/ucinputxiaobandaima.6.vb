@@ -10,19 +10,19 @@ Partial Public Class UCInputXiaoBanDaiMa
         ' The description is cleared first, so it stays empty when no row matches or the first
         ' column is DBNull.
         Me.GYLXBMX_STQWMS.EditValue = ""
-        Dim NACMRW As String
-        NACMRW = "select qwms from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "' and stqwmc='" & Replace(Me.GYLXBMX_STQWMC.Text, "'", "''") & "'"
+        Dim strSql As String
+        strSql = "select qwms from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "' and stqwmc='" & Replace(Me.GYLXBMX_STQWMC.Text, "'", "''") & "'"
 
-        Dim dsNACMRW As New DataSet
+        Dim dsResult As New DataSet
 
-        dsNACMRW = gDataOperator.GetDS(NACMRW)
+        dsResult = gDataOperator.GetDS(strSql)
 
         ' Only the first matching row is used. Any further rows for the same three keys are
         ' ignored.
-        If dsNACMRW.Tables(0).Rows.Count > 0 Then
-            If Not dsNACMRW.Tables(0).Rows(0)(0) Is DBNull.Value Then
+        If dsResult.Tables(0).Rows.Count > 0 Then
+            If Not dsResult.Tables(0).Rows(0)(0) Is DBNull.Value Then
 
-                Me.GYLXBMX_STQWMS.EditValue = dsNACMRW.Tables(0).Rows(0)(0)
+                Me.GYLXBMX_STQWMS.EditValue = dsResult.Tables(0).Rows(0)(0)
             End If
         End If
     End Sub
@@ -89,18 +89,18 @@ Partial Public Class UCInputXiaoBanDaiMa
         If Me.StqwEdit.EditValue = "" Then
             Exit Sub
         End If
-        Dim NACMRW As String
+        Dim strSql As String
         ' Grouping on mcid and qwmc yields each zone name once per mcid, and ordering by mcid
         ' fixes the list order.
-        NACMRW = "select qwmc,mcid from STQW where lbdm='" & Me.StqwEdit.EditValue & "' group by mcid,qwmc order by mcid"
+        strSql = "select qwmc,mcid from STQW where lbdm='" & Me.StqwEdit.EditValue & "' group by mcid,qwmc order by mcid"
 
         Dim i As Integer
-        Dim dsNACMRW As New DataSet
+        Dim dsResult As New DataSet
 
-        dsNACMRW = gDataOperator.GetDS(NACMRW)
+        dsResult = gDataOperator.GetDS(strSql)
 
-        For i = 0 To dsNACMRW.Tables(0).Rows.Count - 1
-            Me.GYLXBMX_SSQW.Properties.Items.Add(dsNACMRW.Tables(0).Rows(i)(0))
+        For i = 0 To dsResult.Tables(0).Rows.Count - 1
+            Me.GYLXBMX_SSQW.Properties.Items.Add(dsResult.Tables(0).Rows(i)(0))
         Next
         ' The unit label is chosen from the raw code. A code not listed here leaves the label
         ' showing whatever unit an earlier code set.
@@ -132,16 +132,16 @@ Partial Public Class UCInputXiaoBanDaiMa
         Me.GYLXBMX_STQWMC.Properties.Items.Clear()
         Me.GYLXBMX_STQWMC.EditValue = ""
         Me.GYLXBMX_STQWMS.EditValue = ""
-        Dim NACMRW As String
-        NACMRW = "select stqwmc from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "'"
+        Dim strSql As String
+        strSql = "select stqwmc from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "'"
 
         Dim i As Integer
-        Dim dsNACMRW As New DataSet
+        Dim dsResult As New DataSet
 
-        dsNACMRW = gDataOperator.GetDS(NACMRW)
+        dsResult = gDataOperator.GetDS(strSql)
 
-        For i = 0 To dsNACMRW.Tables(0).Rows.Count - 1
-            Me.GYLXBMX_STQWMC.Properties.Items.Add(dsNACMRW.Tables(0).Rows(i)(0))
+        For i = 0 To dsResult.Tables(0).Rows.Count - 1
+            Me.GYLXBMX_STQWMC.Properties.Items.Add(dsResult.Tables(0).Rows(i)(0))
         Next
     End Sub
 
