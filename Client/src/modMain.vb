@@ -6,7 +6,7 @@ Module modMain
     Sub Main()
         gConnString = DBAccessBase.ReadNodeValue("CONSTRING_OLEDB_GYL")
 
-        ' The controls' own texts in Chinese (002), set before the first form.
+        ' The controls' own texts in Chinese, set before the first form.
         DevExpress.XtraEditors.Controls.Localizer.Active = New Quanevo.GIS.DevExpressFormControlsChineseLocalizer.EditorLocalization
         DevExpress.XtraGrid.Localization.GridLocalizer.Active = New Quanevo.GIS.DevExpressFormControlsChineseLocalizer.GridLocalization
         DevExpress.XtraBars.Localization.BarLocalizer.Active = New Quanevo.GIS.DevExpressFormControlsChineseLocalizer.BarLocalization
