@@ -185,9 +185,8 @@ Public Class UCInputDDJCsj
         Try
             Dim strSql As String
             If Me.btnSave.Tag = "updata" Then '修改数据
-                ' MsgBox style 4 is Yes/No; a result of 7 means No.
-                Dim iResult As Integer = MsgBox("是否要修改数据？", 4, "提示")
-                If iResult = 7 Then
+                Dim iResult As Integer = MsgBox("是否要修改数据？", MsgBoxStyle.YesNo, "提示")
+                If iResult = MsgBoxResult.No Then
                     Exit Sub
                 End If
 
@@ -207,7 +206,7 @@ Public Class UCInputDDJCsj
                 Me.DDJCSJ_BW.Text = JWDFromStr2Number(Me.TextEditBeiDu.Text, Me.TextEditBeiFen.Text, Me.TextEditBeiMiao.Text)
 
                 CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(strFiledsXml, rst, enumBuildType.enumUpdate)
-                MsgBox("数据修改成功！", 64, "提示 ")
+                MsgBox("数据修改成功！", MsgBoxStyle.Information, "提示 ")
 
                 ' Re-running the parent's entry handler reloads the panel after an update.
                 CType(Me.ParentForm, FormGYLInputMain).BTNDingDianLR_Click(Nothing, Nothing)
@@ -215,22 +214,22 @@ Public Class UCInputDDJCsj
             Else   '保存数据
                 '进行数据完整性检查
                 If ControlNameXian.EditValue = "" Then
-                    MsgBox("(县)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(县)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     ControlNameXian.Focus()
                     Exit Sub
                 End If
                 If ControlNameXiang.EditValue = "" Then
-                    MsgBox("(乡)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(乡)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     ControlNameXiang.Focus()
                     Exit Sub
                 End If
                 If ControlNameCun.EditValue = "" Then
-                    MsgBox("(村)为必选字段，不能为空！", 64, "提示")
+                    MsgBox("(村)为必选字段，不能为空！", MsgBoxStyle.Information, "提示")
                     ControlNameCun.Focus()
                     Exit Sub
                 End If
                 If DDJCSJ_BIANHAO.EditValue = "" Then
-                    MsgBox("(编号)为必填字段，不能为空！", 64, "提示")
+                    MsgBox("(编号)为必填字段，不能为空！", MsgBoxStyle.Information, "提示")
                     DDJCSJ_BIANHAO.Focus()
                     Exit Sub
                 End If
@@ -240,8 +239,8 @@ Public Class UCInputDDJCsj
                 Dim DTTemp As New DataSet
                 DTTemp = gDataOperator.GetDS(strSql)
                 If DTTemp.Tables(0).Rows.Count > 0 Then
-                    Dim iResult As Integer = MsgBox(ControlNameCun.Text + "中，年份为" + ControlNameNf.Text + "，编号为" & Me.DDJCSJ_BIANHAO.EditValue & "的数据已存在，是否覆盖？", 4, "提示")
-                    If iResult = 7 Then
+                    Dim iResult As Integer = MsgBox(ControlNameCun.Text + "中，年份为" + ControlNameNf.Text + "，编号为" & Me.DDJCSJ_BIANHAO.EditValue & "的数据已存在，是否覆盖？", MsgBoxStyle.YesNo, "提示")
+                    If iResult = MsgBoxResult.No Then
                         Exit Sub
                     End If
 
@@ -261,7 +260,7 @@ Public Class UCInputDDJCsj
                     ' Overwrite uses the update builder, so the row count for this number does not
                     ' grow.
                     CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(strFiledsXml, rst, enumBuildType.enumUpdate)
-                    MsgBox("数据覆盖成功！", 64, "提示 ")
+                    MsgBox("数据覆盖成功！", MsgBoxStyle.Information, "提示 ")
                     '清空所有文本框
                     TextToNull()
                 Else
@@ -280,7 +279,7 @@ Public Class UCInputDDJCsj
                     Me.DDJCSJ_BW.Text = JWDFromStr2Number(Me.TextEditBeiDu.Text, Me.TextEditBeiFen.Text, Me.TextEditBeiMiao.Text)
 
                     CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(strFiledsXml, rst, enumBuildType.enumInsert)
-                    MsgBox("数据保存成功！", 64, "提示 ")
+                    MsgBox("数据保存成功！", MsgBoxStyle.Information, "提示 ")
                     ' Captured so AddListBox can append the new number without requerying the
                     ' list.
                     strBH = Me.DDJCSJ_BIANHAO.EditValue
@@ -294,13 +293,13 @@ Public Class UCInputDDJCsj
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString())
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Overrides Sub DelData()
         Try
-            Dim iResult As Integer = MsgBox("是否删除此信息？", 4, "提示")
-            If iResult = 7 Then
+            Dim iResult As Integer = MsgBox("是否删除此信息？", MsgBoxStyle.YesNo, "提示")
+            If iResult = MsgBoxResult.No Then
                 Exit Sub
             End If
             ' Deletes the row for this number and year only. The panel reloads only when exeole
@@ -308,12 +307,12 @@ Public Class UCInputDDJCsj
             Dim strSql As String = "delete * from DDJCSJ where BIANHAO='" & Replace(Convert.ToString(Me.DDJCSJ_BIANHAO.EditValue), "'", "''") & "' and nf=" & ControlNameNf.EditValue & ""
             Dim DBbase As New dbClass
             If DBbase.exeole(strSql) Then
-                MsgBox("删除成功！", 64, "提示")
+                MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
                 CType(Me.ParentForm, FormGYLInputMain).BTNDingDianLR_Click(Nothing, Nothing)
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString())
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Overrides Sub AddData()
@@ -324,130 +323,130 @@ Public Class UCInputDDJCsj
     Private Sub DDJCSJ_BIANHAO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_BIANHAO.KeyPress
         ' Enter (character 13) moves focus to the next field, giving a keyboard entry chain
         ' through the form.
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_DJ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_DJ.Focus()
     End Sub
 
     Private Sub DDJCSJ_DJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_DJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_BW.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_BW.Focus()
     End Sub
 
     Private Sub DDJCSJ_BW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_BW.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_JDSH.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_JDSH.Focus()
     End Sub
 
     Private Sub DDJCSJ_JDSH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_JDSH.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_DWXZ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_DWXZ.Focus()
     End Sub
 
     Private Sub DDJCSJ_XBLX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_DWXZ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_XBMJ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_XBMJ.Focus()
     End Sub
 
     Private Sub DDJCSJ_XBMJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_XBMJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
     Private Sub DDJCSJ_PX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
 
     Private Sub DDJCSJ_PW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_PD.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_PD.Focus()
     End Sub
 
     Private Sub DDJCSJ_PD_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_PD.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_TDQS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_TDQS.Focus()
     End Sub
 
     Private Sub DDJCSJ_TDQS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_TDQS.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_LMQS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_LMQS.Focus()
     End Sub
 
     Private Sub DDJCSJ_LMQS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LMQS.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_DL.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_DL.Focus()
     End Sub
 
     Private Sub DDJCSJ_DL_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_DL.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_LZ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_LZ.Focus()
     End Sub
 
     Private Sub DDJCSJ_LZ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LZ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_LQZH.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_LQZH.Focus()
     End Sub
 
     Private Sub DDJCSJ_LQZH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LQZH.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_QY.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_QY.Focus()
     End Sub
 
     Private Sub DDJCSJ_QY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_QY.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_SZJG.Focus()
         End If
     End Sub
     Private Sub DDJCSJ_SZJG_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_SZJG.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_LZU.Focus()
         End If
     End Sub
     Private Sub DDJCSJ_LZU_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_LZU.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_PJXJ.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_PJXJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_PJXJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_PJSG.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_PJSG.Focus()
     End Sub
 
     Private Sub DDJCSJ_PJSG_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_PJSG.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_YSSZ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_YSSZ.Focus()
     End Sub
 
     Private Sub DDJCSJ_YSSZ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_YSSZ.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_ZBGD.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_ZBGD.Focus()
     End Sub
 
     Private Sub DDJCSJ_ZBGD_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_ZBGD.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_YBD.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_YBD.Focus()
     End Sub
 
     Private Sub DDJCSJ_YBD_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_YBD.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
     Private Sub DDJCSJ_MMZS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_MMXJ.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_MMXJ.Focus()
     End Sub
 
     Private Sub DDJCSJ_MMXJ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_MMXJ.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
         End If
     End Sub
 
     Private Sub DDJCSJ_ZLZS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_GHXS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_GHXS.Focus()
     End Sub
 
     Private Sub DDJCSJ_GHXS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_GHXS.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_SSFQ.Focus()
         End If
     End Sub
 
     Private Sub DDJCSJ_STQW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_STQW.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_STQWMC.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_STQWMC.Focus()
     End Sub
     Private Sub DDJCSJ_STQWMC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_STQWMC.KeyPress
-        If Asc(e.KeyChar) = 13 Then Me.DDJCSJ_STQWMS.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.DDJCSJ_STQWMS.Focus()
     End Sub
     Private Sub DDJCSJ_STQWMS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_STQWMS.KeyPress
         ' Enter in the last field of the chain saves the record.
-        If Asc(e.KeyChar) = 13 Then Me.SaveData()
+        If Asc(e.KeyChar) = Keys.Enter Then Me.SaveData()
     End Sub
 
     Private Sub DDJCSJ_SSFQ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DDJCSJ_SSFQ.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DDJCSJ_STQW.Focus()
         End If
     End Sub

@@ -10,19 +10,19 @@ Partial Public Class UCInputXiaoBanDaiMa
         ' The description is cleared first, so it stays empty when no row matches or the first
         ' column is DBNull.
         Me.GYLXBMX_STQWMS.EditValue = ""
-        Dim NACMRW As String
-        NACMRW = "select qwms from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "' and stqwmc='" & Replace(Me.GYLXBMX_STQWMC.Text, "'", "''") & "'"
+        Dim strSql As String
+        strSql = "select qwms from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "' and stqwmc='" & Replace(Me.GYLXBMX_STQWMC.Text, "'", "''") & "'"
 
-        Dim dsNACMRW As New DataSet
+        Dim dsResult As New DataSet
 
-        dsNACMRW = gDataOperator.GetDS(NACMRW)
+        dsResult = gDataOperator.GetDS(strSql)
 
         ' Only the first matching row is used. Any further rows for the same three keys are
         ' ignored.
-        If dsNACMRW.Tables(0).Rows.Count > 0 Then
-            If Not dsNACMRW.Tables(0).Rows(0)(0) Is DBNull.Value Then
+        If dsResult.Tables(0).Rows.Count > 0 Then
+            If Not dsResult.Tables(0).Rows(0)(0) Is DBNull.Value Then
 
-                Me.GYLXBMX_STQWMS.EditValue = dsNACMRW.Tables(0).Rows(0)(0)
+                Me.GYLXBMX_STQWMS.EditValue = dsResult.Tables(0).Rows(0)(0)
             End If
         End If
     End Sub
@@ -89,18 +89,18 @@ Partial Public Class UCInputXiaoBanDaiMa
         If Me.StqwEdit.EditValue = "" Then
             Exit Sub
         End If
-        Dim NACMRW As String
+        Dim strSql As String
         ' Grouping on mcid and qwmc yields each zone name once per mcid, and ordering by mcid
         ' fixes the list order.
-        NACMRW = "select qwmc,mcid from STQW where lbdm='" & Me.StqwEdit.EditValue & "' group by mcid,qwmc order by mcid"
+        strSql = "select qwmc,mcid from STQW where lbdm='" & Me.StqwEdit.EditValue & "' group by mcid,qwmc order by mcid"
 
         Dim i As Integer
-        Dim dsNACMRW As New DataSet
+        Dim dsResult As New DataSet
 
-        dsNACMRW = gDataOperator.GetDS(NACMRW)
+        dsResult = gDataOperator.GetDS(strSql)
 
-        For i = 0 To dsNACMRW.Tables(0).Rows.Count - 1
-            Me.GYLXBMX_SSQW.Properties.Items.Add(dsNACMRW.Tables(0).Rows(i)(0))
+        For i = 0 To dsResult.Tables(0).Rows.Count - 1
+            Me.GYLXBMX_SSQW.Properties.Items.Add(dsResult.Tables(0).Rows(i)(0))
         Next
         ' The unit label is chosen from the raw code. A code not listed here leaves the label
         ' showing whatever unit an earlier code set.
@@ -121,7 +121,7 @@ Partial Public Class UCInputXiaoBanDaiMa
 
     Private Sub BTNimg_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BTNimg.KeyPress
         ' Character 13 is Enter, so pressing Enter on the button acts like a click.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             BTNimg_Click(Nothing, Nothing)
         End If
     End Sub
@@ -132,16 +132,16 @@ Partial Public Class UCInputXiaoBanDaiMa
         Me.GYLXBMX_STQWMC.Properties.Items.Clear()
         Me.GYLXBMX_STQWMC.EditValue = ""
         Me.GYLXBMX_STQWMS.EditValue = ""
-        Dim NACMRW As String
-        NACMRW = "select stqwmc from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "'"
+        Dim strSql As String
+        strSql = "select stqwmc from STQW where lbdm='" & Replace(CStr(GetCodeByCharacters(StqwEdit, CType(Me.StqwEdit.EditValue, String))), "'", "''") & "' and qwmc='" & Replace(Me.GYLXBMX_SSQW.Text, "'", "''") & "'"
 
         Dim i As Integer
-        Dim dsNACMRW As New DataSet
+        Dim dsResult As New DataSet
 
-        dsNACMRW = gDataOperator.GetDS(NACMRW)
+        dsResult = gDataOperator.GetDS(strSql)
 
-        For i = 0 To dsNACMRW.Tables(0).Rows.Count - 1
-            Me.GYLXBMX_STQWMC.Properties.Items.Add(dsNACMRW.Tables(0).Rows(i)(0))
+        For i = 0 To dsResult.Tables(0).Rows.Count - 1
+            Me.GYLXBMX_STQWMC.Properties.Items.Add(dsResult.Tables(0).Rows(i)(0))
         Next
     End Sub
 
@@ -153,7 +153,7 @@ Partial Public Class UCInputXiaoBanDaiMa
 
         Try
             If Trim(Me.GYLXBMX_ZU.EditValue) = "" Then
-                MsgBox("请输入要保存的村民组！", 64, "提示")
+                MsgBox("请输入要保存的村民组！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_ZU.Focus()
                 Exit Sub
             End If
@@ -165,7 +165,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             Dim sql As String = "select * from zdwh where dlb='村民组' and jtlx='" & Replace(Trim(Me.GYLXBMX_ZU.EditValue), "'", "''") & "'"
             ds = db.getds(sql)
             If ds.Tables(0).Rows.Count > 0 Then
-                MsgBox("该村民组已经存在！", 64, "提示")
+                MsgBox("该村民组已经存在！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_ZU.Focus()
                 Exit Sub
             End If
@@ -173,7 +173,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             sql = "insert into zdwh (dlb,jtlx) values ('村民组','" & Replace(Trim(Me.GYLXBMX_ZU.EditValue), "'", "''") & "')"
             ' Success is reported only when exeole returns True. A False result shows no message.
             If db.exeole(sql) = True Then
-                MsgBox("村民组保存成功！", 64, "提示")
+                MsgBox("村民组保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
             ex.ToString()
@@ -190,7 +190,7 @@ Partial Public Class UCInputXiaoBanDaiMa
     Private Sub BtnAzzcAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAzzcAdd.Click
         Try
             If Trim(Me.GYLXBMX_SZJG.EditValue) = "" Then
-                MsgBox("请输入要保存的树种组成！", 64, "提示")
+                MsgBox("请输入要保存的树种组成！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_SZJG.Focus()
                 Exit Sub
             End If
@@ -202,14 +202,14 @@ Partial Public Class UCInputXiaoBanDaiMa
             Dim sql As String = "select * from zdwh where dlb='树种组成' and jtlx='" & Replace(Trim(Me.GYLXBMX_SZJG.EditValue), "'", "''") & "'"
             ds = db.getds(sql)
             If ds.Tables(0).Rows.Count > 0 Then
-                MsgBox("该树种组成数据已经存在！", 64, "提示")
+                MsgBox("该树种组成数据已经存在！", MsgBoxStyle.Information, "提示")
                 Me.GYLXBMX_SZJG.Focus()
                 Exit Sub
             End If
             sql = ""
             sql = "insert into zdwh (dlb,jtlx) values ('树种组成','" & Replace(Trim(Me.GYLXBMX_SZJG.EditValue), "'", "''") & "')"
             If db.exeole(sql) = True Then
-                MsgBox("树种组成保存成功！", 64, "提示")
+                MsgBox("树种组成保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
             ex.ToString()
