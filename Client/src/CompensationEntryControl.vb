@@ -141,10 +141,10 @@ Public Class CompensationEntryControl
             TableInfoStruct(0).KeyControlValues(1) = "NHBCZJ_nhid"
             TableInfoStruct(0).KeyControlValues(2) = "NHBCZJ_nf"
             Dim i As Integer
-            ' This splits a list entry of the form "name(id)" at its first "(". For "abc(12)", i =
+            ' This splits a list entry of the form "name(id)" at its last "(". For "abc(12)", i =
             ' 4, so the name is Substring(0, 3) = "abc" and the id is Substring(4, 7 - 4 - 1) =
             ' "12", dropping the closing ")".
-            For i = 1 To Len(sID)
+            For i = Len(sID) To 1 Step -1
                 If Mid(sID, i, 1) = "(" Then Exit For
             Next
             Me.OwnerNameComboBox.Text = sID.Substring(0, i - 1)
@@ -433,10 +433,10 @@ Public Class CompensationEntryControl
                     TableInfoStruct(0).KeyControlValues(0) = "NHBCZJ_nhid"
                     CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(FieldsRuleInfo, TableInfoStruct, enumBuildType.enumUpdate)
                     MsgBox("数据修改成功！", MsgBoxStyle.Information, "提示 ")
+                    AddListToListBox()
                     TextToNull()
                     CType(Me.ParentForm, FormGYLInputMain).btnnhbc_Click(Nothing, Nothing)
 
-                    AddListToListBox()
                     IFQueryUpdata = True
 
                 Else
@@ -695,7 +695,7 @@ Public Class CompensationEntryControl
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message.ToString)
         End Try
     End Sub
 
