@@ -28,19 +28,17 @@ Public Class FixedPointMonitorEditForm
         Return CInt(strDu) + JWD / 60
     End Function
     ''' <summary>
-    ''' Splits a decimal value into "degrees,minutes,seconds". Degrees and minutes are truncated
-    ''' with Int, but seconds are rounded with CInt and not carried, so the seconds part can read
-    ''' 60. Example: 120.51 gives "120,30,36". The caller takes the text of an editor, so empty text
-    ''' fails the conversion to Single.
+    ''' Splits a decimal value into "degrees,minutes,seconds". The total seconds are rounded by
+    ''' CInt first, so minutes and degrees carry and the seconds part never reads 60. Example:
+    ''' 120.51 gives 433836 seconds, which is "120,30,36". The caller takes the text of an editor,
+    ''' so empty text fails the conversion to Single.
     ''' </summary>
     Private Function JWDFromNumber2Str(ByVal JWD As Single) As String
         Dim JWDStr As String
-        Dim tmp As Single
-        JWDStr = Int(JWD) & ","
-        tmp = (JWD - Int(JWD)) * 60
-        ' CInt rounds (half to even), which absorbs Single error. For example, 30.599998 minutes
-        ' still gives 36 seconds rather than 35.
-        JWDStr = JWDStr & Int(tmp) & "," & CInt((tmp - Int(tmp)) * 60)
+        Dim iMiao As Integer = CInt(CDbl(JWD) * 3600)
+        Dim iDu As Integer = CInt(Int(iMiao / 3600))
+        iMiao = iMiao - iDu * 3600
+        JWDStr = iDu & "," & iMiao \ 60 & "," & iMiao Mod 60
         Return JWDStr
     End Function
 
@@ -168,6 +166,8 @@ Public Class FixedPointMonitorEditForm
         ' row that was loaded.
         TableInfo(0).KeyFieldNames = New String() {"CUN", "NF", "BIANHAO"}
         TableInfo(0).KeyControlValues = New String() {"DDJCSJ_CUN", "DDJCSJ_NF", "DDJCSJ_BIANHAO"}
+        Me.AuxLatLongEdit2.EditValue = JWDFromStr2Number(Me.TextEditDongDu.Text, Me.TextEditDongFen.Text, Me.TextEditDongMiao.Text)
+        Me.AuxLatLongEdit.EditValue = JWDFromStr2Number(Me.TextEditBeiDu.Text, Me.TextEditBeiFen.Text, Me.TextEditBeiMiao.Text)
         Me.CreateSQLBuilderBycontrols(mXmlInfo, TableInfo, enumBuildType.enumUpdate)
 
         MsgBox("数据修改成功！", MsgBoxStyle.Information, "提示 ")
