@@ -155,7 +155,8 @@ Partial Class ForestProtectionEditForm
         Me.BenefitForestArea.EditValue = ""
         Me.BenefitForestArea.Location = New System.Drawing.Point(272, 56)
         Me.BenefitForestArea.Name = "BHGLQK_BZZMJ"
-        Me.BenefitForestArea.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.BenefitForestArea.Properties.Mask.EditMask = "n"
+        Me.BenefitForestArea.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.BenefitForestArea.Size = New System.Drawing.Size(92, 23)
         Me.BenefitForestArea.TabIndex = 417
         '
@@ -268,7 +269,8 @@ Partial Class ForestProtectionEditForm
         Me.DisasterArea.EditValue = ""
         Me.DisasterArea.Location = New System.Drawing.Point(80, 88)
         Me.DisasterArea.Name = "BHGLQK_ZHMJ"
-        Me.DisasterArea.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.DisasterArea.Properties.Mask.EditMask = "n"
+        Me.DisasterArea.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.DisasterArea.Size = New System.Drawing.Size(91, 23)
         Me.DisasterArea.TabIndex = 404
         '
@@ -277,7 +279,8 @@ Partial Class ForestProtectionEditForm
         Me.ChangeArea.EditValue = ""
         Me.ChangeArea.Location = New System.Drawing.Point(472, 88)
         Me.ChangeArea.Name = "BHGLQK_BGMJ"
-        Me.ChangeArea.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.ChangeArea.Properties.Mask.EditMask = "n"
+        Me.ChangeArea.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.ChangeArea.Size = New System.Drawing.Size(91, 23)
         Me.ChangeArea.TabIndex = 406
         '
