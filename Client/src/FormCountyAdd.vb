@@ -23,6 +23,7 @@ Public Class FormCountyAdd
             dsTemp = oDb.getds(StrSql)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         LookUpEditSheng.Properties.DataSource = dsTemp.Tables(0)
         LookUpEditSheng.Properties.DisplayMember = "DISTNAME"
@@ -42,7 +43,7 @@ Public Class FormCountyAdd
         Dim dsTemp As New DataSet
         ' A code ending in "00" is the province or city row that the LIKE pattern also returned,
         ' not a county. For example, 110100 is rejected and 110101 is accepted.
-        If CType(LookUpEditXian.EditValue, String).Substring(4) = "00" Then
+        If String.IsNullOrEmpty(Convert.ToString(LookUpEditXian.EditValue)) OrElse CType(LookUpEditXian.EditValue, String).Substring(4) = "00" Then
             MsgBox("请选择具体县名称！", vbOKOnly + vbInformation, "提示")
             SimpleButtonOK.Enabled = False
         Else
@@ -60,7 +61,6 @@ Public Class FormCountyAdd
     Private Sub SimpleButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonCancel.Click
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
-        End
     End Sub
     '根据行政区划码集合得到查询行政区划码的where 子句字符串
     Private Function GetDistAndNextWhereClause(ByVal DistCodeCollection As Collection) As String
@@ -68,7 +68,7 @@ Public Class FormCountyAdd
         Dim DistWhereStr As String
         Dim TempStr As String
         For i = 1 To DistCodeCollection.Count
-            TempStr = DistCodeCollection(i)
+            TempStr = Convert.ToString(DistCodeCollection(i))
             If TempStr.Length = 6 Then
                 If TempStr.Substring(2) = "0000" Then '本行政区划码是省或直辖市
                     ' Province 110000 gives "11__00", which matches its cities and 110000 itself.
@@ -90,9 +90,10 @@ Public Class FormCountyAdd
                 End If
             End If
         Next
-        ' Strips the leading " or" or " Or" (three characters) from the first term. At least one
-        ' code of length 6 or 9 must be passed, or there is no term to strip. "order by" is
+        ' Strips the leading " or" or " Or" (three characters) from the first term. With no
+        ' code of length 6 or 9, a term that matches no row is used. "order by" is
         ' appended, so the result must end the SQL.
+        If String.IsNullOrEmpty(DistWhereStr) Then DistWhereStr = " or 1 = 0 "
         DistWhereStr = "(" & DistWhereStr.Substring(3) & ") order by distcode"
         GetDistAndNextWhereClause = DistWhereStr
     End Function
@@ -171,5 +172,6 @@ Public Class FormCountyAdd
             Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
+        aFrm.Dispose()
     End Sub
 End Class
