@@ -291,7 +291,7 @@ Public Class FormDataEdit
             oBuilder.OrderByFields = tTableInfoColl(j).OrderByFields
             oBuilder.OrderByType = tTableInfoColl(j).OrderByType
             oBuilder.KeyFieldNames = tTableInfoColl(j).KeyFieldNames
-            oBuilder.KeyControlValues = tTableInfoColl(j).KeyControlValues
+            oBuilder.KeyControlValues = tTableInfoColl(j).KeyControlValues.Clone()
             ' Each key entry starts as a control name. It is replaced by that control's value,
             ' formatted for SQL by the field type from the XML.
             For k = 0 To oBuilder.KeyControlValues.Length - 1
