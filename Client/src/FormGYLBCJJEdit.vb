@@ -125,6 +125,7 @@ Partial Public Class FormGYLBCJJEdit
         Dim list As New FormGYLNHBCList
 
         list.ShowDialog()
+        list.Dispose()
     End Sub
 
 End Class
