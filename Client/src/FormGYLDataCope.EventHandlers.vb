@@ -121,6 +121,7 @@ Partial Public Class FormGYLDataCope
         ' Opens modally, so this form waits until the list window is closed.
         Dim frm As New FormGYLXBList
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub GYLXBMX_NHBCZJLR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FarmerCompensationEntryButton.Click
@@ -137,6 +138,7 @@ Partial Public Class FormGYLDataCope
     Private Sub btnlist_nh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlist_nh.Click
         Dim frm As New FormGYLNHBCList
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub btnsave_nh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave_nh.Click
@@ -157,6 +159,7 @@ Partial Public Class FormGYLDataCope
     Private Sub btnlist_hly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlist_hly.Click
         Dim frm As New FormGYLHLYJFList
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub btnsave_hly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave_hly.Click
@@ -177,6 +180,7 @@ Partial Public Class FormGYLDataCope
     Private Sub btnlist_fubz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlist_fubz.Click
         Dim frm As New FormGYLFYBZList
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub btnsave_fybz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave_fybz.Click
@@ -197,6 +201,7 @@ Partial Public Class FormGYLDataCope
     Private Sub btnlist_gggl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlist_gggl.Click
         Dim frm As New FormGYLGGGLZCList
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub btnsave_gggl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave_gggl.Click
