@@ -155,14 +155,16 @@ Public Class FormGYLEdit
         ReDim aTableInfo(0)
         Dim i As Integer = 0
         aTableInfo(i).TableName = "GYLXBMX"
-        ReDim aTableInfo(i).KeyFieldNames(2)
-        ReDim aTableInfo(i).KeyControlValues(2)
+        ReDim aTableInfo(i).KeyFieldNames(3)
+        ReDim aTableInfo(i).KeyControlValues(3)
         aTableInfo(i).KeyFieldNames(0) = "CUN"
         aTableInfo(i).KeyFieldNames(1) = "LB"
         aTableInfo(i).KeyFieldNames(2) = "XB"
+        aTableInfo(i).KeyFieldNames(3) = "NF"
         aTableInfo(i).KeyControlValues(0) = "GYLXBMX_CUN"
         aTableInfo(i).KeyControlValues(1) = "GYLXBMX_LB"
         aTableInfo(i).KeyControlValues(2) = "GYLXBMX_XB"
+        aTableInfo(i).KeyControlValues(3) = "GYLXBMX_NF"
         CreateSQLBuilderBycontrols(sxml, aTableInfo, enumBuildType.enumUpdate)
         MsgBox("数据修改成功！", vbOKOnly + vbInformation, "提示 ")
 
@@ -187,6 +189,7 @@ Public Class FormGYLEdit
         Dim newFrm As New FormXBIMG
         newFrm.Tag = Me.GYLXBMX_CUN.EditValue & Me.GYLXBMX_LB.EditValue & Me.GYLXBMX_XB.EditValue & ".jpg"
         newFrm.ShowDialog()
+        newFrm.Dispose()
     End Sub
 
     Private Sub GYLXBMX_QSZMC_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GYLXBMX_QSZMC.GotFocus
