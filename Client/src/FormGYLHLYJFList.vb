@@ -63,6 +63,7 @@ Public Class FormGYLHLYJFList
         frm.Text = "护林员经费修改"
         ' ShowDialog blocks this list until the entry form closes.
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub SButton_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SButton_Delete.Click
