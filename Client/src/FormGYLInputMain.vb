@@ -35,6 +35,7 @@ Public Class FormGYLInputMain
         '窗口数加1个
         FormOpenNumber = FormOpenNumber + 1
         qwFormOpenNumber += 1
+        AddHandler PanelList.ControlRemoved, AddressOf PanelList_ControlRemoved
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
@@ -269,6 +270,10 @@ Public Class FormGYLInputMain
     Private Sub FormGYLInputMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         qwFormOpenNumber = qwFormOpenNumber - 1
         FormOpenNumber = FormOpenNumber - 1
+    End Sub
+
+    Private Sub PanelList_ControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs)
+        e.Control.Dispose()
     End Sub
 
     Private Sub GYLXBMX_CUN_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VillageLookUp.EditValueChanged
