@@ -22,6 +22,11 @@ Public Class FormGYLNHBCList
         vColl.Add(UnitLookUp.EditValue)
         sql = "Select DISTNAME,DISTCODE From TS_DISTRICT where " + Quanevo.MIS.StringOperator.StringOperator.GetDistAndNextWhereClause(vColl)
         ds = gDataOperator.GetDS(sql)
+        RemoveHandler TownshipLookUp.EditValueChanged, AddressOf TownshipLookUp_EditValueChanged
+        TownshipLookUp.EditValue = Nothing
+        AddHandler TownshipLookUp.EditValueChanged, AddressOf TownshipLookUp_EditValueChanged
+        VillageLookUp.EditValue = Nothing
+        VillageLookUp.Properties.DataSource = Nothing
         TownshipLookUp.Properties.DataSource = ds.Tables(0)
         TownshipLookUp.Properties.DisplayMember = "DISTNAME"
         ' ValueMember is DISTCODE, so EditValue holds the code rather than the shown name, and
@@ -57,6 +62,7 @@ Public Class FormGYLNHBCList
         frm.Tag = "Updata"
         frm.Text = "农户补偿资金修改"
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 
