@@ -315,7 +315,7 @@ Partial Public Class FormGYLXBList
         'BandedGridColumn6
         '
         Me.BandedGridColumn6.Caption = "小班类型"
-        Me.BandedGridColumn6.FieldName = "DJXBH "
+        Me.BandedGridColumn6.FieldName = "DJXBH"
         Me.BandedGridColumn6.Name = "BandedGridColumn6"
         Me.BandedGridColumn6.Visible = True
         Me.BandedGridColumn6.Width = 55
@@ -323,14 +323,14 @@ Partial Public Class FormGYLXBList
         'BandedGridColumn7
         '
         Me.BandedGridColumn7.Caption = "小班面积"
-        Me.BandedGridColumn7.FieldName = "XBMJ "
+        Me.BandedGridColumn7.FieldName = "XBMJ"
         Me.BandedGridColumn7.Name = "BandedGridColumn7"
         Me.BandedGridColumn7.Visible = True
         '
         'BandedGridColumn8
         '
         Me.BandedGridColumn8.Caption = "林权证号"
-        Me.BandedGridColumn8.FieldName = "LQZH "
+        Me.BandedGridColumn8.FieldName = "LQZH"
         Me.BandedGridColumn8.Name = "BandedGridColumn8"
         Me.BandedGridColumn8.Visible = True
         Me.BandedGridColumn8.Width = 84
@@ -338,7 +338,7 @@ Partial Public Class FormGYLXBList
         'BandedGridColumn9
         '
         Me.BandedGridColumn9.Caption = "林种"
-        Me.BandedGridColumn9.FieldName = "LZ "
+        Me.BandedGridColumn9.FieldName = "LZ"
         Me.BandedGridColumn9.Name = "BandedGridColumn9"
         Me.BandedGridColumn9.Visible = True
         Me.BandedGridColumn9.Width = 74
