@@ -38,6 +38,11 @@ Partial Public Class FormGYLXBList
         ' the same way.
         SQL = "Select DISTNAME,DISTCODE From TS_DISTRICT where " & gDataOperator.SQLFunction.GetDistAndNextWhereClause(SearchParams)
         ds = gDataOperator.GetDS(SQL)
+        RemoveHandler GYLXBMX_XIANG.EditValueChanged, AddressOf GYLXBMX_XIANG_EditValueChanged
+        GYLXBMX_XIANG.EditValue = Nothing
+        AddHandler GYLXBMX_XIANG.EditValueChanged, AddressOf GYLXBMX_XIANG_EditValueChanged
+        GYLXBMX_CUN.EditValue = Nothing
+        GYLXBMX_CUN.Properties.DataSource = Nothing
         GYLXBMX_XIANG.Properties.DataSource = ds.Tables(0)
         GYLXBMX_XIANG.Properties.DisplayMember = "DISTNAME"
         GYLXBMX_XIANG.Properties.ValueMember = "DISTCODE"
@@ -104,6 +109,7 @@ Partial Public Class FormGYLXBList
         Dim FmGYLXBXGX As FormGYLEdit = New FormGYLEdit
         FmGYLXBXGX.Tag = "Updata"
         FmGYLXBXGX.ShowDialog()
+        FmGYLXBXGX.Dispose()
 
     End Sub
 
