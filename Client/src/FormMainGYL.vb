@@ -15,6 +15,9 @@ Public Class FormMainGYL
         luru.Dock = DockStyle.Fill
         luru.Visible = True
         ' Each click builds a fresh entry screen, replacing whatever the main area showed.
+        For i As Integer = Me.PanelMain.Controls.Count - 1 To 0 Step -1
+            Me.PanelMain.Controls(i).Dispose()
+        Next
         Me.PanelMain.Controls.Clear()
         Me.PanelMain.Controls.Add(luru)
     End Sub
