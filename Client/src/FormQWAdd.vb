@@ -110,7 +110,7 @@ Public Class FormQWAdd
                     Exit Sub
                 End If
 
-                strSql = "update STQW set stqwmc='" & SqlText(TextEditQWMC.EditValue) & "',qwms='" & SqlText(TextBoxFW.Text) & "' where stqwmcid='" & SqlText(arr(2)) & "'"
+                strSql = "update STQW set stqwmc='" & SqlText(TextEditQWMC.EditValue) & "',qwms='0' where stqwmcid='" & SqlText(arr(2)) & "'"
                 db.exeole(strSql)
 
                 ' Detail rows are found by the old name and the category name, so strOldQW must be
