@@ -230,6 +230,7 @@ Partial Public Class FormSysMange
                 Threading.Thread.Sleep(500)
                 RefreshOrgTree()
             End If
+            frm.Dispose()
         End If
         TextEditYear.Text = GetConfigYear()
         ' Records the year whose database the figures below are read from.
@@ -307,6 +308,8 @@ Partial Public Class FormSysMange
         '其他林地-苗圃
         cmdLdzmj.CommandText = "SELECT area FROM ldzmj WHERE kind = 'QT_MIAOPU'"
         TextEditQT_MIAOPU.Text = cmdLdzmj.ExecuteScalar()
+        cmdLdzmj.Dispose()
+        ConnLdzmj.Dispose()
 
         ComboBoxEditCompress.EditValue = GetCompressLevel()
         TextEditUpdateUrl.Text = GetUpdataUrl()
@@ -354,6 +357,7 @@ Partial Public Class FormSysMange
                 End If
                 twOrg.Focus()
             End If
+            fr.Dispose()
 
         Else
             MsgBox("要添加单位请先关闭录入窗体和查询窗体！", MsgBoxStyle.Information, "提示")
