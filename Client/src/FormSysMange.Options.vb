@@ -52,7 +52,7 @@ Partial Public Class FormSysMange
             End If
 
         Catch ex As Exception
-            ex.ToString()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
