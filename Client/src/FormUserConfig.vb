@@ -30,7 +30,7 @@ Partial Public Class FormUserConfig
         Dim ds As New DataSet
         Dim pswmd5 As String
         Dim pswmd5new As String
-        pswmd5 = GetMD5Str((TagArray(0) & Trim(TextBoxPswOld.Text)).ToLower)
+        pswmd5 = GetMD5Str((TagArray(0) & TextBoxPswOld.Text).ToLower)
         '如果被编码的密码中含有中文,不同的字符集会出现不同的结果
         pswmd5new = GetMD5Str((TextBoxAcc.Text & TextBoxPsw.Text).ToLower)
         ds = gDataOperator.GetDS("SELECT user_password FROM t_user WHERE user_id = '" & S2D(TagArray(0)) & "'")
