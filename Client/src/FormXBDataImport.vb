@@ -71,6 +71,7 @@ Public Class FormXBDataImport
         Dim strSelectSQL As String = "SELECT * FROM gylxbmx"
         ' Only cells A1:AQ30 are read; anything outside that range is ignored.
         Dim strXBData As String = "SELECT * FROM [gylxbmx$A1:AQ30]"
+        Try
         oleDBConnSource.ConnectionString = DBAccessBase.ReadNodeValue("CONSTRING_OLEDB_GYL_XBDATA")
         oleDBConnSource.Open()
         dbConnXB.ConnectionString = DBAccessBase.ReadNodeValue("CONSTRING_OLEDB_GYL")
@@ -129,10 +130,10 @@ Public Class FormXBDataImport
                 ElseIf iResult = MsgBoxResult.No Then
                     Continue For
                 Else
-                    ' Leaving here skips Update, so rows queued so far are not saved.
+                    ' Leaving here still runs Update, so rows queued so far are saved.
                     oleDBConnSource.Close()
                     dbConnXB.Close()
-                    Exit Sub
+                    Exit For
                 End If
             End If
         Next
@@ -142,8 +143,10 @@ Public Class FormXBDataImport
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        oleDBConnSource.Close()
-        dbConnXB.Close()
+        Finally
+            oleDBConnSource.Close()
+            dbConnXB.Close()
+        End Try
     End Sub
 
     Private Sub SimpleButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonCancel.Click
