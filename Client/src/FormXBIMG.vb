@@ -72,8 +72,6 @@ Public Class FormXBIMG
                 MsgBox("请选择要替换的小班图！", MsgBoxStyle.Information, "提示")
                 Exit Sub
             End If
-            Dim FileName As String
-
             Dim CurrentPath As String = System.IO.Directory.GetCurrentDirectory
             Dim filePath As String
             filePath = CurrentPath.Substring(0, InStrRev(CurrentPath, IO.Path.DirectorySeparatorChar))
@@ -83,18 +81,8 @@ Public Class FormXBIMG
             System.IO.Directory.CreateDirectory(filePath & "\data\image\" & GetConfigYear())
 
 
-            Dim i As Integer
-            For i = 1 To Len(Me.Tag)
-                FileName = Mid(Me.Tag, i, 1)
-                If FileName = "." Then Exit For
-            Next
-
-            ' Base name before the first dot of Me.Tag: "A01.jpg" gives "A01". With no dot, i ends
-            ' at Len + 1 and the whole tag is kept.
-            FileName = Mid(Me.Tag, 1, i - 1)
-
-            ' The extension, dot included, comes from the picked file: "new.JPG" gives ".JPG".
-            Dim DestFileName As String = filePath & "\data\image\" & GetConfigYear() & "\" & FileName & NewFileName.Substring(InStrRev(NewFileName, ".") - 1)
+            ' The picked file is stored under the full name held in Me.Tag, extension included.
+            Dim DestFileName As String = filePath & "\data\image\" & GetConfigYear() & "\" & Me.Tag
             System.IO.File.Copy(NewFileName, DestFileName, True)
 
             System.IO.Directory.SetCurrentDirectory(CurrentPath)
