@@ -61,8 +61,10 @@ Public Class FormDataCombin
         Dim drNew As DataRow    '新的DataRow
         Dim dtOld As DataTable  '合并后目标数据库中的表
         Dim oConnectDB As DBAccessOledb
+        Dim formDataCover As FormDataCover = Nothing
 
 
+        Try
         '打开数据库
         oConnCombine.ConnectionString = "Data Source='..\data\GYL_Combine.mdb';Provider='Microsoft.Jet.OLEDB.4.0'"
         oConnCombine.Open()
@@ -80,7 +82,7 @@ Public Class FormDataCombin
         dsDB = New DataSet
         oConnectDB = New DBAccessOledb(oConnCombine)
         dtOld = New DataTable
-        Dim formDataCover As New FormDataCover
+        formDataCover = New FormDataCover
         Dim dlgRes As DialogResult
 
         '开始数据库的导入
@@ -179,6 +181,11 @@ Public Class FormDataCombin
             Exit Sub
 
         End If
+        Finally
+            oConnCombine.Close()
+            oConnOld.Close()
+            If formDataCover IsNot Nothing Then formDataCover.Dispose()
+        End Try
 
     End Sub
 
@@ -221,7 +228,7 @@ Public Class FormDataCover
         Me.DialogResult = DialogResult.Cancel
     End Sub
 
-    Private Sub FormDataCover_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormDataCover_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, MyBase.VisibleChanged
         Label1.Text = CStr(Me.Tag)
     End Sub
 End Class
