@@ -254,22 +254,24 @@ Partial Public Class LandDetailInputControl
                     End If
 
                     ' The update uses the data-dictionary rules of table GYLXBMX. The row is
-                    ' located by CUN, LB and XB, read from the controls named alongside.
+                    ' located by CUN, LB, XB and NF, read from the controls named alongside.
                     strsql11 = ""
                     strsql11 = "select * from ts_datadictionary where tablecode in ('GYLXBMX')"
                     Dim XmlString11 As String = CType(Me.ParentForm, FormDataEdit).GetFiledsRuleInfoXML(strsql11)
                     Dim tables11(0) As tTableInfo
                     tables11(0).TableName = "GYLXBMX"
-                    tables11(0).KeyFieldNames = New String(2) {}
+                    tables11(0).KeyFieldNames = New String(3) {}
                     tables11(0).KeyFieldNames(0) = "CUN"
                     tables11(0).KeyFieldNames(1) = "LB"
                     tables11(0).KeyFieldNames(2) = "XB"
-                    tables11(0).KeyControlValues = New String(2) {}
+                    tables11(0).KeyFieldNames(3) = "NF"
+                    tables11(0).KeyControlValues = New String(3) {}
                     tables11(0).KeyControlValues(0) = "GYLXBMX_CUN"
                     tables11(0).KeyControlValues(1) = "GYLXBMX_LB"
                     tables11(0).KeyControlValues(2) = "GYLXBMX_XB"
+                    tables11(0).KeyControlValues(3) = "GYLXBMX_NF"
                     ' enumUpdate writes to the existing row. The key controls must still hold the
-                    ' loaded CUN, LB and XB values, or another row or none is matched.
+                    ' loaded CUN, LB, XB and NF values, or another row or none is matched.
                     CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(XmlString11, tables11, enumBuildType.enumUpdate)
 
                     ' The image upload runs only after the record statement has returned without
@@ -293,14 +295,16 @@ Partial Public Class LandDetailInputControl
                     Dim XmlString11 As String = CType(Me.ParentForm, FormDataEdit).GetFiledsRuleInfoXML(strsql11)
                     Dim tables11(0) As tTableInfo
                     tables11(0).TableName = "GYLXBMX"
-                    tables11(0).KeyFieldNames = New String(2) {}
+                    tables11(0).KeyFieldNames = New String(3) {}
                     tables11(0).KeyFieldNames(0) = "CUN"
                     tables11(0).KeyFieldNames(1) = "LB"
                     tables11(0).KeyFieldNames(2) = "XB"
-                    tables11(0).KeyControlValues = New String(2) {}
+                    tables11(0).KeyFieldNames(3) = "NF"
+                    tables11(0).KeyControlValues = New String(3) {}
                     tables11(0).KeyControlValues(0) = "GYLXBMX_CUN"
                     tables11(0).KeyControlValues(1) = "GYLXBMX_LB"
                     tables11(0).KeyControlValues(2) = "GYLXBMX_XB"
+                    tables11(0).KeyControlValues(3) = "GYLXBMX_NF"
                     CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(XmlString11, tables11, enumBuildType.enumUpdate)
 
                     UploadXBImgFile()
@@ -544,16 +548,18 @@ Partial Public Class LandDetailInputControl
                         Dim XmlString11 As String = CType(Me.ParentForm, FormDataEdit).GetFiledsRuleInfoXML(strsql11)
                         Dim tables11(0) As tTableInfo
                         tables11(0).TableName = "GYLXBMX"
-                        tables11(0).KeyFieldNames = New String(2) {}
+                        tables11(0).KeyFieldNames = New String(3) {}
                         tables11(0).KeyFieldNames(0) = "CUN"
                         tables11(0).KeyFieldNames(1) = "LB"
                         tables11(0).KeyFieldNames(2) = "XB"
-                        tables11(0).KeyControlValues = New String(2) {}
+                        tables11(0).KeyFieldNames(3) = "NF"
+                        tables11(0).KeyControlValues = New String(3) {}
                         tables11(0).KeyControlValues(0) = "GYLXBMX_CUN"
                         tables11(0).KeyControlValues(1) = "GYLXBMX_LB"
                         tables11(0).KeyControlValues(2) = "GYLXBMX_XB"
-                        ' enumUpdate writes to the existing row located by CUN, LB and XB from the
-                        ' key controls.
+                        tables11(0).KeyControlValues(3) = "GYLXBMX_NF"
+                        ' enumUpdate writes to the existing row located by CUN, LB, XB and NF from
+                        ' the key controls.
                         CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(XmlString11, tables11, enumBuildType.enumUpdate)
 
                         UploadXBImgFile()
@@ -573,14 +579,16 @@ Partial Public Class LandDetailInputControl
                         Dim XmlString11 As String = CType(Me.ParentForm, FormDataEdit).GetFiledsRuleInfoXML(strsql11)
                         Dim tables11(0) As tTableInfo
                         tables11(0).TableName = "GYLXBMX"
-                        tables11(0).KeyFieldNames = New String(2) {}
+                        tables11(0).KeyFieldNames = New String(3) {}
                         tables11(0).KeyFieldNames(0) = "CUN"
                         tables11(0).KeyFieldNames(1) = "LB"
                         tables11(0).KeyFieldNames(2) = "XB"
-                        tables11(0).KeyControlValues = New String(2) {}
+                        tables11(0).KeyFieldNames(3) = "NF"
+                        tables11(0).KeyControlValues = New String(3) {}
                         tables11(0).KeyControlValues(0) = "GYLXBMX_CUN"
                         tables11(0).KeyControlValues(1) = "GYLXBMX_LB"
                         tables11(0).KeyControlValues(2) = "GYLXBMX_XB"
+                        tables11(0).KeyControlValues(3) = "GYLXBMX_NF"
                         CType(Me.ParentForm, FormDataEdit).CreateSQLBuilderBycontrols(XmlString11, tables11, enumBuildType.enumUpdate)
 
                         UploadXBImgFile()
@@ -743,9 +751,8 @@ Partial Public Class LandDetailInputControl
                         Exit Sub
                     End If
 
-                    ' This lookup is limited to the entered year, but the delete below has no year
-                    ' condition. It removes this owner's allocations for this village and grade in
-                    ' every year.
+                    ' This lookup is limited to the entered year, and so is the delete below. It
+                    ' removes this owner's allocations for this village and grade in that year.
                     strsql11 = "select * from NHBCZJ where cun='" & S2D(CType(CType(Me.ParentForm, FormGYLInputMain).VillageLookUp.EditValue, System.String)) & "' and nf=" & Val(CType(Me.ParentForm, FormGYLInputMain).YearTextEdit.EditValue & "") & " and nhxm='" & S2D(CType(OwnershipCertificateEdit.EditValue, System.String)) & "' and gljb='" & S2D(CType(ProtectionGradeLookup.EditValue, System.String)) & "'"
                     da1 = gDataOperator.GetDS(strsql11)
                     If da1.Tables(0).Rows.Count > 0 Then
@@ -756,9 +763,9 @@ Partial Public Class LandDetailInputControl
                             Exit Sub
                         End If
 
-                        ' This delete covers the new owner only and, unlike the lookup, ignores
-                        ' the year.
-                        strsql11 = "delete * from NHBCZJ where nhxm='" & S2D(CType(OwnershipCertificateEdit.EditValue, System.String)) & "' and cun='" & S2D(CType(CType(Me.ParentForm, FormGYLInputMain).VillageLookUp.EditValue, System.String)) & "' and gljb='" & S2D(CType(ProtectionGradeLookup.EditValue, System.String)) & "'"
+                        ' This delete covers the new owner only and, like the lookup, is limited
+                        ' to the entered year.
+                        strsql11 = "delete * from NHBCZJ where nhxm='" & S2D(CType(OwnershipCertificateEdit.EditValue, System.String)) & "' and cun='" & S2D(CType(CType(Me.ParentForm, FormGYLInputMain).VillageLookUp.EditValue, System.String)) & "' and nf=" & Val(CType(Me.ParentForm, FormGYLInputMain).YearTextEdit.EditValue & "") & " and gljb='" & S2D(CType(ProtectionGradeLookup.EditValue, System.String)) & "'"
                         dbc1.exeole(strsql11)
 
                     End If
