@@ -105,7 +105,7 @@ Partial Public Class LandDetailInputControl
             End If
             ' The volume check runs only when an age group has been chosen, because it compares
             ' the age group with 2 as a number.
-            If Not GYLXBMX_MMXJ.EditValue Is Nothing And Not ItemCategoryLookup.EditValue Is Nothing And Not HouseholdUnitLookup.EditValue = "" Then
+            If Not ItemCategoryLookup.EditValue Is Nothing And Not HouseholdUnitLookup.EditValue = "" Then
                 ' Volume per mu is required only for age group 2 or higher.
                 If GYLXBMX_MMXJ.EditValue = "" And (ItemCategoryLookup.EditValue <= 118 Or (ItemCategoryLookup.EditValue >= 126 And ItemCategoryLookup.EditValue <= 129)) And HouseholdUnitLookup.EditValue >= 2 Then
                     MsgBox("乔木林中龄林以上必填每亩蓄积！", MsgBoxStyle.Information, "提示")
