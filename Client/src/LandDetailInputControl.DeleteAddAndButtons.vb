@@ -18,7 +18,7 @@ Partial Public Class LandDetailInputControl
     ''' <summary>
     ''' Deletes the current sub-compartment, choosing one of four branches by whether compensation
     ''' rows (NHBCZJ) and ranger rows (HLYghXBH) exist. Dependent rows are deleted before the
-    ''' GYLXBMX row. Any exception is swallowed, and deletes already run stay done.
+    ''' GYLXBMX row. Any exception is shown in a message, and deletes already run stay done.
     ''' </summary>
     Public Overrides Sub DelData()
         Try
@@ -42,15 +42,15 @@ Partial Public Class LandDetailInputControl
                 Else
                     sqlstr = "delete * from NHBCZJ where nhxm='" & SqlText(CType(ParentForm, FormGYLInputMain).UnitNameLookUp.Tag) & "' and cun='" & SqlText(CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue) & "'"
                     cmd.exeole(sqlstr)
-                    ' For each ranger found, this removes all of that ranger's HLYghXBH rows, not
-                    ' just this key, plus that ranger's HLYJF rows in this village.
+                    ' For each ranger found, this removes that ranger's HLYghXBH row for this key,
+                    ' and that ranger's HLYJF rows in this village only when no HLYghXBH rows remain.
                     For i As Integer = 0 To hlyds.Tables(0).Rows.Count - 1
                         ' A null hlyid makes CInt throw, and the outer Catch then ends the method
                         ' part-way through the deletes.
                         Dim hlyid As Integer = CInt(hlyds.Tables(0).Rows(i)("hlyid"))
-                        sqlstr = "delete * from HLYghXBH where hlyid=" & hlyid & ""
+                        sqlstr = "delete * from HLYghXBH where hlyid=" & hlyid & " and ghxbh='" & SqlText(ghxbh) & "'"
                         cmd.exeole(sqlstr)
-                        sqlstr = "delete * from HLYJF where hlyid=" & hlyid & " and cun='" & SqlText(CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue) & "'"
+                        sqlstr = "delete * from HLYJF where hlyid=" & hlyid & " and cun='" & SqlText(CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue) & "' and hlyid not in (select hlyid from HLYghXBH)"
                         cmd.exeole(sqlstr)
                     Next
                     ' Only the row for the year in YearTextEdit is deleted. Val turns non-numeric
@@ -87,9 +87,9 @@ Partial Public Class LandDetailInputControl
                 Else
                     For i As Integer = 0 To hlyds.Tables(0).Rows.Count - 1
                         Dim hlyid As Integer = CInt(hlyds.Tables(0).Rows(i)("hlyid"))
-                        sqlstr = "delete * from HLYghXBH where hlyid=" & hlyid & ""
+                        sqlstr = "delete * from HLYghXBH where hlyid=" & hlyid & " and ghxbh='" & SqlText(ghxbh) & "'"
                         cmd.exeole(sqlstr)
-                        sqlstr = "delete * from HLYJF where hlyid=" & hlyid & " and cun='" & SqlText(CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue) & "'"
+                        sqlstr = "delete * from HLYJF where hlyid=" & hlyid & " and cun='" & SqlText(CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue) & "' and hlyid not in (select hlyid from HLYghXBH)"
                         cmd.exeole(sqlstr)
                     Next
                     Dim sqlstrxiaoban As String = "delete * from GYLXBMX where cun='" & SqlText(CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue) & "' and lb='" & SqlText(GYLXBMX_LB.EditValue) & "' and xb='" & SqlText(GYLXBMX_XB.EditValue) & "' and nf=" & Val(SqlText(CType(ParentForm, FormGYLInputMain).YearTextEdit.EditValue)) & ""
@@ -115,7 +115,7 @@ Partial Public Class LandDetailInputControl
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示")
         End Try
     End Sub
 
@@ -142,6 +142,7 @@ Partial Public Class LandDetailInputControl
                 imgForm.Tag = CType(ParentForm, FormGYLInputMain).VillageLookUp.EditValue & GYLXBMX_LB.EditValue & GYLXBMX_XB.EditValue & ".jpg"
             End If
             imgForm.ShowDialog()
+            imgForm.Dispose()
         Catch ex As Exception
 
         End Try
@@ -256,7 +257,7 @@ Partial Public Class LandDetailInputControl
                 MsgBox("村民组保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
-            ex.ToString()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示")
         End Try
     End Sub
 
@@ -286,7 +287,7 @@ Partial Public Class LandDetailInputControl
                 MsgBox("树种组成保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
-            ex.ToString()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示")
         End Try
     End Sub
 
