@@ -210,7 +210,7 @@ Partial Class ProjectCostEditForm
         Me.ActualExpenseEdit.EditValue = ""
         Me.ActualExpenseEdit.Location = New System.Drawing.Point(416, 121)
         Me.ActualExpenseEdit.Name = "GGGLZCXM_sjzc"
-        Me.ActualExpenseEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.ActualExpenseEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.ActualExpenseEdit.Size = New System.Drawing.Size(67, 23)
         Me.ActualExpenseEdit.TabIndex = 65
         '
@@ -219,7 +219,7 @@ Partial Class ProjectCostEditForm
         Me.ActualInvestmentEdit.EditValue = ""
         Me.ActualInvestmentEdit.Location = New System.Drawing.Point(248, 121)
         Me.ActualInvestmentEdit.Name = "GGGLZCXM_sjtz"
-        Me.ActualInvestmentEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.ActualInvestmentEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.ActualInvestmentEdit.Size = New System.Drawing.Size(67, 23)
         Me.ActualInvestmentEdit.TabIndex = 64
         '
@@ -236,7 +236,7 @@ Partial Class ProjectCostEditForm
         Me.FundBudgetEdit.EditValue = ""
         Me.FundBudgetEdit.Location = New System.Drawing.Point(85, 121)
         Me.FundBudgetEdit.Name = "GGGLZCXM_zjys"
-        Me.FundBudgetEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.FundBudgetEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.FundBudgetEdit.Size = New System.Drawing.Size(67, 23)
         Me.FundBudgetEdit.TabIndex = 63
         '
