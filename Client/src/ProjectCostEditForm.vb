@@ -25,7 +25,7 @@ Public Class ProjectCostEditForm
         myDS = gDataOperator.GetDS(SqlString)
         ' Rows(0) throws if no record matches the four key values. Only "是" ticks the box; any
         ' other stored value clears it.
-        If myDS.Tables(0).Rows(0)(0) = "是" Then
+        If Convert.ToString(myDS.Tables(0).Rows(0)(0)) = "是" Then
             CompletedCheck.Checked = True
         Else
             CompletedCheck.Checked = False
