@@ -248,7 +248,7 @@ Partial Class ReplantingFundEditForm
         Me.AreaInput.EditValue = ""
         Me.AreaInput.Location = New System.Drawing.Point(293, 55)
         Me.AreaInput.Name = "FYBZJF_mj"
-        Me.AreaInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.AreaInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.AreaInput.Size = New System.Drawing.Size(77, 23)
         Me.AreaInput.TabIndex = 38
         '
@@ -265,7 +265,7 @@ Partial Class ReplantingFundEditForm
         Me.UnitPriceInput.EditValue = ""
         Me.UnitPriceInput.Location = New System.Drawing.Point(477, 55)
         Me.UnitPriceInput.Name = "FYBZJF_dj"
-        Me.UnitPriceInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.UnitPriceInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.UnitPriceInput.Size = New System.Drawing.Size(81, 23)
         Me.UnitPriceInput.TabIndex = 39
         '
@@ -274,7 +274,7 @@ Partial Class ReplantingFundEditForm
         Me.AllocatedAmountInput.EditValue = ""
         Me.AllocatedAmountInput.Location = New System.Drawing.Point(109, 119)
         Me.AllocatedAmountInput.Name = "FYBZJF_bfje"
-        Me.AllocatedAmountInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.AllocatedAmountInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.AllocatedAmountInput.Size = New System.Drawing.Size(86, 23)
         Me.AllocatedAmountInput.TabIndex = 41
         '
@@ -283,7 +283,7 @@ Partial Class ReplantingFundEditForm
         Me.PaidAmountInput.EditValue = ""
         Me.PaidAmountInput.Location = New System.Drawing.Point(477, 119)
         Me.PaidAmountInput.Name = "FYBZJF_sfje"
-        Me.PaidAmountInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.PaidAmountInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.PaidAmountInput.Size = New System.Drawing.Size(82, 23)
         Me.PaidAmountInput.TabIndex = 43
         '
@@ -292,7 +292,7 @@ Partial Class ReplantingFundEditForm
         Me.BudgetAmountInput.EditValue = ""
         Me.BudgetAmountInput.Location = New System.Drawing.Point(293, 119)
         Me.BudgetAmountInput.Name = "FYBZJF_ysje"
-        Me.BudgetAmountInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.BudgetAmountInput.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.BudgetAmountInput.Size = New System.Drawing.Size(77, 23)
         Me.BudgetAmountInput.TabIndex = 42
         '
