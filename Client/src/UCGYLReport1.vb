@@ -108,6 +108,8 @@ Public Class UCGYLReport1
                         iRow = 3
                     Case "9"
                         iRow = 4
+                    Case Else
+                        Continue For
                 End Select
                 Select Case DR.Item("DL")
                     Case "110"
@@ -122,6 +124,8 @@ Public Class UCGYLReport1
                         iCol = 6
                     Case "150"
                         iCol = 7
+                    Case Else
+                        Continue For
                 End Select
                 nODS.Tables(0).Rows(iRow).Item(iCol) = Convert.ToDouble(nODS.Tables(0).Rows(iRow).Item(iCol)) + DR.Item("MJ")
                 ' Each owner row's total in column 1 grows with every land class that matched.
@@ -147,6 +151,8 @@ Public Class UCGYLReport1
                         iRow = 3
                     Case "9"
                         iRow = 4
+                    Case Else
+                        Continue For
                 End Select
                 Select Case DR.Item("DL")
                     Case "110"
@@ -161,6 +167,8 @@ Public Class UCGYLReport1
                         iCol = 13
                     Case "150"
                         iCol = 14
+                    Case Else
+                        Continue For
                 End Select
                 nODS.Tables(0).Rows(iRow).Item(iCol) = Convert.ToDouble(nODS.Tables(0).Rows(iRow).Item(iCol)) + DR.Item("MJ")
                 nODS.Tables(0).Rows(iRow).Item(8) = Convert.ToDouble(nODS.Tables(0).Rows(iRow).Item(8)) + DR.Item("MJ")
