@@ -164,6 +164,8 @@ Public Class UCGYLReport2
         If oDS.Tables.Count > 0 Then
             oDSNull.Tables(0).NewRow()
             For Each oRow In oDS.Tables(0).Rows
+                ' A null ssfq counts as outside the 天保 zone, like any code other than "01".
+                If IsDBNull(oRow.Item("ssfq")) Then oRow.Item("ssfq") = ""
                 ' Picks the land-type column for this result row. The NFPP copy sits 7 further
                 ' right. For example DL "120" goes to index 5 (C3, 疏林地), and with ssfq "01" also
                 ' to index 12 (C10, 疏林地 in the 天保工程区内 band).
@@ -181,6 +183,7 @@ Public Class UCGYLReport2
                     Case "150"
                         iDLColumn = 9
                     Case Else
+                        Continue For
                 End Select
 
                 ' Every zone adds into its own heading row(s) and then, after this Select, into
