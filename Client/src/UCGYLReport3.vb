@@ -106,7 +106,7 @@ Public Class UCGYLReport3
                     End If
                 End If
                 ' Row 0 holds the grand total. Ownership codes "1", "2", "3" and "9" map to rows
-                ' 1..4.
+                ' 1..4. Any other code is counted in row 4 (其他).
                 Select Case drTmp("LMQS")
                     Case "1"
                         iBH = 1
@@ -116,11 +116,13 @@ Public Class UCGYLReport3
                         iBH = 3
                     Case "9"
                         iBH = 4
+                    Case Else
+                        iBH = 4
                 End Select
                 If ibhdj = 0 Then
                     MsgBox("存在保护等级为空的小班数据，这些小班的面积将不能被统计。")
                 Else
-                    If drTmp("ssfq") = "01" Then
+                    If Not drTmp("ssfq") Is DBNull.Value AndAlso drTmp("ssfq") = "01" Then
                         ' The level columns sit at indices 3..5, so adding 4 gives the zone
                         ' columns at 7..9. Only rows whose ssfq is "01" also count toward the
                         ' zone.
@@ -130,7 +132,7 @@ Public Class UCGYLReport3
                     dtEmptyTable.Tables(0).Rows(iBH).Item(ibhdj) = _
                     Convert.ToDouble(dtEmptyTable.Tables(0).Rows(iBH).Item(ibhdj)) + drTmp("MJ")
 
-                    If drTmp("ssfq") = "01" Then
+                    If Not drTmp("ssfq") Is DBNull.Value AndAlso drTmp("ssfq") = "01" Then
                         dtEmptyTable.Tables(0).Rows(0).Item(ibhdj + 4) = _
                         Convert.ToDouble(dtEmptyTable.Tables(0).Rows(0).Item(ibhdj + 4)) + drTmp("MJ")
                     End If
