@@ -24,6 +24,7 @@ Public Class UCGYLReportBase
     Public Overridable Function CreateDataTable(ByVal TableName As String, ByVal oDS As DataSet)
         oConnOld.ConnectionString = DBAccessBase.ReadNodeValue("CONSTRING_OLEDB_GYL")
         oConnOld.Open()
+        Try
 
         Dim sqlstr As String = "Select * From " & TableName
 
@@ -83,7 +84,9 @@ Public Class UCGYLReportBase
         End If
 
         oCommand.Update(oDS2, TableName)
-        oConnOld.Close()
+        Finally
+            oConnOld.Close()
+        End Try
     End Function
 
 
