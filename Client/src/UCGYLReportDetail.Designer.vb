@@ -1283,6 +1283,7 @@ Partial Class UCGYLReportDetail
         Me.OTHER_GMLD_Column.Caption = "54"
         Me.OTHER_GMLD_Column.FieldName = "OTHER_GMLD_Column"
         Me.OTHER_GMLD_Column.Name = "OTHER_GMLD_Column"
+        Me.OTHER_GMLD_Column.OptionsColumn.AllowEdit = False
         Me.OTHER_GMLD_Column.Visible = True
         '
         'GridBand63
