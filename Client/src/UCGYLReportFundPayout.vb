@@ -90,10 +90,12 @@ Public Class UCGYLReportFundPayout
         For i = 0 To odataset.Tables(0).Rows.Count - 1
             xmlb = CStr(odataset.Tables(0).Rows.Item(i).Item("XMLB"))
             gcdm = CStr(odataset.Tables(0).Rows.Item(i).Item("GCDM"))
-            sl = CInt(odataset.Tables(0).Rows.Item(i).Item("sl_Sum"))
-            ' A group whose values are all null sums to DBNull, and these conversions then throw.
+            sl = 0
+            If Not IsDBNull(odataset.Tables(0).Rows.Item(i).Item("sl_Sum")) Then sl = CInt(odataset.Tables(0).Rows.Item(i).Item("sl_Sum"))
+            ' A group whose values are all null sums to DBNull, which is taken as zero.
             ' Amounts pass through Decimal before being stored in the Double column.
-            zjys = CDbl(CDec(odataset.Tables(0).Rows.Item(i).Item("zjys_Sum")))
+            zjys = 0
+            If Not IsDBNull(odataset.Tables(0).Rows.Item(i).Item("zjys_Sum")) Then zjys = CDbl(CDec(odataset.Tables(0).Rows.Item(i).Item("zjys_Sum")))
             ' Row = category base (0, 5 or 10) + the GCDM number. Categories or codes outside 1-3
             ' and 01-04 are ignored.
             Select Case xmlb
