@@ -69,7 +69,7 @@ Public Class UCGYLReportProtectManage
             ' This always writes row 0, so the summary row carries the name of the last row's
             ' unit.
             DataTMPSet.Tables(0).Rows.Item(0).Item("DWMC_Column") = modBase.FromDistcode2Name(strdwdm)
-            If Not DataTMPSet.Tables(0).Rows(i).IsNull("ZH") AndAlso CStr(DataTMPSet.Tables(0).Rows(i).Item("ZH")) <> "" Then
+            If Not DataTMPSet.Tables(0).Rows(i).IsNull("ZH") AndAlso CStr(DataTMPSet.Tables(0).Rows(i).Item("ZH")) <> "" AndAlso Not DataTMPSet.Tables(0).Rows(i).IsNull("ZHMJ") Then
                 Dim ZH As String = CStr(DataTMPSet.Tables(0).Rows(i).Item("ZH"))
                 Dim zb As String = ZH.Substring(0, 1)
                 Select Case zb
@@ -82,7 +82,7 @@ Public Class UCGYLReportProtectManage
                 End Select
             End If
 
-            If Not DataTMPSet.Tables(0).Rows(i).IsNull("BGYY") Then
+            If Not DataTMPSet.Tables(0).Rows(i).IsNull("BGYY") AndAlso Not DataTMPSet.Tables(0).Rows(i).IsNull("BGMJ") Then
                 strbgyy = CStr(DataTMPSet.Tables(0).Rows(i).Item("BGYY"))
                 Select Case strbgyy
                     Case "10"
