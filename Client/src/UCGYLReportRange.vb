@@ -113,7 +113,8 @@ Public Class UCGYLReportRange
             sSql = sSql + Replace(sSTQWCode, "'", "''") + "'"
             ' The outer query groups by STQW, SSQW and STQWMC, so one STQW can give several rows.
             ' Each row sums only its own group.
-            sSql = sSql + " and STQWMC='" + Replace(sSTQWMC, "'", "''") + "' and SSQW = '" + Replace(sSSQW, "'", "''") + "'"
+            sSql = sSql + CStr(IIf(IsDBNull(oDS.Tables(0).Rows(iRow)(2)), " and STQWMC IS NULL", " and STQWMC='" + Replace(sSTQWMC, "'", "''") + "'"))
+            sSql = sSql + CStr(IIf(IsDBNull(oDS.Tables(0).Rows(iRow)(1)), " and SSQW IS NULL", " and SSQW = '" + Replace(sSSQW, "'", "''") + "'"))
             sSql = sSql + " and NF=" + istrNFValue.ToString()
             ' These filters must match the outer query so each row's sums cover the same records.
             sSql = sSql + " and DL NOT In ('161','162','163','210') "
