@@ -70,11 +70,12 @@ Partial Public Class UCGYLReportShidian
     ''' rows. With seven classes this gives 35 rows, and rows 33-35 stay blank.
     ''' </summary>
     Private Function GetData() As DataSet
-        Dim sql As String = "SELECT codename FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类' order by codeID ASC " & _
-                            "UNION ALL SELECT codename FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类'" & _
-                            "UNION ALL SELECT codename FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类'" & _
-                            "UNION ALL SELECT codename FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类'" & _
-                            "UNION ALL SELECT codename FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类'"
+        Dim sql As String = "SELECT codename, 1 AS copyNo, codeID FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类' " & _
+                            "UNION ALL SELECT codename, 2, codeID FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类' " & _
+                            "UNION ALL SELECT codename, 3, codeID FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类' " & _
+                            "UNION ALL SELECT codename, 4, codeID FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类' " & _
+                            "UNION ALL SELECT codename, 5, codeID FROM TS_CODEDICTIONARY WHERE codeclass='公益林地类' " & _
+                            "ORDER BY copyNo ASC, codeID ASC"
         Dim oDS As DataSet = gDataOperator.GetDS(sql)
         AddColumn(oDS)
         Return oDS
