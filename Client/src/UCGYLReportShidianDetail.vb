@@ -60,13 +60,13 @@ Public Class UCGYLReportShidianDetail
                 Case "120"
                     oDS.Tables(0).Rows(i).Item(colString + "_SLD_Column") = tempArea
                 Case "131", "132"
-                    oDS.Tables(0).Rows(i).Item(colString + "_GMLD_Column") = tempArea
+                    oDS.Tables(0).Rows(i).Item(colString + "_GMLD_Column") = tempArea + If(IsDBNull(oDS.Tables(0).Rows(i).Item(colString + "_GMLD_Column")), 0.0, CDbl(oDS.Tables(0).Rows(i).Item(colString + "_GMLD_Column")))
                 Case "140"
                     oDS.Tables(0).Rows(i).Item(colString + "_WCLD_Column") = tempArea
                 Case "173"
                     oDS.Tables(0).Rows(i).Item(colString + "_GCD_Column") = tempArea
                 Case "171", "172", "174"
-                    oDS.Tables(0).Rows(i).Item(colString + "_YL_Column") = tempArea
+                    oDS.Tables(0).Rows(i).Item(colString + "_YL_Column") = tempArea + If(IsDBNull(oDS.Tables(0).Rows(i).Item(colString + "_YL_Column")), 0.0, CDbl(oDS.Tables(0).Rows(i).Item(colString + "_YL_Column")))
                 Case "150"
                     oDS.Tables(0).Rows(i).Item(colString + "_MPD_Column") = tempArea
                 ' DL codes not listed here go into no land-class column, and that cell stays null.
