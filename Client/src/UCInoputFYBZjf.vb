@@ -407,10 +407,14 @@ Public Class UCInoputFYBZjf
                 Dim sql As String = "select sum(xbmj) as mj from gylxbmx where xiang = '" + SqlText(xiang) + "' and bhdj = '" + SqlText(ManagementLevelLookUp.EditValue) + "'"
                 Dim dbclass As New dbClass
                 ds = dbclass.getds(sql)
-                ' A SUM query returns one row even when nothing matches. A null sum makes CStr
-                ' throw, which the Catch absorbs, so the area keeps its previous value.
+                ' A SUM query returns one row even when nothing matches. A null sum clears the
+                ' area, so the previous level's value is not kept.
                 If ds.Tables(0).Rows.Count <> 0 Then
-                    AreaEdit.EditValue = CStr(ds.Tables(0).Rows(0).Item(0))
+                    If IsDBNull(ds.Tables(0).Rows(0).Item(0)) Then
+                        AreaEdit.EditValue = ""
+                    Else
+                        AreaEdit.EditValue = CStr(ds.Tables(0).Rows(0).Item(0))
+                    End If
                 End If
             End If
         Catch ex As Exception
