@@ -54,14 +54,16 @@ Public Class UCInputDDJCsj
     End Function
 
     ''' <summary>
-    ''' Inverse of JWDFromStr2Number, returned as "deg,min,sec" for Split. Seconds are rounded by
-    ''' CInt, not truncated. Example: 116.391667 gives 116, then 0.391667*60 = 23.5, so 23 and
-    ''' 0.5*60 = 30, which is "116,23,30".
+    ''' Inverse of JWDFromStr2Number, returned as "deg,min,sec" for Split. The total seconds are
+    ''' rounded by CInt, not truncated. Example: 116.391667 gives 419010 seconds, which is
+    ''' "116,23,30".
     ''' </summary>
     Private Function JWDFromNumber2Str(ByVal JWD As Single) As String
-        Dim strJWD As String = CStr(Int(JWD)) + ","
-        Dim fTemp As Single = (JWD - Int(JWD)) * 60
-        strJWD = strJWD + CStr(Int(fTemp)) + "," + CStr(CInt((fTemp - Int(fTemp)) * 60))
+        Dim iMiao As Integer = CInt(CDbl(JWD) * 3600)
+        Dim iDu As Integer = CInt(Int(iMiao / 3600))
+        iMiao = iMiao - iDu * 3600
+        Dim strJWD As String = CStr(iDu) + ","
+        strJWD = strJWD + CStr(iMiao \ 60) + "," + CStr(iMiao Mod 60)
         Return strJWD
     End Function
 
@@ -195,10 +197,12 @@ Public Class UCInputDDJCsj
                 Dim strFiledsXml As String = CType(Me.ParentForm, FormDataEdit).GetFiledsRuleInfoXML(strSql)
                 Dim rst(0) As tTableInfo
                 rst(0).TableName = "DDJCSJ"
-                ReDim rst(0).KeyFieldNames(0)
+                ReDim rst(0).KeyFieldNames(1)
                 rst(0).KeyFieldNames(0) = "BIANHAO"
-                ReDim rst(0).KeyControlValues(0)
+                rst(0).KeyFieldNames(1) = "NF"
+                ReDim rst(0).KeyControlValues(1)
                 rst(0).KeyControlValues(0) = "DDJCSJ_BIANHAO"
+                rst(0).KeyControlValues(1) = "DDJCSJ_NF"
 
                 ' The hidden decimal fields must be refreshed from the visible boxes before the
                 ' builder reads the controls. Otherwise the old coordinates are written.
@@ -249,10 +253,12 @@ Public Class UCInputDDJCsj
                     Dim strFiledsXml As String = CType(Me.ParentForm, FormDataEdit).GetFiledsRuleInfoXML(strSql)
                     Dim rst(0) As tTableInfo
                     rst(0).TableName = "DDJCSJ"
-                    ReDim rst(0).KeyFieldNames(0)
+                    ReDim rst(0).KeyFieldNames(1)
                     rst(0).KeyFieldNames(0) = "BIANHAO"
-                    ReDim rst(0).KeyControlValues(0)
+                    rst(0).KeyFieldNames(1) = "NF"
+                    ReDim rst(0).KeyControlValues(1)
                     rst(0).KeyControlValues(0) = "DDJCSJ_BIANHAO"
+                    rst(0).KeyControlValues(1) = "DDJCSJ_NF"
 
                     Me.DDJCSJ_DJ.Text = JWDFromStr2Number(Me.TextEditDongDu.Text, Me.TextEditDongFen.Text, Me.TextEditDongMiao.Text)
                     Me.DDJCSJ_BW.Text = JWDFromStr2Number(Me.TextEditBeiDu.Text, Me.TextEditBeiFen.Text, Me.TextEditBeiMiao.Text)
