@@ -98,14 +98,11 @@ Partial Public Class UCInputXiaoBanDaiMa
                 PjxjEdit.Focus()
                 Return False
             End If
-            ' When the per-mu volume editor holds Nothing, this check is skipped rather than
-            ' failed. Otherwise it is required from age group 2 upward.
-            If MmxjEdit.EditValue IsNot Nothing Then
-                If MmxjEdit.EditValue = "" And ((FirstCodeEdit.EditValue <= 118 Or (FirstCodeEdit.EditValue >= 126 And FirstCodeEdit.EditValue <= 129)) And LzuEdit.EditValue >= 2) Then
-                    MsgBox("乔木林中龄林以上必填每亩蓄积！", vbOKOnly + vbInformation, "提示")
-                    MmxjEdit.Focus()
-                    Return False
-                End If
+            ' Per-mu volume is required from age group 2 upward, also when the editor holds Nothing.
+            If MmxjEdit.EditValue = "" And ((FirstCodeEdit.EditValue <= 118 Or (FirstCodeEdit.EditValue >= 126 And FirstCodeEdit.EditValue <= 129)) And LzuEdit.EditValue >= 2) Then
+                MsgBox("乔木林中龄林以上必填每亩蓄积！", vbOKOnly + vbInformation, "提示")
+                MmxjEdit.Focus()
+                Return False
             End If
             If GYLXBMX_QLJG.EditValue = "" And (FirstCodeEdit.EditValue <= 118 Or (FirstCodeEdit.EditValue >= 126 And FirstCodeEdit.EditValue <= 129)) Then
                 MsgBox("乔木林必填群落结构！", vbOKOnly + vbInformation, "提示")
@@ -151,21 +148,21 @@ Partial Public Class UCInputXiaoBanDaiMa
         If DlEdit.EditValue = 180 Then
             If LzuEdit.EditValue <> "" Then
                 MsgBox("地类为灌丛地,则不能填写龄组！", vbOKOnly + vbInformation, "提示")
-                LzEdit.Focus()
+                LzuEdit.Focus()
                 Return False
             End If
         End If
         If DlEdit.EditValue = 132 Then
             If LzuEdit.EditValue <> "" Then
                 MsgBox("地类为灌木林地,则不能填写龄组！", vbOKOnly + vbInformation, "提示")
-                LzEdit.Focus()
+                LzuEdit.Focus()
                 Return False
             End If
         End If
         If DlEdit.EditValue = 131 Then
             If LzuEdit.EditValue <> "" Then
                 MsgBox("地类为国家特别规定灌木林地,则不能填写龄组！", vbOKOnly + vbInformation, "提示")
-                LzEdit.Focus()
+                LzuEdit.Focus()
                 Return False
             End If
         End If
@@ -237,7 +234,7 @@ Partial Public Class UCInputXiaoBanDaiMa
             End If
         End If
         ' Only a dominant species code of 123 can make this check fail.
-        If (FirstCodeEdit.EditValue = 123 AndAlso DlEdit.EditValue <> 110) OrElse Not (FirstCodeEdit.EditValue <> 123 OrElse DlEdit.EditValue = 140) Then
+        If FirstCodeEdit.EditValue = 123 AndAlso DlEdit.EditValue <> 110 AndAlso DlEdit.EditValue <> 140 Then
             MsgBox("优势树种为乔木树种的小班，地类只能是有林地和未成造！", vbOKOnly + vbInformation, "提示")
             DlEdit.Focus()
             Return False
