@@ -35,7 +35,8 @@ Partial Public Class UCInputXiaoBanDaiMa
                 Return ConText
             End If
         Catch ex As Exception
-            ex.ToString()
+            MessageBox.Show(ex.Message)
+            Return ConText
         End Try
     End Function
 
@@ -63,7 +64,8 @@ Partial Public Class UCInputXiaoBanDaiMa
                 Return mydataset.Tables(0).Rows(0).Item(0)
             End If
         Catch ex As Exception
-            ex.ToString()
+            MessageBox.Show(ex.Message)
+            Return ConText
         End Try
     End Function
 
