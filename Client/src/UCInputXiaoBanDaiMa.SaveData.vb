@@ -340,7 +340,7 @@ Partial Public Class UCInputXiaoBanDaiMa
                     Exit Sub
                 Else
                     ' The earlier allocation rows are deleted before the plot is inserted below.
-                    Dim delsql12 As String = "delete * from NHBCZJ where nhxm='" & S2D(CType(GYLXBMX_QSZMC.EditValue, String)) & "' and cun='" & S2D(CType(CType(Me.ParentForm, FormGYLInputMain).VillageLookUp.EditValue, String)) & "' and gljb='" & Replace(CStr(BhdjEdit.EditValue), "'", "''") & "'"
+                    Dim delsql12 As String = "delete * from NHBCZJ where nhxm='" & S2D(CType(GYLXBMX_QSZMC.EditValue, String)) & "' and cun='" & S2D(CType(CType(Me.ParentForm, FormGYLInputMain).VillageLookUp.EditValue, String)) & "' and nf=" & CStr(CInt(CType(CType(Me.ParentForm, FormGYLInputMain).YearTextEdit.EditValue, String))) & " and gljb='" & Replace(CStr(BhdjEdit.EditValue), "'", "''") & "'"
                     m_dbclass.exeole(delsql12)
                 End If
             End If
