@@ -139,6 +139,7 @@ Public Class cSQLBuilder
         Dim strInstruction2() As String = Nothing
         Dim strValues As String
         Dim strInstruction3() As String = Nothing
+        Dim strKeyFields, strKeyValues As String
 
         strInstruction1 = Nothing
         'Get field definitions.
@@ -164,12 +165,16 @@ Public Class cSQLBuilder
             For i = 0 To Me.MultiFieldNames.Length - 1
                 If strInstruction2(i).Length > 1 Then strInstruction2(i) = strInstruction2(i).Substring(0, strInstruction2(i).Length - 1)
                 If strInstruction3(i).Length > 1 Then strInstruction3(i) = strInstruction3(i).Substring(0, strInstruction3(i).Length - 1)
+                strKeyFields = ""
+                strKeyValues = ""
                 For j = 0 To Me.KeyFieldNames.Length - 1
                     If Quanevo.MIS.StringOperator.StringOperator.getNumberOfStr((strFields & strInstruction2(i)), KeyFieldNames(j)) > 0 Then
-                        strInstruction1(i) = strSQL & strFields & strInstruction2(i) & ") values (" & strValues & strInstruction3(i) & ")"
+                        strInstruction1(i) = strSQL & strFields & strInstruction2(i) & strKeyFields & ") values (" & strValues & strInstruction3(i) & strKeyValues & ")"
                     Else
                         If KeyControlValues(j).LastIndexOf(",") = KeyControlValues(j).Length - 1 Then KeyControlValues(j) = KeyControlValues(j).Substring(0, KeyControlValues(j).Length - 1)
-                        strInstruction1(i) = strSQL & strFields & strInstruction2(i) & "," & Me.KeyFieldNames(j) & ") values (" & strValues & strInstruction3(i) & "," & Me.KeyControlValues(j) & ")"
+                        strKeyFields = strKeyFields & "," & Me.KeyFieldNames(j)
+                        strKeyValues = strKeyValues & "," & Me.KeyControlValues(j)
+                        strInstruction1(i) = strSQL & strFields & strInstruction2(i) & strKeyFields & ") values (" & strValues & strInstruction3(i) & strKeyValues & ")"
                     End If
                 Next j
             Next
