@@ -20,6 +20,8 @@ Public Class dbClass
             Return tempds
         Catch ex As Exception
             ' Any failure yields Nothing, not an exception; callers must check.
+            If olecon IsNot Nothing Then olecon.Close()
+            If oleatp IsNot Nothing Then oleatp.Dispose()
             Return Nothing
         End Try
     End Function
@@ -36,6 +38,8 @@ Public Class dbClass
             oleatp.Dispose()
             Return tempds
         Catch ex As Exception
+            If olecon IsNot Nothing Then olecon.Close()
+            If oleatp IsNot Nothing Then oleatp.Dispose()
             Return Nothing
         End Try
     End Function
