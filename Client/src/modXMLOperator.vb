@@ -51,9 +51,9 @@ err:
             sFieldTypeName = xmlNodeTTC.GetElementsByTagName("DataType").Item(0).InnerText
             sFieldCode = xmlNodeTTC.GetElementsByTagName("FieldCode").Item(0).InnerText
             sTableCode = xmlNodeTTC.GetElementsByTagName("TableCode").Item(0).InnerText
-            If tableCode.ToUpper = sTableCode.ToUpper AndAlso fieldCode.ToUpper = sFieldCode.ToUpper Then Exit For
+            If tableCode.ToUpper = sTableCode.ToUpper AndAlso fieldCode.ToUpper = sFieldCode.ToUpper Then Return sFieldTypeName
         Next
-        Return sFieldTypeName
+        Return Nothing
     End Function
     Public Function getFieldCodesFromXml(ByVal tableCode As String, ByVal oXmlData As String) As String
         Dim i As Integer
@@ -78,7 +78,7 @@ err:
             sFieldCode = xmlNodeTTC.GetElementsByTagName("FieldCode").Item(0).InnerText
             sTableCode = xmlNodeTTC.GetElementsByTagName("TableCode").Item(0).InnerText
             If tableCode = sTableCode Then
-                sReturn = sReturn & sTableCode & ","
+                sReturn = sReturn & sFieldCode & ","
             End If
         Next
         Return sReturn
