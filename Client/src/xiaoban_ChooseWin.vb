@@ -176,9 +176,9 @@ Public Class xiaoban_ChooseWin
                         strTag = CStr(oNode2.Tag) & ChildNode.Text.Trim & ","
                         ' strTag is village code, node text and a comma, and cutting at ':'
                         ' drops the area. Village 123456789012 with row "01-03:2.5" gives
-                        ' 12345678901201-03, which is looked for anywhere inside xbCode plus a
-                        ' trailing comma.
-                        If InStr(strCode, Strings.Left(strTag, InStr(strTag, ":") - 1)) Then
+                        ' 12345678901201-03, which must equal a whole comma-separated entry of
+                        ' xbCode.
+                        If InStr("," & strCode, "," & Strings.Left(strTag, InStr(strTag, ":") - 1) & ",") Then
                             ChildNode.Checked = True
                         Else
                             ChildNode.Checked = False
@@ -194,6 +194,8 @@ Public Class xiaoban_ChooseWin
                     ChildNode.SelectedImageIndex = 3
                 End If
             End While
+            oRead.Close()
+            oConn.Close()
             sStrCun = sStrCun & cunCodeID & ","
         Else
             Me.Cursor = Cursors.WaitCursor
@@ -222,7 +224,7 @@ Public Class xiaoban_ChooseWin
                     If xbCode <> "" Then
                         strCode = xbCode + ","
                         strTag = CStr(oNode2.Tag) & ChildNode.Text.Trim & ","
-                        If InStr(strCode, Strings.Left(strTag, InStr(strTag, ":") - 1)) Then
+                        If InStr("," & strCode, "," & Strings.Left(strTag, InStr(strTag, ":") - 1) & ",") Then
                             ChildNode.Checked = True
                         Else
                             ChildNode.Checked = False
@@ -236,6 +238,8 @@ Public Class xiaoban_ChooseWin
                     ChildNode.SelectedImageIndex = 3
                 End If
             End While
+            oRead.Close()
+            oConn.Close()
             sStrCun = sStrCun & cunCodeID & ","
         End If
         Me.Cursor = Cursors.Default
