@@ -20,7 +20,7 @@ Public Class DataOperatorLocal
             Dim db As DBAccessOledb = New DBAccessOledb(m_oConn)
             Return db.GetDataSet(SQL)
         Catch ex As Exception
-            Return Nothing
+            Throw
         End Try
     End Function
 
