@@ -7,7 +7,7 @@ Public Class SQLStringOperatorAccess
 
             Select Case l
                 Case enumDistLevel.LevelProvince
-                    Return Left(sDist, 3) & "_00"
+                    Return Left(sDist, 2) & "__00"
                 Case enumDistLevel.LevelCity
                     Return Left(sDist, 4) & "__"
                 Case enumDistLevel.LevelCounty
@@ -31,7 +31,7 @@ Public Class SQLStringOperatorAccess
         ElseIf sDistCode.Length = 9 Then
             Return enumDistLevel.LevelTownship
         ElseIf sDistCode.Length = 6 Then
-            If Right(sDistCode, 3) = "000" Then
+            If Right(sDistCode, 4) = "0000" Then
                 Return enumDistLevel.LevelProvince
             ElseIf Right(sDistCode, 2) = "00" Then
                 Return enumDistLevel.LevelCity
@@ -282,7 +282,11 @@ Public Class SQLStringOperatorAccess
             ElseIf sDistCode.Substring(4) = "00" Then
                 Return ""
             Else
-                Return " distcode like '" & QuoteLiteral(sDistCode) & "___'"
+                Dim nCount As Integer = DistCodeCollection.Count
+                For i = 1 To nCount
+                    sReturn += " Or distcode like '" + QuoteLiteral(CType(DistCodeCollection(i), String)) + "___'"
+                Next
+                Return sReturn.Substring(3)
             End If
         ElseIf sDistCode.Length = 9 Then
             Dim nCount As Integer = DistCodeCollection.Count
@@ -319,7 +323,7 @@ Public Class SQLStringOperatorAccess
             Case "NUMBER"
                 If sSqlValue = "" Then
                     Return "'" & sSqlValue & "'" & ","
-                ElseIf IsNumeric(sSqlValue) Then
+                ElseIf IsNumeric(sSqlValue) AndAlso Not sSqlValue.Contains(",") Then
                     Return "" & sSqlValue & "" & ","
                 Else
                     Return "'" & QuoteLiteral(sSqlValue) & "'" & ","
