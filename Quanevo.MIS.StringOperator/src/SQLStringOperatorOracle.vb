@@ -45,7 +45,7 @@ Public Class SQLStringOperatorOracle
         Try
             Select Case l
                 Case enumDistLevel.LevelProvince
-                    Return Left(sDist, 3) + "_00"
+                    Return Left(sDist, 2) + "__00"
                 Case enumDistLevel.LevelCity
                     Return Left(sDist, 4) + "__"
                 Case enumDistLevel.LevelCounty
@@ -68,7 +68,7 @@ Public Class SQLStringOperatorOracle
         ElseIf sDistCode.Length = 9 Then
             Return enumDistLevel.LevelTownship
         ElseIf sDistCode.Length = 6 Then
-            If Right(sDistCode, 3) = "000" Then
+            If Right(sDistCode, 4) = "0000" Then
                 Return enumDistLevel.LevelProvince
             ElseIf Right(sDistCode, 2) = "00" Then
                 Return enumDistLevel.LevelCity
@@ -311,7 +311,10 @@ Public Class SQLStringOperatorOracle
             ElseIf tmp.Substring(4) = "00" Then
                 GetTownshipDistWhereClause = ""
             Else
-                GetTownshipDistWhereClause = " distcode like '" + EscapeQuotes(tmp) + "___'"
+                For i = 1 To DistCodeCollection.Count
+                    tmp2 += " Or distcode like '" + EscapeQuotes(DistCodeCollection(i)) + "___'"
+                Next
+                GetTownshipDistWhereClause = tmp2.Substring(3)
             End If
         ElseIf tmp.Length = 9 Then
             For i = 1 To DistCodeCollection.Count
@@ -345,7 +348,7 @@ Public Class SQLStringOperatorOracle
                 If sSqlValue = "" Then
                     sValue = "'" & sSqlValue & "'" & ","
                 Else
-                    sValue = sSqlValue & ","
+                    sValue = "'" & EscapeQuotes(sSqlValue) & "'" & ","
                 End If
             Case "DATE"
                 sValue = "to_Date('" & EscapeQuotes(sSqlValue) & "','YYYY-MM-DD')" & ","
