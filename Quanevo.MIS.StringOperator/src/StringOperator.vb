@@ -5,7 +5,7 @@ Public Class StringOperator
         Try
             Select Case l
                 Case enumDistLevel.LevelProvince
-                    Return Left(sDist, 3) & "_00"
+                    Return Left(sDist, 2) & "__00"
                 Case enumDistLevel.LevelCity
                     Return Left(sDist, 4) & "__"
                 Case enumDistLevel.LevelCounty
@@ -30,7 +30,7 @@ Public Class StringOperator
         ElseIf sDistCode.Length = 9 Then
             Return enumDistLevel.LevelTownship
         ElseIf sDistCode.Length = 6 Then
-            If StrComp(Right(sDistCode, 3), "000") = 0 Then
+            If StrComp(Right(sDistCode, 4), "0000") = 0 Then
                 Return enumDistLevel.LevelProvince
             ElseIf StrComp(Right(sDistCode, 2), "00") = 0 Then
                 Return enumDistLevel.LevelCity
@@ -297,7 +297,10 @@ Public Class StringOperator
             ElseIf StrComp(sCode.Substring(4), "00") = 0 Then
                 sCondition = ""
             Else
-                sCondition = " distcode like '" & Replace(sCode, "'", "''") & "___'"
+                For iNum = 1 To DistCodeCollection.Count
+                    sCondition += " Or distcode like '" + Replace(CType(DistCodeCollection.Item(iNum), String), "'", "''") + "___'"
+                Next
+                sCondition = sCondition.Substring(3)
             End If
         ElseIf sCode.Length = 9 Then
             Dim dist As String
@@ -564,6 +567,7 @@ Public Class StringOperator
                     Case "9"
                         sResult = sResult & "玖"
                 End Select
+                If j = 1 AndAlso InStr("456789", sTemp) > 0 Then sResult = sResult & "拾"
             Next
         Else
             sResult = ""
