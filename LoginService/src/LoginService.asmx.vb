@@ -76,8 +76,11 @@ Public Class LoginService
         Dim ds As DataSet = New DataSet
         m_oConn.ConnectionString = System.Configuration.ConfigurationSettings.AppSettings("ConString_Oracle")
         m_oConn.Open()
-        ds = oAccess.GetDataSet(sqlClause)
-        m_oConn.Close()
+        Try
+            ds = oAccess.GetDataSet(sqlClause)
+        Finally
+            m_oConn.Close()
+        End Try
         If ds.Tables(0).Rows.Count = 0 Then
             Return Nothing
         Else
@@ -138,8 +141,11 @@ Public Class LoginService
         m_oConn.ConnectionString = System.Configuration.ConfigurationSettings.AppSettings("ConString_Oracle")
         Dim oAccess As DBAccessOracleClient = New DBAccessOracleClient(m_oConn)
         m_oConn.Open()
-        oAccess.ExecuteNonQuery(SQLClause)
-        m_oConn.Close()
+        Try
+            oAccess.ExecuteNonQuery(SQLClause)
+        Finally
+            m_oConn.Close()
+        End Try
         Return True
     End Function
 
