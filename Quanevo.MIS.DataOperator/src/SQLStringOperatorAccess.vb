@@ -7,7 +7,7 @@ Public Class SQLStringOperatorAccess
         Try
             Select Case l
                 Case enumDistLevel.LevelProvince
-                    Return Left(sDist, 3) + "_00"
+                    Return Left(sDist, 2) + "__00"
                 Case enumDistLevel.LevelCity
                     Return Left(sDist, 4) + "__"
                 Case enumDistLevel.LevelCounty
@@ -31,7 +31,7 @@ Public Class SQLStringOperatorAccess
         ElseIf sDistCode.Length = 9 Then
             Return enumDistLevel.LevelTownship
         ElseIf sDistCode.Length = 6 Then
-            If Right(sDistCode, 3) = "000" Then
+            If Right(sDistCode, 4) = "0000" Then
                 Return enumDistLevel.LevelProvince
             ElseIf Right(sDistCode, 2) = "00" Then
                 Return enumDistLevel.LevelCity
@@ -320,7 +320,10 @@ Public Class SQLStringOperatorAccess
             ElseIf sDist.Substring(4) = "00" Then
                 sTemp = ""
             Else
-                sTemp = " distcode like '" + EscapeLiteral(sDist) + "???'"
+                For i = 1 To DistCodeCollection.Count
+                    sTemp += " Or distcode like '" + EscapeLiteral(DistCodeCollection(i)) + "???'"
+                Next
+                sTemp = sTemp.Substring(3)
             End If
         ElseIf sDist.Length = 9 Then
             Dim sTownship As String
