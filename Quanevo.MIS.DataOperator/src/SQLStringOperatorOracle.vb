@@ -11,7 +11,7 @@ Public Class SQLStringOperatorOracle
         Try
             Select Case l
                 Case enumDistLevel.LevelProvince
-                    Return Left(sDist, 3) & "_00"
+                    Return Left(sDist, 2) & "__00"
                 Case enumDistLevel.LevelCity
                     Return Left(sDist, 4) & "__"
                 Case enumDistLevel.LevelCounty
@@ -35,7 +35,7 @@ Public Class SQLStringOperatorOracle
         ElseIf sDistCode.Length = 9 Then
             Return enumDistLevel.LevelTownship
         ElseIf sDistCode.Length = 6 Then
-            If Right(sDistCode, 3) = "000" Then
+            If Right(sDistCode, 4) = "0000" Then
                 Return enumDistLevel.LevelProvince
             Else
                 If Right(sDistCode, 2) = "00" Then
@@ -284,7 +284,10 @@ Public Class SQLStringOperatorOracle
             ElseIf DistCode.Substring(4) = "00" Then '市代码
                 TownShipCodeList = ""
             Else  '县代码
-                TownShipCodeList = " distcode like '" & DistCode & "___'"
+                For i As Integer = 1 To DistCodeCollection.Count
+                    TownShipCodeList = TownShipCodeList + " Or distcode like '" + DistCodeCollection.Item(i) + "___'"
+                Next
+                TownShipCodeList = TownShipCodeList.Substring(3)
             End If
         ElseIf DistCode.Length = 9 Then
             For i As Integer = 1 To DistCodeCollection.Count
@@ -321,7 +324,7 @@ Public Class SQLStringOperatorOracle
                 If sSqlValue = "" Then
                     Return "'" & sSqlValue & "',"
                 End If
-                Return sSqlValue & ","
+                Return "'" & Replace(sSqlValue, "'", "''") & "',"
             Case "DATE"
                 Return "to_Date('" & Replace(sSqlValue, "'", "''") & "','YYYY-MM-DD'),"
         End Select
