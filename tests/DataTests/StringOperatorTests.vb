@@ -23,12 +23,15 @@ Public Class StringOperatorTests
         Assert.Equal(enumDistLevel.LevelVillege, StringOperator.GetLevelbyDistCode("530102001001"))
         Assert.Equal(enumDistLevel.LevelUnknown, StringOperator.GetLevelbyDistCode("5301"))
         Assert.Equal(DOLevel.LevelCity, New Access().GetLevelbyDistCode("530100"))
+        Assert.Equal(enumDistLevel.LevelCity, StringOperator.GetLevelbyDistCode("531000"))
+        Assert.Equal(DOLevel.LevelCity, New Access().GetLevelbyDistCode("531000"))
     End Sub
 
     <Fact>
     Public Sub UnknownLevelGivesErrorQueryString()
         Assert.Equal("error", StringOperator.GetQueryStringbyLevel(enumDistLevel.LevelUnknown, "5301"))
         Assert.Equal("530102___", StringOperator.GetQueryStringbyLevel(enumDistLevel.LevelCounty, "530102"))
+        Assert.Equal("53__00", StringOperator.GetQueryStringbyLevel(enumDistLevel.LevelProvince, "530000"))
         Assert.Equal("error", New Access().GetQueryStringbyLevel(DOLevel.LevelUnknown, "5301"))
     End Sub
 
@@ -51,6 +54,7 @@ Public Class StringOperatorTests
         Assert.Equal("( distcode like '530102001___'  Or distcode like '530102002___' ) order by distcode",
                      StringOperator.GetDistAndNextWhereClause(Codes("530102001", "530102002")))
         Assert.Equal(" distcode In ('530102001','530102002')", StringOperator.GetTownshipDistWhereClause(Codes("530102001", "530102002")))
+        Assert.Equal(" distcode like '530102___' Or distcode like '530103___'", StringOperator.GetTownshipDistWhereClause(Codes("530102", "530103")))
         Assert.Equal(" distcode like '530102001___'", StringOperator.GetVillegeDistWhereClause(Codes("530102001")))
     End Sub
 
