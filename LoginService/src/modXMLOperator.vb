@@ -55,12 +55,12 @@ Friend Module modXMLOperator
             strTableCode = oTable.GetElementsByTagName("TableCode").Item(0).InnerText
             If tableCode = strTableCode Then
                 If fieldCode = strFeildCode Then
-                    Exit For
+                    Return strType
                 End If
 
             End If
         Next
-        getFieldTypeFromXml = strType
+        getFieldTypeFromXml = Nothing
 
     End Function
     Public Function getFieldCodesFromXml(ByVal tableCode As String, ByVal oXmlData As String) As String
@@ -83,7 +83,7 @@ Friend Module modXMLOperator
             strFeildCode = oTable.GetElementsByTagName("FieldCode").Item(0).InnerText
             strTableCode = oTable.GetElementsByTagName("TableCode").Item(0).InnerText
             If tableCode = strTableCode Then
-                fieldCodes = fieldCodes & strTableCode & ","
+                fieldCodes = fieldCodes & strFeildCode & ","
             End If
 
         Next
