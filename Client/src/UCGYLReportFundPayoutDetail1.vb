@@ -119,8 +119,10 @@ Public Class UCGYLReportFundPayoutDetail1
             intRowCount = ds.Tables(0).Rows.Count - 1
             For col_index = 0 To intRowCount
                 proc_id = ds.Tables(0).Rows(col_index).Item("GCDM")
-                XMSL = ds.Tables(0).Rows(col_index).Item("sl_Sum")
-                XMJE = CDbl(CDec(ds.Tables(0).Rows(col_index).Item("zjys_Sum")))
+                XMSL = 0
+                If Not IsDBNull(ds.Tables(0).Rows(col_index).Item("sl_Sum")) Then XMSL = ds.Tables(0).Rows(col_index).Item("sl_Sum")
+                XMJE = 0
+                If Not IsDBNull(ds.Tables(0).Rows(col_index).Item("zjys_Sum")) Then XMJE = CDbl(CDec(ds.Tables(0).Rows(col_index).Item("zjys_Sum")))
 
                 ' Only GCDM codes 01 to 04 are placed; any other code is dropped and is not in the
                 ' total. GROUP BY GCDM gives each code at most once, so nothing is overwritten.
