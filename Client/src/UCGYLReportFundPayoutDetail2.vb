@@ -96,8 +96,10 @@ Public Class UCGYLReportFundPayoutDetail2
             rowCount = DS.Tables(0).Rows.Count - 1
             For count = 0 To rowCount
                 XMBH = DS.Tables(0).Rows(count).Item("GCDM")
-                iData = DS.Tables(0).Rows(count).Item("sl_Sum")
-                dData = CType(DS.Tables(0).Rows(count).Item("zjys_Sum"), Decimal)
+                iData = 0
+                If Not IsDBNull(DS.Tables(0).Rows(count).Item("sl_Sum")) Then iData = DS.Tables(0).Rows(count).Item("sl_Sum")
+                dData = 0
+                If Not IsDBNull(DS.Tables(0).Rows(count).Item("zjys_Sum")) Then dData = CType(DS.Tables(0).Rows(count).Item("zjys_Sum"), Decimal)
                 XMLB = XMBH
 
                 ' Only GCDM codes "01" to "04" map to the four bands. Any other code is dropped
