@@ -97,8 +97,10 @@ Partial Public Class UCGYLReportFundPayoutDetail3
             Dim j As Integer
             For j = 0 To ds.Tables(0).Rows.Count - 1
                 prjCode = ds.Tables(0).Rows(j)("GCDM")
-                gdeal = ds.Tables(0).Rows(j)("sl_Sum")
-                gcapital = System.Convert.ToDouble(CDec(ds.Tables(0).Rows(j)("zjys_Sum")))
+                gdeal = 0
+                If Not IsDBNull(ds.Tables(0).Rows(j)("sl_Sum")) Then gdeal = ds.Tables(0).Rows(j)("sl_Sum")
+                gcapital = 0
+                If Not IsDBNull(ds.Tables(0).Rows(j)("zjys_Sum")) Then gcapital = System.Convert.ToDouble(CDec(ds.Tables(0).Rows(j)("zjys_Sum")))
                 ' Only GCDM codes "01" to "04" fill a category. Rows with any other code are
                 ' dropped and left out of the total.
                 Select Case prjCode
