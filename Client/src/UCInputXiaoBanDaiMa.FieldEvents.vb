@@ -176,7 +176,7 @@ Partial Public Class UCInputXiaoBanDaiMa
                 MsgBox("村民组保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
-            ex.ToString()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示")
 
         End Try
 
@@ -212,7 +212,7 @@ Partial Public Class UCInputXiaoBanDaiMa
                 MsgBox("树种组成保存成功！", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
-            ex.ToString()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示")
 
         End Try
     End Sub
