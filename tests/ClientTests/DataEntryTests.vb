@@ -115,12 +115,21 @@ Public Class DataEntryTests
                       Assert.Equal(0, Sql(App, "select * from GYLXBMX where cun=? and xb=?", Village, "DE2").Rows.Count)
                       Assert.Equal({"0901DE1"}, Listed(f))
                       Assert.Contains(Village & "0901-DE2            删除", File.ReadAllText(Path.Combine(UI.AppBin, "..", "data", "Log.txt"), Text.Encoding.Default))
+
+                      ' A new parcel of an owner with allocations replaces only this year's.
+                      For Each nf As Integer In {2025, 2026}
+                          Sql(App, "insert into NHBCZJ (nhid, nf, nhxm, cun, gljb) values (?, ?, ?, ?, ?)", 9800 + nf - 2025, nf, "录入户甲", Village, "11")
+                      Next
+                      UI.Press(f, "btnAdd")
+                      FillParcel(f, "DE3", "录入户甲", "2")
+                      Assert.Equal("数据保存成功！", UI.Press(f, "btnSave", Yes, Yes).Last())
+                      Assert.Equal({2025}, Sql(App, "select nf from NHBCZJ where cun=?", Village).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
                   End Sub)
     End Sub
 
     ' 护林员经费 for a ranger: level 国家级重点(纳入补偿), the parcel ticked in 浏览小班 (township and
     ' village opened in the tree), rate 2 per mu.
-    Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal xb As String) As String()
+    Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal ParamArray xbs As String()) As String()
         UI.Press(f, "btnhlyjf")
         Fill(f, "HLYJF_gljb", "11", "HLYJF_hlyxm", name)
         UI.Press(f, "choose_xiaoban",
@@ -131,7 +140,7 @@ Public Class DataEntryTests
                             Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
                             vill.Expand()
                             For Each n As TreeNode In vill.Nodes
-                                n.Checked = (CStr(n.Tag) = Village & "0901-" & xb)
+                                n.Checked = xbs.Any(Function(xb) CStr(n.Tag) = Village & "0901-" & xb)
                             Next
                             UI.Find(w, "SaveBtn").Select()
                             UI.Press(w, "SaveBtn")
@@ -157,6 +166,20 @@ Public Class DataEntryTests
                       Pick(f, "HLYJF_zrqh", "一组")
                       Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
                       Assert.Equal("一组", CStr(Sql(App, "select zrqh from HLYJF where hlyid=?", ids.Rows(0)(0)).Rows(0)(0)))
+                      ' Reopened, the chooser ticks DE1 only, not parcel DE whose code starts DE1's.
+                      AddParcel(f, "DE", "录入户丙", "1")
+                      UI.Press(f, "btnhlyjf")
+                      Choose(f, first)
+                      UI.Press(f, "choose_xiaoban",
+                               Sub(w)
+                                          Dim town As TreeNode = CType(UI.Find(w, "xiaoban_treeview"), TreeView).Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Township)
+                                          town.Expand()
+                                          Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
+                                          vill.Expand()
+                                          Assert.Equal({Village & "0901-DE1"}, vill.Nodes.Cast(Of TreeNode)().Where(Function(n) n.Checked).Select(Function(n) CStr(n.Tag)))
+                                          UI.Find(w, "CancleBtn").Select()
+                                          UI.Press(w, "CancleBtn")
+                                      End Sub)
 
                       Choose(f, second)
                       Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
@@ -185,6 +208,16 @@ Public Class DataEntryTests
                           Assert.Equal(0, Sql(App, "select * from " & t & " where cun=?", Village).Rows.Count)
                       Next
                       Assert.Equal(0, Sql(App, "select * from HLYghXBH where ghxbh like ?", Village & "%").Rows.Count)
+
+                      ' A ranger of two parcels keeps the other one and the fee row.
+                      AddParcel(f, "DE2", "录入户乙", "3")
+                      AddParcel(f, "DE3", "录入户乙", "4")
+                      Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员乙", "DE2", "DE3"))
+                      UI.Press(f, "btnXiaoban")
+                      Choose(f, "0901DE2")
+                      Assert.Equal({"此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
+                      Assert.Equal({Village & "0901-DE3"}, Sql(App, "select ghxbh from HLYghXBH where ghxbh like ?", Village & "%").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+                      Assert.Equal(1, Sql(App, "select * from HLYJF where cun=?", Village).Rows.Count)
                   End Sub)
     End Sub
 
@@ -311,6 +344,14 @@ Public Class DataEntryTests
                       Assert.Equal({"示例二村已存在年份为2026年，林班为0902，小班为DM1的信息！"}, UI.Press(f, "btnSave", Yes))
                       Fill(f, "GYLXBMX_XB", "DM2", "GYLXBMX_DL", "999")
                       Assert.Equal({"地类代码输入有误，请核对！"}, UI.Press(f, "btnSave", Yes))
+
+                      ' A new parcel of an owner with allocations replaces only this year's.
+                      For Each nf As Integer In {2025, 2026}
+                          Sql(App, "insert into NHBCZJ (nhid, nf, nhxm, cun, gljb) values (?, ?, ?, ?, ?)", 9800 + nf - 2025, nf, "录入户丙", Village, "11")
+                      Next
+                      Fill(f, "GYLXBMX_XB", "DM3", "GYLXBMX_DL", "180")
+                      Assert.Equal("数据保存成功！", UI.Press(f, "btnSave", Yes, Yes).Last())
+                      Assert.Equal({2025}, Sql(App, "select nf from NHBCZJ where cun=?", Village).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
                   End Sub)
     End Sub
 
