@@ -58,14 +58,14 @@ Partial Public Class FormGYLDataQuery
                     ' not checked.
                     sql = "delete * from NHBCZJ where nhxm='" & Replace(iQSZ, "'", "''") & "' and gljb='" & Replace(GridView1.GetRowCellValue(NRow, "管理级别") & "", "'", "''") & "'"
                     dbOP.exeole(sql)
-                    ' For each ranger on this sub-compartment, every HLYghXBH and HLYJF row with
-                    ' that hlyid is removed, not only the row for this key. A null hlyid makes
-                    ' CInt throw into the Catch.
+                    ' For each ranger on this sub-compartment, its HLYghXBH row for this key is
+                    ' removed, and its HLYJF row once it looks after no other sub-compartment. A
+                    ' null hlyid makes CInt throw into the Catch.
                     For l = 0 To DK.Tables(0).Rows.Count - 1
                         I = CInt(DK.Tables(0).Rows(l).Item("hlyid"))
-                        sql = "delete * from HLYghXBH where hlyid=" & CStr(I) & ""
+                        sql = "delete * from HLYghXBH where hlyid=" & CStr(I) & " and ghxbh='" & Replace(ST, "'", "''") & "'"
                         dbOP.exeole(sql)
-                        sql = "delete * from HLYJF where hlyid=" & CStr(I) & ""
+                        sql = "delete * from HLYJF where hlyid=" & CStr(I) & " and hlyid not in (select hlyid from HLYghXBH)"
                         dbOP.exeole(sql)
                     Next
                     sql = "delete * from GYLXBMX where cun='" & Replace(iCUN, "'", "''") & "' and lb='" & Replace(iLB, "'", "''") & "' and xb='" & Replace(iXB, "'", "''") & "' and nf=" & iNF & ""
@@ -99,9 +99,9 @@ Partial Public Class FormGYLDataQuery
 
                     For l = 0 To DK.Tables(0).Rows.Count - 1
                         I = CInt(DK.Tables(0).Rows(l).Item("hlyid"))
-                        sql = "delete * from HLYghXBH where hlyid=" & CStr(I) & ""
+                        sql = "delete * from HLYghXBH where hlyid=" & CStr(I) & " and ghxbh='" & Replace(ST, "'", "''") & "'"
                         dbOP.exeole(sql)
-                        sql = "delete * from HLYJF where hlyid=" & CStr(I) & ""
+                        sql = "delete * from HLYJF where hlyid=" & CStr(I) & " and hlyid not in (select hlyid from HLYghXBH)"
                         dbOP.exeole(sql)
                     Next
                     sql = "delete * from GYLXBMX where cun='" & Replace(iCUN, "'", "''") & "' and lb='" & Replace(iLB, "'", "''") & "' and xb='" & Replace(iXB, "'", "''") & "' and nf=" & iNF & ""
@@ -273,6 +273,7 @@ Partial Public Class FormGYLDataQuery
         oUCModule.Dock = DockStyle.Fill
         frmChange.PanelList.Controls.Add(oUCModule)
         frmChange.ShowDialog()
+        frmChange.Dispose()
     End Sub
     Private Sub BTNCOLSE_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTNCOLSE.Click
         Me.Close()
