@@ -135,6 +135,8 @@ Public Class SysMaintenanceTests
                  End Sub)
         Assert.Equal("生态区位 :江河源头(示例) 中，已含有名称为甲源的区位！ ", UI.Messages.Single())
         Assert.Equal({"1101001|示例江河源头", "1101002|甲源", "1101003|丙源"}, Rows("SELECT stqwmcid, stqwmc FROM STQW WHERE mcid = '110100' ORDER BY stqwmcid"))
+        ' the renamed zone keeps the description '0' that adding stores, not the figure typed
+        Assert.Equal({"0", "0", "0"}, Rows("SELECT qwms FROM STQW WHERE mcid = '110100' ORDER BY stqwmcid"))
     End Sub
 
     <Fact>
