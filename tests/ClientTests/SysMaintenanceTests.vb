@@ -169,6 +169,24 @@ Public Class SysMaintenanceTests
                      users.Items(0).Selected = True
                      UI.Press(sys, "SimpleButtonDel", UI.Answer(DialogResult.Yes))
                      Assert.Equal({"zhang名", "管理员"}, users.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                     ' a password added with a trailing space is the old password as typed
+                     UI.Press(sys, "SimpleButtonAdd",
+                           Sub(f)
+                               UI.Find(f, "TextBoxAcc").Text = "wang"
+                               UI.Find(f, "TextBoxName").Text = "wang名"
+                               UI.Find(f, "TextBoxPsw").Text = "p3 "
+                               UI.Find(f, "TextBoxPswCheck").Text = "p3 "
+                               UI.Press(f, "SimpleButtonOK")
+                           End Sub)
+                     users.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "wang名").Selected = True
+                     UI.Press(sys, "SimpleButtonModify",
+                           Sub(f)
+                               UI.Find(f, "TextBoxPswOld").Text = "p3 "
+                               UI.Find(f, "TextBoxPsw").Text = "p4"
+                               UI.Find(f, "TextBoxPswCheck").Text = "p4"
+                               UI.Press(f, "SimpleButtonOK")
+                               Assert.Equal("", UI.Find(f, "LabelErrMsg").Text)
+                           End Sub)
                  End Sub)
         UI.Run(Sub()
                    Environment.CurrentDirectory = Path.Combine(Root, "bin")
