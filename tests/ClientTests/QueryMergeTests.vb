@@ -133,11 +133,14 @@ Public Class QueryMergeTests
         Insert(Root, "NHBCZJ", "NHID,NF,NHXM,DWMC,XIANG,CUN,GLJB,FHMJ", 9901, Year, "查询乙", "990101", "990101001", "990101001001", "20", 1)
         Seed(3)
         Insert(Root, "HLYghXBH", "HLYID,GHXBH,NF", 9901, "9901010010010902-2", Year)
+        ' The ranger also looks after 0902-1, so its fee row and that assignment stay.
+        Insert(Root, "HLYghXBH", "HLYID,GHXBH,NF", 9901, "9901010010010902-1", Year)
         OnParcel2(Sub(q)
                       Assert.Equal("查询员9901", Grid(q).Select("小班号='2'").Single()("护林员"))
                       Assert.Equal({"此小班已经做了补偿资金分配，且此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, UI.Press(q, "BTNDEL", Yes, Yes))
                   End Sub)
-        Assert.Equal({0, 0, 0}, {"NHBCZJ where nhid", "HLYJF where hlyid", "HLYghXBH where hlyid"}.Select(Function(t) Sql(Root, "select * from " & t & "=?", 9901).Rows.Count))
+        Assert.Equal({0, 1, 1}, {"NHBCZJ where nhid", "HLYJF where hlyid", "HLYghXBH where hlyid"}.Select(Function(t) Sql(Root, "select * from " & t & "=?", 9901).Rows.Count))
+        Assert.Equal("9901010010010902-1", Sql(Root, "select ghxbh from HLYghXBH where hlyid=?", 9901).Rows(0)(0))
         Assert.Equal(1, Sql(Root, "select * from GYLXBMX where lb=?", "0902").Rows.Count)
     End Sub
 
