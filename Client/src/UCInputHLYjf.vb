@@ -154,8 +154,8 @@ Public Class UCInputHLYjf
 
         ' sID comes from FillListBox as "name(id)". Example: "abc(17)" has length 7 and its "(" at
         ' 4, so the name is Substring(0, 3) = "abc" and the id is Substring(4, 2) = "17". The
-        ' first "(" splits, and the last character is dropped as ")".
-        For i = 1 To Len(sID)
+        ' last "(" splits, and the last character is dropped as ")".
+        For i = Len(sID) To 1 Step -1
             If Mid(sID, i, 1) = "(" Then
                 Exit For
             End If
