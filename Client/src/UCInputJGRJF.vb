@@ -75,7 +75,7 @@ Public Class UCInputJGRJF
         TablesInfo(0).KeyControlValues(1) = "JGRJF_id"
         TablesInfo(0).KeyControlValues(2) = "JGRJF_nf"
 
-        For I = 1 To Len(sID)
+        For I = Len(sID) To 1 Step -1
             If Mid(sID, I, 1) = "(" Then
                 Exit For
             End If
