@@ -383,7 +383,8 @@ Public Class DataEntryTests
     <Fact>
     Public Sub ParcelMap_AttachViewAndReplace()
         Dim first As String = Path.Combine(Path.GetTempPath(), "de_map1.jpg"), second As String = Path.Combine(Path.GetTempPath(), "de_map2.jpg")
-        For Each p As String() In {New String() {first, "10"}, New String() {second, "20"}}
+        Dim third As String = Path.Combine(Path.GetTempPath(), "de_map3.png")
+        For Each p As String() In {New String() {first, "10"}, New String() {second, "20"}, New String() {third, "30"}}
             Using b As New Drawing.Bitmap(CInt(p(1)), 10)
                 b.Save(p(0), Drawing.Imaging.ImageFormat.Jpeg)
             End Using
@@ -413,6 +414,17 @@ Public Class DataEntryTests
                       Assert.Equal(10, shownWidth)
                       Using b As New Drawing.Bitmap(stored)
                           Assert.Equal(20, b.Width)
+                      End Using
+
+                      ' A replacement of another type is stored under the parcel's .jpg name too.
+                      UI.Press(f, "SimpleButton1",
+                               Sub(w)
+                                          UI.Press(w, "SimpleButton1", Sub(d) ChooseFile(d, third))
+                                          Assert.Equal({"小班图保存成功！"}, UI.Press(w, "SimpleButton2", Yes))
+                                          UI.Press(w, "SimpleButtonClose")
+                                      End Sub)
+                      Using b As New Drawing.Bitmap(stored)
+                          Assert.Equal(30, b.Width)
                       End Using
                   End Sub)
     End Sub
