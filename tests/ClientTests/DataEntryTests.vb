@@ -467,6 +467,14 @@ Public Class DataEntryTests
                       Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
                       Assert.Equal({first}, Listed(f))
                       Assert.Equal(1, Sql(App, "select * from NHBCZJ where cun=?", Village).Rows.Count)
+
+                      ' An owner name with brackets is split from its id at the last "(".
+                      AddParcel(f, "DE3", "录入户(丙)", "2")
+                      UI.Press(f, "btnnhbc")
+                      FillCompensation(f, "录入户(丙)")
+                      Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
+                      Choose(f, "录入户(丙)(" & CStr(Sql(App, "select nhid from NHBCZJ where nhxm=?", "录入户(丙)").Rows(0)(0)) & ")")
+                      Assert.Equal({"录入户(丙)", "2", "20"}, {"NHBCZJ_NHXM", "NHBCZJ_fhmj", "NHBCZJ_ysje"}.Select(Function(n) Value(f, n)))
                   End Sub)
     End Sub
 
