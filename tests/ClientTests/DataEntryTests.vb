@@ -104,6 +104,13 @@ Public Class DataEntryTests
                       Pick(f, "GYLXBMX_XBMJ", "13")
                       Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
                       Assert.Equal(13.0, CDbl(Sql(App, "select xbmj from GYLXBMX where cun=? and xb=?", Village, "DE1").Rows(0)(0)))
+                      ' The same parcel's row of another year keeps its values.
+                      Sql(App, "insert into GYLXBMX (cun, lb, xb, nf, xbmj) values (?, ?, ?, ?, ?)", Village, "0901", "DE1", 2025, 7)
+                      UI.Press(f, "btnAdd")
+                      Choose(f, "0901DE1")
+                      Pick(f, "GYLXBMX_XBMJ", "14")
+                      Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
+                      Assert.Equal({7.0, 14.0}, Sql(App, "select xbmj from GYLXBMX where cun=? and xb=? order by nf", Village, "DE1").Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
 
                       UI.Press(f, "btnAdd")
                       FillParcel(f, "DE1", "录入户甲", "1")
