@@ -493,7 +493,9 @@ Public Class DataEntryTests
                       AddParcel(f, "DE1", "录入户甲", "12.5")
                       UI.Press(f, "btnnhbc")
                       UI.Find(f, "btnAdd").Focus()
+                      Dim replaced As Control = UI.Find(f, "UCInputNhbczj")
                       UI.Press(f, "btnAdd")
+                      Assert.True(replaced.IsDisposed AndAlso UI.Find(f, "UCInputNhbczj") IsNot replaced, "the module that 增加 replaced was not disposed")
                       Pick(f, "NHBCZJ_gljb", "11")
                       Dim box As ComboBox = UI.Find(f, "NHBCZJ_NHXM").Controls.OfType(Of ComboBox)().Single()
                       Dim buttonDown As Message = Message.Create(box.Handle, &H201, New IntPtr(1), New IntPtr(10 << 16 Or 10)) ' WM_LBUTTONDOWN
