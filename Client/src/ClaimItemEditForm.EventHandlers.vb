@@ -146,6 +146,7 @@ Partial Public Class ClaimItemEditForm
     Private Sub btnList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnList.Click
         Dim frm As New FormGYLGGGLZCList
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     '添加事项 ：CheckBoxClicked
     Private Sub GYLBCJJ_Checkfhgld_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FhgldCheck.CheckedChanged
