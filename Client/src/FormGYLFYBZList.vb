@@ -81,6 +81,7 @@ Public Class FormGYLFYBZList
         _frmFYBZJF.Tag = "update"
 
         _frmFYBZJF.ShowDialog()
+        _frmFYBZJF.Dispose()
     End Sub
 
     Private Sub SButton_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SButton_Delete.Click
