@@ -74,6 +74,7 @@ Public Class FormGYLGGGLZCList
         frm.Tag = "update"
         frm.Text = "公共管理支出项目修改"
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub SButton_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SButton_Delete.Click
