@@ -189,12 +189,14 @@ Public Class FormGYLReport
                 Dim frmYearChoice As New FormYearChoice
                 ' The year dialog is modal and must be closed before binding starts.
                 frmYearChoice.ShowDialog()
+                frmYearChoice.Dispose()
                 Dim UCGYLReport As UCGYLReportFundSumUP
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.BindDataSource()
             Case 4
                 Dim frmYearChoice As New FormYearChoice
                 frmYearChoice.ShowDialog()
+                frmYearChoice.Dispose()
                 Dim UCGYLReport As UCGYLReportProtectManage
                 UCGYLReport = PanelReport.Controls.Item(0)
                 UCGYLReport.BindDataSource()
