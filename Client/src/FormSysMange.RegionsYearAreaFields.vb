@@ -89,11 +89,13 @@ Partial Public Class FormSysMange
         result = frmQWAdd.ShowDialog()
         If result = DialogResult.OK Then
             Dim strArray() As String = CType(frmQWAdd.Tag, String).Split(",")
+            frmQWAdd.Dispose()
             Me.TreeViewQW.SelectedNode.Tag = strArray(1)
             Me.TreeViewQW.SelectedNode.Text = strArray(0)
             Me.TreeViewQW.Focus()
             Exit Sub
         End If
+        frmQWAdd.Dispose()
 
     End Sub
 
