@@ -39,6 +39,7 @@ Partial Public Class FormSysMange
             twOrg.SelectedNode.Text = arrStr(1)
             twOrg.Focus()
         End If
+        aForm.Dispose()
     End Sub
     Private Sub SimpleButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton4.Click
         If FormOpenNumber <> 0 Then
@@ -270,6 +271,7 @@ Partial Public Class FormSysMange
         Dim aForm As New FormUserAdd
         aForm.Tag = " , ,1"
         rst = aForm.ShowDialog
+        aForm.Dispose()
 
         If rst = DialogResult.OK Then
             RefreshUserListView()
@@ -289,6 +291,7 @@ Partial Public Class FormSysMange
         strID = ListViewUser.SelectedItems(0).SubItems(1).Text
         aForm.Tag = strID & "," & strUserName & ",2"
         rst = aForm.ShowDialog
+        aForm.Dispose()
 
         If rst = DialogResult.OK Then
             RefreshUserListView()
@@ -372,6 +375,7 @@ Partial Public Class FormSysMange
                 sn.SelectedImageIndex = 2
             End If
         End If
+        aForm.Dispose()
     End Sub
 #End Region
 
