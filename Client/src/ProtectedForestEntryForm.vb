@@ -78,5 +78,6 @@ Public Class ProtectedForestEntryForm
         ' Shown modally, so this form waits until the list form closes.
         Dim frm As New FormGYLHLYJFList
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class
