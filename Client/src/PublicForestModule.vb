@@ -37,6 +37,7 @@ Public Class PublicForestModule
         ' Shown modally, so this panel stays blocked until the entry form closes.
         Dim aform As New FormGYLInputMain
         aform.ShowDialog()
+        aform.Dispose()
     End Sub
     '公益林信息统计
     Private Sub Pic_gylxxtj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatisticsButton.Click, StatisticsPicture.Click
@@ -58,6 +59,7 @@ Public Class PublicForestModule
     Private Sub Btn_GYlsjhb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MergeButton.Click, MergePicture.Click
         Dim frmcombin As New FormDataCombin
         frmcombin.ShowDialog()
+        frmcombin.Dispose()
     End Sub
     '退出
     Private Sub Btn_GYlend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_GYlend.Click, Pic_exit.Click
