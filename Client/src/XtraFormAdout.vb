@@ -26,5 +26,6 @@ Public Class XtraFormAdout
     Private Sub SimpleButtonVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButtonVersion.Click
         Dim objForm As New FormVersionNote
         objForm.ShowDialog()
+        objForm.Dispose()
     End Sub
 End Class
