@@ -104,6 +104,13 @@ Public Class DataEntryTests
                       Pick(f, "GYLXBMX_XBMJ", "13")
                       Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
                       Assert.Equal(13.0, CDbl(Sql(App, "select xbmj from GYLXBMX where cun=? and xb=?", Village, "DE1").Rows(0)(0)))
+                      ' The same parcel's row of another year keeps its values.
+                      Sql(App, "insert into GYLXBMX (cun, lb, xb, nf, xbmj) values (?, ?, ?, ?, ?)", Village, "0901", "DE1", 2025, 7)
+                      UI.Press(f, "btnAdd")
+                      Choose(f, "0901DE1")
+                      Pick(f, "GYLXBMX_XBMJ", "14")
+                      Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
+                      Assert.Equal({7.0, 14.0}, Sql(App, "select xbmj from GYLXBMX where cun=? and xb=? order by nf", Village, "DE1").Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
 
                       UI.Press(f, "btnAdd")
                       FillParcel(f, "DE1", "录入户甲", "1")
@@ -115,12 +122,21 @@ Public Class DataEntryTests
                       Assert.Equal(0, Sql(App, "select * from GYLXBMX where cun=? and xb=?", Village, "DE2").Rows.Count)
                       Assert.Equal({"0901DE1"}, Listed(f))
                       Assert.Contains(Village & "0901-DE2            删除", File.ReadAllText(Path.Combine(UI.AppBin, "..", "data", "Log.txt"), Text.Encoding.Default))
+
+                      ' A new parcel of an owner with allocations replaces only this year's.
+                      For Each nf As Integer In {2025, 2026}
+                          Sql(App, "insert into NHBCZJ (nhid, nf, nhxm, cun, gljb) values (?, ?, ?, ?, ?)", 9800 + nf - 2025, nf, "录入户甲", Village, "11")
+                      Next
+                      UI.Press(f, "btnAdd")
+                      FillParcel(f, "DE3", "录入户甲", "2")
+                      Assert.Equal("数据保存成功！", UI.Press(f, "btnSave", Yes, Yes).Last())
+                      Assert.Equal({2025}, Sql(App, "select nf from NHBCZJ where cun=?", Village).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
                   End Sub)
     End Sub
 
     ' 护林员经费 for a ranger: level 国家级重点(纳入补偿), the parcel ticked in 浏览小班 (township and
     ' village opened in the tree), rate 2 per mu.
-    Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal xb As String) As String()
+    Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal ParamArray xbs As String()) As String()
         UI.Press(f, "btnhlyjf")
         Fill(f, "HLYJF_gljb", "11", "HLYJF_hlyxm", name)
         UI.Press(f, "choose_xiaoban",
@@ -131,7 +147,7 @@ Public Class DataEntryTests
                             Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
                             vill.Expand()
                             For Each n As TreeNode In vill.Nodes
-                                n.Checked = (CStr(n.Tag) = Village & "0901-" & xb)
+                                n.Checked = xbs.Any(Function(xb) CStr(n.Tag) = Village & "0901-" & xb)
                             Next
                             UI.Find(w, "SaveBtn").Select()
                             UI.Press(w, "SaveBtn")
@@ -157,6 +173,20 @@ Public Class DataEntryTests
                       Pick(f, "HLYJF_zrqh", "一组")
                       Assert.Equal({"数据修改成功！"}, UI.Press(f, "btnSave", Yes))
                       Assert.Equal("一组", CStr(Sql(App, "select zrqh from HLYJF where hlyid=?", ids.Rows(0)(0)).Rows(0)(0)))
+                      ' Reopened, the chooser ticks DE1 only, not parcel DE whose code starts DE1's.
+                      AddParcel(f, "DE", "录入户丙", "1")
+                      UI.Press(f, "btnhlyjf")
+                      Choose(f, first)
+                      UI.Press(f, "choose_xiaoban",
+                               Sub(w)
+                                          Dim town As TreeNode = CType(UI.Find(w, "xiaoban_treeview"), TreeView).Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Township)
+                                          town.Expand()
+                                          Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
+                                          vill.Expand()
+                                          Assert.Equal({Village & "0901-DE1"}, vill.Nodes.Cast(Of TreeNode)().Where(Function(n) n.Checked).Select(Function(n) CStr(n.Tag)))
+                                          UI.Find(w, "CancleBtn").Select()
+                                          UI.Press(w, "CancleBtn")
+                                      End Sub)
 
                       Choose(f, second)
                       Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
@@ -185,6 +215,16 @@ Public Class DataEntryTests
                           Assert.Equal(0, Sql(App, "select * from " & t & " where cun=?", Village).Rows.Count)
                       Next
                       Assert.Equal(0, Sql(App, "select * from HLYghXBH where ghxbh like ?", Village & "%").Rows.Count)
+
+                      ' A ranger of two parcels keeps the other one and the fee row.
+                      AddParcel(f, "DE2", "录入户乙", "3")
+                      AddParcel(f, "DE3", "录入户乙", "4")
+                      Assert.Equal({"数据保存成功！"}, AddRanger(f, "录入员乙", "DE2", "DE3"))
+                      UI.Press(f, "btnXiaoban")
+                      Choose(f, "0901DE2")
+                      Assert.Equal({"此小班已分配给某护林员管护，如果删除此小班数据，与此相关联的数据都将被删除，是否继续修改？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
+                      Assert.Equal({Village & "0901-DE3"}, Sql(App, "select ghxbh from HLYghXBH where ghxbh like ?", Village & "%").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+                      Assert.Equal(1, Sql(App, "select * from HLYJF where cun=?", Village).Rows.Count)
                   End Sub)
     End Sub
 
@@ -311,6 +351,14 @@ Public Class DataEntryTests
                       Assert.Equal({"示例二村已存在年份为2026年，林班为0902，小班为DM1的信息！"}, UI.Press(f, "btnSave", Yes))
                       Fill(f, "GYLXBMX_XB", "DM2", "GYLXBMX_DL", "999")
                       Assert.Equal({"地类代码输入有误，请核对！"}, UI.Press(f, "btnSave", Yes))
+
+                      ' A new parcel of an owner with allocations replaces only this year's.
+                      For Each nf As Integer In {2025, 2026}
+                          Sql(App, "insert into NHBCZJ (nhid, nf, nhxm, cun, gljb) values (?, ?, ?, ?, ?)", 9800 + nf - 2025, nf, "录入户丙", Village, "11")
+                      Next
+                      Fill(f, "GYLXBMX_XB", "DM3", "GYLXBMX_DL", "180")
+                      Assert.Equal("数据保存成功！", UI.Press(f, "btnSave", Yes, Yes).Last())
+                      Assert.Equal({2025}, Sql(App, "select nf from NHBCZJ where cun=?", Village).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
                   End Sub)
     End Sub
 
@@ -342,7 +390,8 @@ Public Class DataEntryTests
     <Fact>
     Public Sub ParcelMap_AttachViewAndReplace()
         Dim first As String = Path.Combine(Path.GetTempPath(), "de_map1.jpg"), second As String = Path.Combine(Path.GetTempPath(), "de_map2.jpg")
-        For Each p As String() In {New String() {first, "10"}, New String() {second, "20"}}
+        Dim third As String = Path.Combine(Path.GetTempPath(), "de_map3.png")
+        For Each p As String() In {New String() {first, "10"}, New String() {second, "20"}, New String() {third, "30"}}
             Using b As New Drawing.Bitmap(CInt(p(1)), 10)
                 b.Save(p(0), Drawing.Imaging.ImageFormat.Jpeg)
             End Using
@@ -372,6 +421,17 @@ Public Class DataEntryTests
                       Assert.Equal(10, shownWidth)
                       Using b As New Drawing.Bitmap(stored)
                           Assert.Equal(20, b.Width)
+                      End Using
+
+                      ' A replacement of another type is stored under the parcel's .jpg name too.
+                      UI.Press(f, "SimpleButton1",
+                               Sub(w)
+                                          UI.Press(w, "SimpleButton1", Sub(d) ChooseFile(d, third))
+                                          Assert.Equal({"小班图保存成功！"}, UI.Press(w, "SimpleButton2", Yes))
+                                          UI.Press(w, "SimpleButtonClose")
+                                      End Sub)
+                      Using b As New Drawing.Bitmap(stored)
+                          Assert.Equal(30, b.Width)
                       End Using
                   End Sub)
     End Sub
@@ -414,6 +474,14 @@ Public Class DataEntryTests
                       Assert.Equal({"是否删除此信息？", "删除成功！"}, UI.Press(f, "btnDelete", Yes, Yes))
                       Assert.Equal({first}, Listed(f))
                       Assert.Equal(1, Sql(App, "select * from NHBCZJ where cun=?", Village).Rows.Count)
+
+                      ' An owner name with brackets is split from its id at the last "(".
+                      AddParcel(f, "DE3", "录入户(丙)", "2")
+                      UI.Press(f, "btnnhbc")
+                      FillCompensation(f, "录入户(丙)")
+                      Assert.Equal({"数据保存成功！"}, UI.Press(f, "btnSave", Yes))
+                      Choose(f, "录入户(丙)(" & CStr(Sql(App, "select nhid from NHBCZJ where nhxm=?", "录入户(丙)").Rows(0)(0)) & ")")
+                      Assert.Equal({"录入户(丙)", "2", "20"}, {"NHBCZJ_NHXM", "NHBCZJ_fhmj", "NHBCZJ_ysje"}.Select(Function(n) Value(f, n)))
                   End Sub)
     End Sub
 
@@ -425,7 +493,9 @@ Public Class DataEntryTests
                       AddParcel(f, "DE1", "录入户甲", "12.5")
                       UI.Press(f, "btnnhbc")
                       UI.Find(f, "btnAdd").Focus()
+                      Dim replaced As Control = UI.Find(f, "UCInputNhbczj")
                       UI.Press(f, "btnAdd")
+                      Assert.True(replaced.IsDisposed AndAlso UI.Find(f, "UCInputNhbczj") IsNot replaced, "the module that 增加 replaced was not disposed")
                       Pick(f, "NHBCZJ_gljb", "11")
                       Dim box As ComboBox = UI.Find(f, "NHBCZJ_NHXM").Controls.OfType(Of ComboBox)().Single()
                       Dim buttonDown As Message = Message.Create(box.Handle, &H201, New IntPtr(1), New IntPtr(10 << 16 Or 10)) ' WM_LBUTTONDOWN

@@ -135,6 +135,8 @@ Public Class SysMaintenanceTests
                  End Sub)
         Assert.Equal("生态区位 :江河源头(示例) 中，已含有名称为甲源的区位！ ", UI.Messages.Single())
         Assert.Equal({"1101001|示例江河源头", "1101002|甲源", "1101003|丙源"}, Rows("SELECT stqwmcid, stqwmc FROM STQW WHERE mcid = '110100' ORDER BY stqwmcid"))
+        ' the renamed zone keeps the description '0' that adding stores, not the figure typed
+        Assert.Equal({"0", "0", "0"}, Rows("SELECT qwms FROM STQW WHERE mcid = '110100' ORDER BY stqwmcid"))
     End Sub
 
     <Fact>
@@ -167,6 +169,24 @@ Public Class SysMaintenanceTests
                      users.Items(0).Selected = True
                      UI.Press(sys, "SimpleButtonDel", UI.Answer(DialogResult.Yes))
                      Assert.Equal({"zhang名", "管理员"}, users.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                     ' a password added with a trailing space is the old password as typed
+                     UI.Press(sys, "SimpleButtonAdd",
+                           Sub(f)
+                               UI.Find(f, "TextBoxAcc").Text = "wang"
+                               UI.Find(f, "TextBoxName").Text = "wang名"
+                               UI.Find(f, "TextBoxPsw").Text = "p3 "
+                               UI.Find(f, "TextBoxPswCheck").Text = "p3 "
+                               UI.Press(f, "SimpleButtonOK")
+                           End Sub)
+                     users.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "wang名").Selected = True
+                     UI.Press(sys, "SimpleButtonModify",
+                           Sub(f)
+                               UI.Find(f, "TextBoxPswOld").Text = "p3 "
+                               UI.Find(f, "TextBoxPsw").Text = "p4"
+                               UI.Find(f, "TextBoxPswCheck").Text = "p4"
+                               UI.Press(f, "SimpleButtonOK")
+                               Assert.Equal("", UI.Find(f, "LabelErrMsg").Text)
+                           End Sub)
                  End Sub)
         UI.Run(Sub()
                    Environment.CurrentDirectory = Path.Combine(Root, "bin")
