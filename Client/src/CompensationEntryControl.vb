@@ -695,7 +695,7 @@ Public Class CompensationEntryControl
 
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -92,7 +92,7 @@ Partial Public Class LandDetailInputControl
 
             End If
         Catch ex As Exception  '错误处理
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub UploadXBImgFile()
