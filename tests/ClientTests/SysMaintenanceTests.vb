@@ -149,8 +149,9 @@ Public Class SysMaintenanceTests
                                Sub(f)
                                    UI.Find(f, "TextBoxAcc").Text = account
                                    UI.Find(f, "TextBoxName").Text = account & "名"
-                                   UI.Find(f, "TextBoxPsw").Text = "p1"
-                                   UI.Find(f, "TextBoxPswCheck").Text = "p1"
+                                   ' a trailing space is part of the password, also as the old one
+                                   UI.Find(f, "TextBoxPsw").Text = "p1 "
+                                   UI.Find(f, "TextBoxPswCheck").Text = "p1 "
                                    UI.Press(f, "SimpleButtonOK")
                                End Sub)
                      Next
@@ -163,30 +164,12 @@ Public Class SysMaintenanceTests
                                UI.Find(f, "TextBoxPswCheck").Text = "p2"
                                UI.Press(f, "SimpleButtonOK")
                                Assert.Equal("旧密码不正确!", UI.Find(f, "LabelErrMsg").Text)
-                               UI.Find(f, "TextBoxPswOld").Text = "p1"
+                               UI.Find(f, "TextBoxPswOld").Text = "p1 "
                                UI.Press(f, "SimpleButtonOK")
                            End Sub)
                      users.Items(0).Selected = True
                      UI.Press(sys, "SimpleButtonDel", UI.Answer(DialogResult.Yes))
                      Assert.Equal({"zhang名", "管理员"}, users.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-                     ' a password added with a trailing space is the old password as typed
-                     UI.Press(sys, "SimpleButtonAdd",
-                           Sub(f)
-                               UI.Find(f, "TextBoxAcc").Text = "wang"
-                               UI.Find(f, "TextBoxName").Text = "wang名"
-                               UI.Find(f, "TextBoxPsw").Text = "p3 "
-                               UI.Find(f, "TextBoxPswCheck").Text = "p3 "
-                               UI.Press(f, "SimpleButtonOK")
-                           End Sub)
-                     users.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "wang名").Selected = True
-                     UI.Press(sys, "SimpleButtonModify",
-                           Sub(f)
-                               UI.Find(f, "TextBoxPswOld").Text = "p3 "
-                               UI.Find(f, "TextBoxPsw").Text = "p4"
-                               UI.Find(f, "TextBoxPswCheck").Text = "p4"
-                               UI.Press(f, "SimpleButtonOK")
-                               Assert.Equal("", UI.Find(f, "LabelErrMsg").Text)
-                           End Sub)
                  End Sub)
         UI.Run(Sub()
                    Environment.CurrentDirectory = Path.Combine(Root, "bin")
