@@ -5,4 +5,5 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all
 bash stubs/setup.sh
 bash LoginService/host/start.sh || echo "LoginService did not start: tests/ServiceTests will fail" >&2
-xvfb-run -a dotnet test Enterprise.sln
+# -noreset: else Xvfb resets whenever its last client leaves, and a test host that connects meanwhile finds no display.
+xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test Enterprise.sln
