@@ -134,19 +134,24 @@ Public Class DataEntryTests
                   End Sub)
     End Sub
 
-    ' 护林员经费 for a ranger: level 国家级重点(纳入补偿), the parcel ticked in 浏览小班 (township and
-    ' village opened in the tree), rate 2 per mu.
+    ' The village node in 浏览小班's tree, expanded along with its township.
+    Private Shared Function ChooserVillage(ByVal w As Form) As TreeNode
+        Dim tree As TreeView = CType(UI.Find(w, "xiaoban_treeview"), TreeView)
+        Dim town As TreeNode = tree.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Township)
+        town.Expand()
+        Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
+        vill.Expand()
+        Return vill
+    End Function
+
+    ' 护林员经费 for a ranger: level 国家级重点(纳入补偿), the parcels ticked in 浏览小班,
+    ' rate 2 per mu.
     Private Shared Function AddRanger(ByVal f As FormGYLInputMain, ByVal name As String, ByVal ParamArray xbs As String()) As String()
         UI.Press(f, "btnhlyjf")
         Fill(f, "HLYJF_gljb", "11", "HLYJF_hlyxm", name)
         UI.Press(f, "choose_xiaoban",
                  Sub(w)
-                            Dim tree As TreeView = CType(UI.Find(w, "xiaoban_treeview"), TreeView)
-                            Dim town As TreeNode = tree.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Township)
-                            town.Expand()
-                            Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
-                            vill.Expand()
-                            For Each n As TreeNode In vill.Nodes
+                            For Each n As TreeNode In ChooserVillage(w).Nodes
                                 n.Checked = xbs.Any(Function(xb) CStr(n.Tag) = Village & "0901-" & xb)
                             Next
                             UI.Find(w, "SaveBtn").Select()
@@ -179,11 +184,7 @@ Public Class DataEntryTests
                       Choose(f, first)
                       UI.Press(f, "choose_xiaoban",
                                Sub(w)
-                                          Dim town As TreeNode = CType(UI.Find(w, "xiaoban_treeview"), TreeView).Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Township)
-                                          town.Expand()
-                                          Dim vill As TreeNode = town.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = Village)
-                                          vill.Expand()
-                                          Assert.Equal({Village & "0901-DE1"}, vill.Nodes.Cast(Of TreeNode)().Where(Function(n) n.Checked).Select(Function(n) CStr(n.Tag)))
+                                          Assert.Equal({Village & "0901-DE1"}, ChooserVillage(w).Nodes.Cast(Of TreeNode)().Where(Function(n) n.Checked).Select(Function(n) CStr(n.Tag)))
                                           UI.Find(w, "CancleBtn").Select()
                                           UI.Press(w, "CancleBtn")
                                       End Sub)
