@@ -35,7 +35,7 @@ Partial Public Class UCInputXiaoBanDaiMa
                 Return ConText
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message)
+            MsgBox(ex.Message)
             Return ConText
         End Try
     End Function
@@ -64,7 +64,7 @@ Partial Public Class UCInputXiaoBanDaiMa
                 Return mydataset.Tables(0).Rows(0).Item(0)
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message)
+            MsgBox(ex.Message)
             Return ConText
         End Try
     End Function
