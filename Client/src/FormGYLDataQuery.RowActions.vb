@@ -150,7 +150,7 @@ Partial Public Class FormGYLDataQuery
                         sql = "delete * from HLYJF where hlyid=" & CStr(iID) & " AND nf=" & iNF & ""
                         dbOP.exeole(sql)
                         ' Both ranger tables are filtered by the same ranger id and year.
-                        sql = "delete * from HLYghXBH where hlyid=" & CStr(iID) & "AND nf=" & iNF & ""
+                        sql = "delete * from HLYghXBH where hlyid=" & CStr(iID) & " AND nf=" & iNF & ""
                         dbOP.exeole(sql)
                         BTNQUERY_Click(Nothing, Nothing)
                         MsgBox("删除成功！", MsgBoxStyle.Information, "提示")
