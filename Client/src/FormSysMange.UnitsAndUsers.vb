@@ -124,7 +124,13 @@ Partial Public Class FormSysMange
         Dim strSelect As String
         strSelect = "SELECT * FROM [ts_district$]"
         oleDBCon.ConnectionString = "Data Source='" & strFileName & "';Provider='Microsoft.Jet.OLEDB.4.0';Extended Properties='Excel 8.0;HDR=Yes;'"
-        oleDBCon.Open()
+        Try
+            oleDBCon.Open()
+        Catch ex As Exception
+            Directory.SetCurrentDirectory(szCurrentDrectory)
+            MsgBox("数据导入失败！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
+            Exit Sub
+        End Try
         Directory.SetCurrentDirectory(szCurrentDrectory)
         oleDBConOne.ConnectionString = Quanevo.GIS.Utilities.DBAccessBase.ReadNodeValue("CONSTRING_OLEDB_GYL")
         oleDBConOne.Open()
@@ -152,6 +158,7 @@ Partial Public Class FormSysMange
             If odsStandar.Tables(0).Rows.Count = 0 Then
                 MsgBox("数据文件中没有单位数据，不能导入！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
                 oleDBCon.Close()
+                oleDBConOne.Close()
                 Exit Sub
             End If
             If IsDBNull(odsStandar.Tables(0).Rows(0).Item(2)) = False Then
@@ -167,6 +174,8 @@ Partial Public Class FormSysMange
             End If
         Catch ex As Exception
             MsgBox("数据导入失败！", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "提示")
+            oleDBCon.Close()
+            oleDBConOne.Close()
             Exit Sub
         End Try
 
